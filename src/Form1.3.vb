@@ -32,7 +32,11 @@ Partial Public Class Form1
     Sub ReduceMemory()
         Do
             Dim Mem As Process = Process.GetCurrentProcess
-            Mem.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+            Try
+                Mem.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+            Catch ex As System.ComponentModel.Win32Exception
+                Exit Sub ' the system keeps no working-set limit to trim (Mono)
+            End Try
             Mem.Dispose()
             System.Threading.Thread.Sleep(500)
         Loop

@@ -7,9 +7,6 @@ Partial Public Class Form1
 
 #Region "大量云代码"
 
-    Public Declare Auto Function DwmIsCompositionEnabled Lib "dwmapi.dll" (ByRef pfEnabled As Boolean) As Integer
-    Public Declare Function QueryPerformanceCounter Lib "kernel32" (ByRef lpPerformanceCount As Long) As Long
-    Public Declare Function QueryPerformanceFrequency Lib "kernel32" (ByRef lpFrequency As Long) As Long
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Errors skip to the next statement, so one failed step does not stop the rest of
@@ -407,4 +404,6 @@ L1:
         NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 
+    Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class

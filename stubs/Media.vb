@@ -1,0 +1,73 @@
+' ---- stubs/Media.vb
+Namespace Global.WMPLib
+    Public Enum WMPPlayState
+        wmppsStopped = 1
+        wmppsPlaying = 3
+        wmppsMediaEnded = 8
+        wmppsReady = 10
+        wmppsReconnecting = 11
+    End Enum
+    Public Class IWMPControls
+        Public Sub play()
+        End Sub
+        Public Sub [stop]()
+        End Sub
+        Public Sub pause()
+        End Sub
+        Public Sub previous()
+        End Sub
+        Public Sub [next]()
+        End Sub
+        Public ReadOnly Property currentPosition As Double
+        Public ReadOnly Property currentPositionString As String
+    End Class
+    Public Class IWMPMedia
+        Public Function getItemInfo(ByVal attribute As String) As String
+            Return ""
+        End Function
+        Public ReadOnly Property durationString As String
+    End Class
+End Namespace
+Namespace Global.AxWMPLib
+    Public Class AxWindowsMediaPlayer
+        Inherits System.Windows.Forms.Control
+        Public ReadOnly Property Ctlcontrols As New WMPLib.IWMPControls()
+        Public ReadOnly Property currentMedia As New WMPLib.IWMPMedia()
+        Public ReadOnly Property playState As WMPLib.WMPPlayState
+    End Class
+End Namespace
+Namespace Global.SpeechLib
+    Public Enum SpeechVoiceSpeakFlags
+        SVSFlagsAsync = 1
+    End Enum
+    Public Class SpObjectToken
+    End Class
+    Public Class ISpeechObjectTokens
+        Public Function Item(ByVal index As Integer) As SpObjectToken
+            Return Nothing
+        End Function
+    End Class
+    Public Interface SpVoice
+        Property Rate As Integer
+        Property Voice As SpObjectToken
+        Function GetVoices(Optional ByVal RequiredAttributes As String = "", Optional ByVal OptionalAttributes As String = "") As ISpeechObjectTokens
+        Function Speak(ByVal Text As String, ByVal Flags As SpeechVoiceSpeakFlags) As Integer
+    End Interface
+    Public Class SpVoiceClass
+        Implements SpVoice
+        Public Property Rate As Integer Implements SpVoice.Rate
+        Public Property Voice As SpObjectToken Implements SpVoice.Voice
+        Public Function GetVoices(Optional ByVal RequiredAttributes As String = "", Optional ByVal OptionalAttributes As String = "") As ISpeechObjectTokens Implements SpVoice.GetVoices
+            Return New ISpeechObjectTokens()
+        End Function
+        Public Function Speak(ByVal Text As String, ByVal Flags As SpeechVoiceSpeakFlags) As Integer Implements SpVoice.Speak
+            Return 0
+        End Function
+    End Class
+End Namespace
+Namespace Global.MultiLineGlassText
+    Public NotInheritable Class ShowGlass
+        Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal a As Integer, ByVal b As Integer)
+        End Sub
+    End Class
+End Namespace

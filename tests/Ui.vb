@@ -1,0 +1,67 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs test code on one STA thread with a message loop, as the application framework runs the
+' program: the forms' default instances (My.Forms) belong to that thread.
+Public Module Ui
+    Private Loop_ As Control
+    Private Ready As New ManualResetEvent(False)
+
+    Public Sub Run(ByVal action As Action)
+        If Loop_ Is Nothing Then
+            Dim t As New Thread(Sub()
+                                    Loop_ = New Control()
+                                    Loop_.CreateControl()
+                                    Dim h = Loop_.Handle
+                                    Ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            Ready.WaitOne()
+            ' At the end of the run the tray icon is taken away on its own thread, as the
+            ' program's exit would.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Loop_.Invoke(Sub() ClockNet.My.MyProject.Forms.Form1.NotifyIcon1.Dispose())
+        End If
+        Dim err As Exception = Nothing
+        Loop_.Invoke(Sub()
+                         Try
+                             action()
+                         Catch ex As Exception
+                             err = ex
+                         End Try
+                     End Sub)
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ' Lets the forms' timers and painting run for the given time.
+    Public Sub Pump(ByVal ms As Integer)
+        Dim until = Now.AddMilliseconds(ms)
+        Do While Now < until
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ' The program's main form, started once as the application framework starts it.
+    Public Function MainForm() As ClockNet.Form1
+        Dim f = ClockNet.My.MyProject.Forms.Form1
+        If Not f.Visible Then
+            f.Show()
+            Pump(300)
+        End If
+        Return f
+    End Function
+
+    ' Calls a private method of the program (Form1.ReadTask, ReadConfig ...).
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    Public Function DataFile(ByVal name As String) As String
+        Return IO.Path.Combine(Application.StartupPath, name)
+    End Function
+End Module
