@@ -46,6 +46,46 @@ Public Module Ui
         Loop
     End Sub
 
+    ' Texts of the modal dialogs answered by Answer, oldest first.
+    Public Dialogs As New List(Of String)
+    Private Answers As New Queue(Of String)
+    Private WithEvents DialogTimer As New System.Windows.Forms.Timer With {.Interval = 50}
+
+    ' Queues an answer for the next modal dialog (a TaskDialog of the stand-in or a MessageBox):
+    ' once it is open, its button whose Name or Text is the given one ("OK", "Yes", "No",
+    ' "Cancel") is pressed, and the texts of its controls are added to Dialogs.
+    Public Sub Answer(ByVal button As String)
+        Answers.Enqueue(button)
+        DialogTimer.Enabled = True
+    End Sub
+
+    Private Sub DialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DialogTimer.Tick
+        For Each f As Form In Application.OpenForms
+            If f.Modal And Answers.Count > 0 Then
+                Dim all As New List(Of Control), texts As New List(Of String)
+                Dim queue As New Queue(Of Control)
+                queue.Enqueue(f)
+                Do While queue.Count > 0
+                    Dim c = queue.Dequeue()
+                    all.Add(c)
+                    If c.Text <> "" Then texts.Add(c.Text)
+                    For Each child As Control In c.Controls
+                        queue.Enqueue(child)
+                    Next
+                Loop
+                Dim want = Answers.Peek()
+                Dim b = all.OfType(Of ButtonBase).FirstOrDefault(Function(x) x.Name = want Or x.Text.Replace("&", "") = want)
+                If b IsNot Nothing Then
+                    Answers.Dequeue()
+                    Dialogs.Add(String.Join(vbLf, texts))
+                    b.PerformClick()
+                    Exit For
+                End If
+            End If
+        Next
+        If Answers.Count = 0 Then DialogTimer.Enabled = False
+    End Sub
+
     ' The program's main form, started once as the application framework starts it.
     Public Function MainForm() As ClockNet.Form1
         Dim f = ClockNet.My.MyProject.Forms.Form1
