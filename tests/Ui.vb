@@ -74,7 +74,7 @@ Public Module Ui
                     Next
                 Loop
                 Dim want = Answers.Peek()
-                Dim b = all.OfType(Of ButtonBase).FirstOrDefault(Function(x) x.Name = want Or x.Text.Replace("&", "") = want)
+                Dim b = all.OfType(Of Button).FirstOrDefault(Function(x) x.Name = want Or x.Text.Replace("&", "") = want)
                 If b IsNot Nothing Then
                     Answers.Dequeue()
                     Dialogs.Add(String.Join(vbLf, texts))
