@@ -437,11 +437,9 @@ L0:
             ' record in the wrong place. StrConv Narrow turns full-width characters into
             ' half-width ones.
             TaskString = TaskString & StrConv(Tip(i), VbStrConv.Narrow) & "Q|" & MusicPath(i) & "R|"
-            ' On the first start slot 0 still holds AutoCloseTime 0 (one character), so its two
-            ' characters are written here; every other task has its own values.
-            If FirstCreate And i = 0 Then
+            If FirstCreate Then
                 TaskString = TaskString & "0"
-                TaskString = TaskString & "00"
+                TaskString = TaskString & "0"
             Else
                 ' ReadTask expects IsAutoX as 1 character, AutoCloseTime as 2 and IsExec as 1,
                 ' then ExecPath.
