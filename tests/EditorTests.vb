@@ -84,4 +84,87 @@ Public Class EditorTests
                    Ui.CallPrivate(f, "ReadTask")
                End Sub)
     End Sub
+
+    ' Form1's scan takes the last day pair it reads as the day in a later month, so the layout
+    ' Form6 writes (unused pairs first, days descending) must end on the earliest chosen day.
+    <Fact>
+    Public Sub MonthlyTaskIsScannedToItsFirstDayOfTheNextMonthNeverDay0()
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm()
+                   Dim e5 = OpenEditor()
+                   Task(1, Sub(d)
+                               d.ComboBox1.SelectedIndex = 0 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
+                               d.CheckedListBox1.SetItemChecked(0, True) : d.CheckedListBox1.SetItemChecked(1, True)
+                           End Sub)
+                   Dim k = e5.Alert.Length - 2
+                   e5.Close()
+                   Dim keep = {f.Alert, f.Enable, f.FreqType, f.Often}
+                   f.Alert = {e5.Alert(k)} : f.Enable = {1} : f.FreqType = {e5.FreqType(k)} : f.Often = {e5.Often(k)}
+                   Dim soon = GetType(ClockNet.Form1).GetField("SoonCache", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   soon.SetValue(f, New Date)
+                   Ui.CallPrivate(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                   f.Alert = keep(0) : f.Enable = keep(1) : f.FreqType = keep(2) : f.Often = keep(3)
+                   ' On the 2nd the scan keeps today's day for the next month.
+                   Dim m = Now.AddMonths(1)
+                   Assert.Equal(New Date(m.Year, m.Month, If(Now.Day = 2, 2, 1)), soon.GetValue(f))
+               End Sub)
+    End Sub
+
+    ' Moving, deleting, disabling, editing, cancelling and adding after a delete keep each task's
+    ' 13 fields in one slot (tasks made with hour = loop count = tip number).
+    <Fact>
+    Public Sub ListJobsKeepEachTasksFieldsTogether()
+        Ui.Run(Sub()
+                   Dim e5 = OpenEditor()
+                   Dim n = e5.ListView1.Items.Count
+                   Dim make = Function(i As Integer) CType(Sub(d As ClockNet.Form6)
+                                                               d.ComboBox1.SelectedIndex = i : d.TextBox2.Text = i : d.TextBox4.Text = "t" & i
+                                                               d.CheckBox10.Checked = True : d.TextBox12.Text = "p" & i
+                                                           End Sub, Action(Of ClockNet.Form6))
+                   Dim order = Function() String.Join(" ", Enumerable.Range(n + 1, e5.ListView1.Items.Count - n).Select(
+                       Function(k) e5.Tip(k) & If(e5.Enable(k) = 0, "-", "") &
+                                   If(e5.Tip(k) = "t" & e5.LoopTime(k) And e5.ExecPath(k) = "p" & e5.LoopTime(k) And Mid(e5.Alert(k), 1, 2) = Format(e5.LoopTime(k), "00") And e5.Often(k) = e5.Often(n + 1), "", "?")))
+                   For i = 1 To 3 : Task(3, make(i)) : Next
+                   Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
+                   Forms.Form6.Button6.PerformClick()
+                   Assert.Equal("t1 t2 t3", order())
+                   e5.ListView1.Items(n).Selected = True
+                   Ui.CallPrivate(e5, "PictureBox10_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("t2 t1 t3", order())
+                   e5.ListView1.Items(n + 2).Selected = True
+                   Ui.CallPrivate(e5, "PictureBox9_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("t2 t3 t1", order())
+                   Ui.CallPrivate(e5, "PictureBox2_Click", Nothing, EventArgs.Empty)
+                   e5.ListView1.Items(n + 1).Selected = True
+                   Ui.CallPrivate(e5, "PictureBox6_Click", Nothing, EventArgs.Empty)
+                   Task(-1, make(5), n)
+                   Task(3, make(4))
+                   Assert.Equal("t5 t1- t4", order())
+                   e5.Close()
+               End Sub)
+    End Sub
+
+    ' A task Form6 cannot store is refused with the code's TaskDialog and nothing is added.
+    <Theory>
+    <InlineData(1, "请选择日期")>
+    <InlineData(2, "时间间隔不能为零")>
+    <InlineData(0, "请完成任务的设置")>
+    Public Sub Form6RefusesMonthlyWithoutDayZeroIntervalAndEmptyField(ByVal kind As Integer, ByVal instruction As String)
+        Ui.Run(Sub()
+                   Dim e5 = OpenEditor()
+                   Dim n = e5.Alert.Length
+                   Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
+                   Dim d = Forms.Form6
+                   d.ComboBox4.SelectedIndex = kind
+                   d.TextBox8.Text = "0"
+                   If kind = 0 Then d.TextBox2.Text = ""
+                   Ui.Answer("OK")
+                   d.Button5.PerformClick()
+                   Assert.Contains(instruction, Ui.Dialogs.Last())
+                   Assert.True(d.Visible)
+                   d.Button6.PerformClick()
+                   Assert.Equal(n, e5.Alert.Length)
+                   e5.Close()
+               End Sub)
+    End Sub
 End Class
