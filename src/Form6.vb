@@ -10,6 +10,7 @@ Public Class Form6
     Dim K As Integer
 
     Private Sub Form6_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Form1.SetColor(sender)
         ' Top 8 and bottom 50 match the black strips drawn in Paint; the buttons sit in the bottom one.
         DwmManager.EnableGlassFrame(Me, New Margins(10, 10, 8, 50))
         ' A new task starts like the main window's alarm on the first start (Form1_Load).
