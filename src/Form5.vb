@@ -28,6 +28,8 @@ Public Class Form5
     Private Sub Form5_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         ReFreshList()
         RedIt()
+        ' Columns are sized to the rows again, as at the end of Load, so added text shows.
+        ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
     End Sub
     ''' <summary>
     ''' A red save caption marks unsaved changes; a save sets it back to LightGreen.
