@@ -64,6 +64,8 @@ Partial Public Class Form19
                 End If
             End If
         Next
+        ' Without a loaded page (no script engine) the sun and moon lines stay empty.
+        If WebBrowser1.Document Is Nothing Then GoTo NoPage
         Dim re1 As String = WebBrowser1.Document.InvokeScript("test", New Object() {Me.Year, Me.Month, Me.Day, Form11.CityName})
         ' An empty moon time means the event falls after midnight. It is taken from the next day
         ' with 24 added to the hour, so "01:23:45" becomes "25:23:45".
@@ -115,6 +117,7 @@ Partial Public Class Form19
         Me.ThemedLabel5.Text = "　" & Mid(arr(3), 1, 2) & "　 " & Mid(arr(3), 3, 9) & "　　" & Mid(arr(3), 13, 2) & " " & Mid(arr(3), 15)
         Me.ThemedLabel6.Text = Mid(arr(4), 1, 4) & " " & Mid(arr(4), 5, 9) & "　　" & Mid(arr(4), 15, 2) & " " & Mid(arr(4), 17)
         Me.ThemedLabel7.Text = Mid(arr(5), 1, 4) & " " & Mid(arr(5), 5, 9) & "　　" & Mid(arr(5), 15, 2) & " " & Mid(arr(5), 17)
+NoPage:
         Me.ThemedLabel8.Text = Form11.CityName + " 日月升降情况"
         Me.ThemedLabel9.Text = QiuTGDZ(Year, Month, Day) & " 儒略日" & toJD(Year, Month, Day)
         MultiLineGlassText.ShowGlass.DrawMultiLineThemeText(Me.Handle, vbCrLf + Me.ThemedLabel8.Text + vbCrLf + Me.ThemedLabel3.Text + vbCrLf + Me.ThemedLabel4.Text + vbCrLf + Me.ThemedLabel5.Text + vbCrLf + Me.ThemedLabel6.Text + vbCrLf + Me.ThemedLabel7.Text, Me.ThemedLabel2.Font, Me.RichTextBox2.Bounds, 10, 1)

@@ -251,7 +251,12 @@ Partial Public Class Form19
         ' it.
         GlassHelper.HandleFormMovementOnGlass(Me, New Margins(Me.Width, 0, Me.ClientSize.Height, 0))
         strFilePath = Application.StartupPath & "\Julian.htm"
-        WebBrowser1.Navigate("about:blank")
+        WebBrowser1.Navigate(strFilePath)
+    End Sub
+
+    ' The sun and moon lines need the page's script, so the day is shown again once it is loaded.
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+        Execute()
     End Sub
 
     Public Sub Form19_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
