@@ -241,7 +241,8 @@ Public Class Form11
         For d = 1 To Date.DaysInMonth(ShowYear, ShowMonth)
             Dim Cell As New Rectangle(300 + ((Offset + d - 1) Mod 7) * 62, 72 + ((Offset + d - 1) \ 7) * 24, 62, 24)
             Dim MonthDay As String = GetYLDate(ShowYear, ShowMonth, d, False, 0, False)
-            If Lunar.GetDayOfMonth(New Date(ShowYear, ShowMonth, d)) > 1 Then MonthDay = Mid(MonthDay, InStr(MonthDay, "月") + 1)
+            ' The 1st of a lunar month shows the month's name, other days the day's.
+            If Lunar.GetDayOfMonth(New Date(ShowYear, ShowMonth, d)) > 1 Then MonthDay = Mid(MonthDay, InStr(MonthDay, "月") + 1) Else MonthDay = Mid(MonthDay, 1, InStr(MonthDay, "月"))
             If New Date(ShowYear, ShowMonth, d) = Today Then g.FillRectangle(Brushes.SteelBlue, Cell)
             g.DrawString(d, Font, IIf(New Date(ShowYear, ShowMonth, d).DayOfWeek Mod 6 = 0, Brushes.Tomato, Brushes.White), Cell.X + 2, Cell.Y + 2)
             g.DrawString(MonthDay, Small, Brushes.Silver, Cell.X + 24, Cell.Y + 6)
