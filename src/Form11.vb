@@ -271,6 +271,9 @@ Public Class Form11
             Yearb = ShowYear : Monthb = ShowMonth : Dayb = d
             Form19.Year = Yearb : Form19.Month = Monthb : Form19.Day = Dayb
             Form19.Show()
+            ' Painted first, so the lines Execute draws are not painted over.
+            Application.DoEvents()
+            Form19.Refresh()
             Form19.Execute()
         End If
     End Sub
