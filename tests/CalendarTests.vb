@@ -20,6 +20,31 @@ Public Class CalendarTests
                End Sub)
     End Sub
 
+    ' Form1 parks the bar at Top -27 at hh:00:00 and hands Timer3 over to Timer4 at hh:00:05 if it
+    ' is still there; Timer4 shows it, hides it again and gives control back to Timer3.
+    <Fact>
+    Public Sub HourPeekSlidesDownAndBackThenReturnsToTimer3()
+        Ui.Run(Sub()
+                   Ui.MainForm()
+                   Dim f = ClockNet.My.MyProject.Forms.Form11
+                   f.Left = Int((SystemInformation.PrimaryMonitorSize.Width - f.Width) / 2)
+                   f.Top = -27
+                   Ui.Pump(300)
+                   Assert.Equal(-27, f.Top)
+                   f.Timer3.Enabled = False
+                   f.Timer4.Enabled = True
+                   Ui.Pump(1500)
+                   Assert.Equal(0, f.Top)
+                   Dim until = Now.AddSeconds(10)
+                   Do Until f.Timer3.Enabled Or Now > until
+                       Ui.Pump(100)
+                   Loop
+                   Assert.False(f.Timer4.Enabled)
+                   Assert.Equal(-27, f.Top)
+                   f.Top = 0
+               End Sub)
+    End Sub
+
     ' Mode 3 tells lunar months apart, a leap month included; mode 1 of a leap month matches no
     ' festival of the month it repeats.
     <Theory>
