@@ -164,8 +164,10 @@ Public Class Form11
     End Sub
 
     Private Sub Form11_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Form4 shows the bar again after every save, also with 万年历 off: then it closes at once
+        ' (after Load, as a Close inside Load does not take under Mono).
         If Mid(Form1.Settings(1), 1, 1) <> "1" Then
-            Me.Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         End If
         CityName = Mid(Form1.Settings(1), InStr(Form1.Settings(1), "α") + 1, InStr(Form1.Settings(1), "β") - InStr(Form1.Settings(1), "α") - 1)

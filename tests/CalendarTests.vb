@@ -20,6 +20,25 @@ Public Class CalendarTests
                End Sub)
     End Sub
 
+    ' Form4 closes and shows the bar after every save: with 万年历 off it closes itself, on it
+    ' takes the city from Settings(1).
+    <Fact>
+    Public Sub BarReShownFollowsSettings()
+        Ui.Run(Sub()
+                   Dim f1 = Ui.MainForm()
+                   Dim saved = f1.Settings(1), cities As New List(Of String)
+                   For Each s In {"03α上海β60", "13α上海β60", saved}
+                       f1.Settings(1) = s
+                       ClockNet.My.MyProject.Forms.Form11.Close()
+                       ClockNet.My.MyProject.Forms.Form11.Show()
+                       Ui.Pump(200)
+                       Assert.Equal(s(0) = "1"c, ClockNet.My.MyProject.Application.OpenForms("Form11") IsNot Nothing)
+                       cities.Add(ClockNet.My.MyProject.Forms.Form11.CityName)
+                   Next
+                   Assert.Equal("上海", cities(1))
+               End Sub)
+    End Sub
+
     ' Form1 parks the bar at Top -27 at hh:00:00 and hands Timer3 over to Timer4 at hh:00:05 if it
     ' is still there; Timer4 shows it, hides it again and gives control back to Timer3.
     <Fact>
