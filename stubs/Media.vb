@@ -36,35 +36,6 @@ Namespace Global.AxWMPLib
         Public ReadOnly Property playState As WMPLib.WMPPlayState
     End Class
 End Namespace
-Namespace Global.SpeechLib
-    Public Enum SpeechVoiceSpeakFlags
-        SVSFlagsAsync = 1
-    End Enum
-    Public Class SpObjectToken
-    End Class
-    Public Class ISpeechObjectTokens
-        Public Function Item(ByVal index As Integer) As SpObjectToken
-            Return Nothing
-        End Function
-    End Class
-    Public Interface SpVoice
-        Property Rate As Integer
-        Property Voice As SpObjectToken
-        Function GetVoices(Optional ByVal RequiredAttributes As String = "", Optional ByVal OptionalAttributes As String = "") As ISpeechObjectTokens
-        Function Speak(ByVal Text As String, ByVal Flags As SpeechVoiceSpeakFlags) As Integer
-    End Interface
-    Public Class SpVoiceClass
-        Implements SpVoice
-        Public Property Rate As Integer Implements SpVoice.Rate
-        Public Property Voice As SpObjectToken Implements SpVoice.Voice
-        Public Function GetVoices(Optional ByVal RequiredAttributes As String = "", Optional ByVal OptionalAttributes As String = "") As ISpeechObjectTokens Implements SpVoice.GetVoices
-            Return New ISpeechObjectTokens()
-        End Function
-        Public Function Speak(ByVal Text As String, ByVal Flags As SpeechVoiceSpeakFlags) As Integer Implements SpVoice.Speak
-            Return 0
-        End Function
-    End Class
-End Namespace
 Namespace Global.MultiLineGlassText
     Public NotInheritable Class ShowGlass
         Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal a As Integer, ByVal b As Integer)
