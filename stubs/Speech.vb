@@ -48,8 +48,10 @@ Namespace Global.SpeechLib
             ' espeak-ng speaks 175 words a minute by default and takes 80 to 450.
             Dim speed As Integer = Math.Max(80, Math.Min(450, CInt(175 * 3 ^ (Rate / 10))))
             Try
-                Dim info As New ProcessStartInfo("espeak-ng", "--stdin -v " & If(Voice Is Nothing, Voices(0), Voice).Id & " -s " & speed) With {.UseShellExecute = False, .RedirectStandardInput = True}
+                Dim info As New ProcessStartInfo("espeak-ng", "--stdin -v " & If(Voice Is Nothing, Voices(0), Voice).Id & " -s " & speed) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardError = True}
                 Dim espeak As Process = Process.Start(info)
+                ' Its complaints (no sound card on a virtual machine) are dropped.
+                espeak.BeginErrorReadLine()
                 Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Text)
                 espeak.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
                 espeak.StandardInput.Close()

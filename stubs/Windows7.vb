@@ -149,9 +149,13 @@ Namespace Global.Windows7.DesktopIntegration
         ' A click of the user on the button: a disabled button takes none. The window receives
         ' WM_COMMAND with THBN_CLICKED in the high word and the id in the low word.
         Public Sub Click()
+            Dim window As System.Windows.Forms.Control = System.Windows.Forms.Control.FromHandle(Hwnd)
+            If window IsNot Nothing AndAlso window.InvokeRequired Then
+                window.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Click))
+                Exit Sub
+            End If
             If Not _enabled Then Exit Sub
             TaskbarHost.Print("taskbar: " & TaskbarHost.WindowName(Hwnd) & " thumb button " & Id & " clicked")
-            Dim window As System.Windows.Forms.Control = System.Windows.Forms.Control.FromHandle(Hwnd)
             If window IsNot Nothing Then TaskbarHost.Deliver(window, &H111, (&H1800L << 16) Or Id, 0)
             RaiseEvent Clicked(Me, System.EventArgs.Empty)
         End Sub
@@ -192,7 +196,7 @@ Namespace Global.Windows7.DesktopIntegration
         End Sub
         Friend Shared Function WindowName(ByVal hwnd As System.IntPtr) As String
             Dim window As System.Windows.Forms.Control = System.Windows.Forms.Control.FromHandle(hwnd)
-            Return If(window Is Nothing, hwnd.ToString(), window.Name)
+            Return If(window Is Nothing, hwnd.ToString(), window.GetType().Name)
         End Function
 
         ' Hands a message to the window's WndProc on the window's thread and returns its result. An
