@@ -68,7 +68,7 @@ Public Class Form11
 
     ''' <summary>
     ''' Beijing time of solar term n of the year (see jieqi): the moment the Sun's apparent
-    ''' longitude reaches 285° + 15° n, found by Newton steps on SunLongitude.
+    ''' longitude reaches 285° + 15° n, found by Newton steps on SunLongitude (within a minute).
     ''' </summary>
     Public Function GetTerms(ByVal year As Integer, ByVal n As Integer) As Date
         Dim jd As Double = New Date(year, 1, 6).ToOADate() + 2415018.5 + n * 15.22
@@ -84,16 +84,28 @@ Public Class Form11
         Return Date.FromOADate(jd - 2415018.5).AddSeconds(Math.Round(-DeltaT)).AddHours(8)
     End Function
 
-    ' Apparent longitude of the Sun in degrees (Newcomb's elements with the main planetary and
-    ' lunar perturbations, nutation and aberration; T in centuries from 1900 Jan 0.5).
+    ' Terms of VSOP87 for the Earth's heliocentric longitude (series L0 ... L4, truncated): amplitude
+    ' in 1e-8 rad, phase, frequency per Julian millennium.
+    Dim Vsop()() As Double = {New Double() {175347046, 0, 0, 3341656, 4.6692568, 6283.07585, 34894, 4.6261, 12566.1517, 3497, 2.7441, 5753.3849, 3418, 2.8289, 3.5231, 3136, 3.6277, 77713.7715, 2676, 4.4181, 7860.4194, 2343, 6.1352, 3930.2097, 1324, 0.7425, 11506.7698, 1273, 2.0371, 529.691, 1199, 1.1096, 1577.3435, 990, 5.233, 5884.927, 902, 2.045, 26.298, 857, 3.508, 398.149, 780, 1.179, 5223.694, 753, 2.533, 5507.553, 505, 4.583, 18849.228, 492, 4.205, 775.523, 357, 2.92, 0.067, 317, 5.849, 11790.629, 284, 1.899, 796.298, 271, 0.315, 10977.079, 243, 0.345, 5486.778, 206, 4.806, 2544.314, 205, 1.869, 5573.143, 202, 2.458, 6069.777, 156, 0.833, 213.299, 132, 3.411, 2942.463, 126, 1.083, 20.775, 115, 0.645, 0.98, 103, 0.636, 4694.003, 102, 0.976, 15720.839, 102, 4.267, 7.114, 99, 6.21, 2146.17, 98, 0.68, 155.42, 86, 5.98, 161000.69, 85, 1.3, 6275.96, 85, 3.67, 71430.7, 80, 1.81, 17260.15},
+        New Double() {628331966747, 0, 0, 206059, 2.678235, 6283.07585, 4303, 2.6351, 12566.1517, 425, 1.59, 3.523, 119, 5.796, 26.298, 109, 2.966, 1577.344, 93, 2.59, 18849.23, 72, 1.14, 529.69, 68, 1.87, 398.15, 67, 4.41, 5507.55, 59, 2.89, 5223.69, 56, 2.17, 155.42, 45, 0.4, 796.3, 36, 0.47, 775.52, 29, 2.65, 7.11, 21, 5.34, 0.98, 19, 1.85, 5486.78, 19, 4.97, 213.3, 17, 2.99, 6275.96, 16, 0.03, 2544.31},
+        New Double() {52919, 0, 0, 8720, 1.0721, 6283.0758, 309, 0.867, 12566.152, 27, 0.05, 3.52, 16, 5.19, 26.3, 16, 3.68, 155.42, 10, 0.76, 18849.23, 9, 2.06, 77713.77, 7, 0.83, 775.52, 5, 4.66, 1577.34},
+        New Double() {289, 5.844, 6283.076, 35, 0, 0, 17, 5.49, 12566.15},
+        New Double() {114, 3.142, 0, 8, 4.13, 6283.08}}
+
+    ' Apparent longitude of the Sun in degrees: VSOP87 (truncated) + 180°, FK5 correction, nutation
+    ' in longitude and aberration; jde in Terrestrial Time.
     Private Function SunLongitude(ByVal jde As Double) As Double
-        Dim T As Double = (jde - 2415020.0) / 36525, r As Double = Math.PI / 180
-        Dim M As Double = (358.47583 + 35999.04975 * T - 0.00015 * T * T - 0.0000033 * T * T * T) * r
-        Dim L As Double = 279.69668 + 36000.76892 * T + 0.0003025 * T * T
-        L = L + (1.91946 - 0.004789 * T - 0.000014 * T * T) * Math.Sin(M) + (0.020094 - 0.0001 * T) * Math.Sin(2 * M) + 0.000293 * Math.Sin(3 * M)
-        L = L + 0.00134 * Math.Cos((153.23 + 22518.7541 * T) * r) + 0.00154 * Math.Cos((216.57 + 45037.5082 * T) * r) + 0.002 * Math.Cos((312.69 + 32964.3577 * T) * r)
-        L = L + 0.00179 * Math.Sin((350.74 + 445267.1142 * T - 0.00144 * T * T) * r) + 0.00178 * Math.Sin((231.19 + 20.2 * T) * r)
-        Return L - 0.00569 - 0.00479 * Math.Sin((259.18 - 1934.142 * T) * r)
+        Dim t As Double = (jde - 2451545) / 365250, L As Double = 0, r As Double = Math.PI / 180
+        For k = 4 To 0 Step -1
+            Dim s As Double = 0
+            For i = 0 To Vsop(k).Length - 1 Step 3
+                s = s + Vsop(k)(i) * Math.Cos(Vsop(k)(i + 1) + Vsop(k)(i + 2) * t)
+            Next
+            L = L * t + s
+        Next
+        Dim Omega As Double = (125.04452 - 19341.36261 * t) * r
+        Dim Nutation As Double = -17.2 * Math.Sin(Omega) - 1.32 * Math.Sin((280.4665 + 360007.698 * t) * 2 * r) - 0.23 * Math.Sin((218.3165 + 4812678.813 * t) * 2 * r) + 0.21 * Math.Sin(2 * Omega)
+        Return L / 100000000.0 / r + 180 + (Nutation - 0.09033 - 20.4898) / 3600
     End Function
 
     ' Sets JieQiOrder to today's or the next term of Now.Year (24 = 小寒 of next year).

@@ -13,7 +13,7 @@ Public Class CalendarTests
                    Assert.Equal("三月初一", f.GetYLDate(2023, 4, 20, False, 0, False))
                    Assert.Equal("立春", f.jieqi(2))
                    Assert.Equal(#2/4/2024#, f.GetTerms(2024, 2).Date)
-                   Assert.InRange((f.GetTerms(2024, 5) - #3/20/2024 11:06:00 AM#).TotalMinutes, -5, 5)
+                   Assert.InRange((f.GetTerms(2024, 5) - #3/20/2024 11:06:00 AM#).TotalMinutes, -1, 1)
                    Dim t = f.GetTerms(Now.Year, f.JieQiOrder)
                    Assert.True(t.Date >= Today And f.GetTerms(Now.Year, f.JieQiOrder - 1).Date < Today Or f.JieQiOrder = 0)
                    Assert.Equal(If(t.Date = Today, "今日", "下一节气：") & f.jieqi(f.JieQiOrder), Mid(f.ThemedLabel6.Text, 1, If(t.Date = Today, 4, 7)))
