@@ -77,30 +77,30 @@ Partial Class Form11
         '
         Me.ThemedLabel24.Location = New System.Drawing.Point(700, 0)
         Me.ThemedLabel24.Name = "ThemedLabel24"
-        Me.ThemedLabel24.Size = New System.Drawing.Size(120, 27)
+        Me.ThemedLabel24.Size = New System.Drawing.Size(135, 27)
         Me.ThemedLabel24.TabIndex = 4
         Me.ThemedLabel24.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ThemedLabel24.TextAlignVertical = System.Windows.Forms.VisualStyles.VerticalAlignment.Center
         '
         'ThemedLabel25
         '
-        Me.ThemedLabel25.Location = New System.Drawing.Point(870, 0)
+        Me.ThemedLabel25.Location = New System.Drawing.Point(880, 0)
         Me.ThemedLabel25.Name = "ThemedLabel25"
-        Me.ThemedLabel25.Size = New System.Drawing.Size(120, 27)
+        Me.ThemedLabel25.Size = New System.Drawing.Size(135, 27)
         Me.ThemedLabel25.TabIndex = 5
         Me.ThemedLabel25.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ThemedLabel25.TextAlignVertical = System.Windows.Forms.VisualStyles.VerticalAlignment.Center
         '
         'ProgressBar3
         '
-        Me.ProgressBar3.Location = New System.Drawing.Point(820, 9)
+        Me.ProgressBar3.Location = New System.Drawing.Point(835, 9)
         Me.ProgressBar3.Name = "ProgressBar3"
-        Me.ProgressBar3.Size = New System.Drawing.Size(45, 10)
+        Me.ProgressBar3.Size = New System.Drawing.Size(40, 10)
         Me.ProgressBar3.TabIndex = 6
         '
         'ProgressBar2
         '
-        Me.ProgressBar2.Location = New System.Drawing.Point(990, 9)
+        Me.ProgressBar2.Location = New System.Drawing.Point(1015, 9)
         Me.ProgressBar2.Name = "ProgressBar2"
         Me.ProgressBar2.Size = New System.Drawing.Size(45, 10)
         Me.ProgressBar2.TabIndex = 7
@@ -122,7 +122,7 @@ Partial Class Form11
         'Form11
         '
         Me.BackColor = System.Drawing.Color.Black
-        Me.ClientSize = New System.Drawing.Size(1040, 27)
+        Me.ClientSize = New System.Drawing.Size(1065, 27)
         Me.Controls.Add(Me.ProgressBar2)
         Me.Controls.Add(Me.ProgressBar3)
         Me.Controls.Add(Me.ThemedLabel25)

@@ -247,7 +247,9 @@ Public Class Form11
         Dim g As Graphics = e.Graphics, FirstDay As Integer = Val(Mid(Form1.Settings(1), 2, 1))
         Dim Small As New Font(Font.FontFamily, 8), Center As New StringFormat With {.Alignment = StringAlignment.Center}
         g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-        g.DrawString("◀　　" & ShowYear & "年" & ShowMonth & "月　　▶", Font, Brushes.White, New RectangleF(300, 30, 434, 22), Center)
+        g.DrawString("◀", Font, Brushes.White, New RectangleF(300, 30, 60, 22), Center)
+        g.DrawString(ShowYear & "年" & ShowMonth & "月", Font, Brushes.White, New RectangleF(300, 30, 434, 22), Center)
+        g.DrawString("▶", Font, Brushes.White, New RectangleF(674, 30, 60, 22), Center)
         For i = 0 To 6
             g.DrawString(WeekDays((FirstDay + i) Mod 7), Font, Brushes.Silver, New RectangleF(300 + i * 62, 52, 62, 20), Center)
         Next
