@@ -20,7 +20,7 @@ Partial Public Class Form1
         Settings(2) = Split(Settings(1), "Q|")(1)
         Settings(1) = Split(Settings(1), "Q|")(0)
         CloseMode = Val(Trim(Mid(Settings(0), 5, 1)))
-        If CloseMode = 2 Then RealClose = 1
+        If CloseMode = 2 Then RealClose = 1 Else RealClose = 0
         ' Mid is 1-based: character 8 turns the warning on, 10-11 give minutes and 12-13 give
         ' seconds.
         If Mid(Settings(0), 8, 1) = "1" Then

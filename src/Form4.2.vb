@@ -165,7 +165,7 @@ Partial Public Class Form4
         ThemedLabel24.ForeColor = Color.Gray
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click, Button13.Click
         GroupBox2.Location = New Point(-1000, -1000)
         GroupBox3.Location = New Point(-1000, -1000)
         GroupBox1.Location = New Point(12, 3)
@@ -175,7 +175,7 @@ Partial Public Class Form4
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click, Button12.Click
         GroupBox1.Location = New Point(-1000, -1000)
         GroupBox3.Location = New Point(-1000, -1000)
         GroupBox2.Location = New Point(12, 3)
@@ -205,7 +205,7 @@ Partial Public Class Form4
         ThemedLabel20.Visible = False
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress, TextBox3.KeyPress
         ' Only digits 0-9 (codes 48-57) and Backspace (code 8) are let through to the box.
         Select Case Asc(e.KeyChar)
             Case 48 To 57
@@ -275,20 +275,20 @@ Partial Public Class Form4
         End If
         Dim a As String = TextBox1.Text
         Dim b As String = TextBox2.Text
-        ' Each time field must be exactly two chars so the path still starts at char 14. "7"
-        ' becomes "07", and "" or "0" becomes "00".
+        ' Each time field must be exactly two chars so the path still starts at char 14. "7" or
+        ' "07" becomes "07", and "" or "0" becomes "00"; the boxes take at most two digits.
         If Val(a) < 10 Then
             If Val(a) = 0 Then
                 a = "00"
             Else
-                a = "0" + a
+                a = "0" & Val(a)
             End If
         End If
         If Val(b) < 10 Then
             If Val(b) = 0 Then
                 b = "00"
             Else
-                b = "0" + b
+                b = "0" & Val(b)
             End If
         End If
         x += a + b
@@ -344,7 +344,7 @@ Partial Public Class Form4
         ' A stored 10 gives rate 0. Lower values slow the voice and higher ones speed it up.
         Form1.MyVoice.Rate = Val(Form1.Settings(3)) - 10 '语速（-10~10）
         Form11.Close()
-        Form11.Show()
+        If CheckBox8.Checked = True Then Form11.Show()
         Me.Close()
     End Sub
 
@@ -382,14 +382,141 @@ Partial Public Class Form4
     End Sub
 
     Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
+        ' The labels inside the panel take its ForeColor, as they set none of their own.
+        Panel2.Enabled = CheckBox9.Checked
+        If CheckBox9.Checked = True Then
+            Panel2.ForeColor = Color.FromArgb(0, 0, 41, 99)
+        Else
+            Panel2.ForeColor = Color.Gray
+        End If
     End Sub
 
     Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
+        Panel1.Enabled = CheckBox14.Checked
+        If CheckBox14.Checked = True Then
+            Panel1.ForeColor = Color.FromArgb(0, 0, 41, 99)
+        Else
+            Panel1.ForeColor = Color.Gray
+        End If
     End Sub
 
     Private Sub CheckBox33_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox33.CheckedChanged
+        Panel6.Enabled = CheckBox33.Checked
+        If CheckBox33.Checked = True Then
+            Panel6.ForeColor = Color.FromArgb(0, 0, 41, 99)
+        Else
+            Panel6.ForeColor = Color.Gray
+        End If
     End Sub
 
     Private Sub CheckBox36_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox36.CheckedChanged
+        Panel7.Enabled = CheckBox36.Checked
+        If CheckBox36.Checked = True Then
+            Panel7.ForeColor = Color.FromArgb(0, 0, 41, 99)
+        Else
+            Panel7.ForeColor = Color.Gray
+        End If
+    End Sub
+
+    ' Once the last of its parts is unchecked, a date or 节气 report has nothing left to say and
+    ' is turned off, which greys its panel. 干支 (CheckBox25) only picks the form of 月/日, and the
+    ' time always gives the hour, so neither counts as a part.
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged, CheckBox11.CheckedChanged, CheckBox12.CheckedChanged, CheckBox13.CheckedChanged
+        If Not (CheckBox10.Checked Or CheckBox11.Checked Or CheckBox12.Checked Or CheckBox13.Checked) Then CheckBox9.Checked = False
+    End Sub
+
+    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox21.CheckedChanged, CheckBox22.CheckedChanged, CheckBox23.CheckedChanged, CheckBox24.CheckedChanged, CheckBox26.CheckedChanged
+        If Not (CheckBox21.Checked Or CheckBox22.Checked Or CheckBox23.Checked Or CheckBox24.Checked Or CheckBox26.Checked) Then CheckBox14.Checked = False
+    End Sub
+
+    Private Sub CheckBox38_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox38.CheckedChanged, CheckBox39.CheckedChanged
+        If Not (CheckBox38.Checked Or CheckBox39.Checked) Then CheckBox36.Checked = False
+    End Sub
+
+    Private Sub CheckBox35_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox35.CheckedChanged
+        If CheckBox35.Checked = True Then
+            ThemedLabel61.Text = 24
+        Else
+            ThemedLabel61.Text = 12
+        End If
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click, Button9.Click, Button11.Click
+        GroupBox1.Location = New Point(-1000, -1000)
+        GroupBox2.Location = New Point(-1000, -1000)
+        GroupBox3.Location = New Point(12, 3)
+        ThemedLabel24.ForeColor = Color.FromArgb(0, 0, 41, 99)
+        ThemedLabel7.ForeColor = Color.Gray
+        ThemedLabel8.ForeColor = Color.Gray
+    End Sub
+
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
+        ThemedLabel26.Text = ComboBox3.SelectedItem
+    End Sub
+
+    ' Each themed label lies over its text box, shows its text and is hidden while it is edited.
+    Private Sub TextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.LostFocus
+        ThemedLabel20.Visible = True
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+        ThemedLabel20.Text = TextBox1.Text
+    End Sub
+
+    Private Sub TextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.LostFocus
+        ThemedLabel21.Visible = True
+    End Sub
+
+    Private Sub TextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
+        ThemedLabel21.Text = TextBox2.Text
+    End Sub
+
+    Private Sub TextBox3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.GotFocus
+        ThemedLabel34.Visible = False
+    End Sub
+
+    Private Sub TextBox3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.LostFocus
+        ThemedLabel34.Visible = True
+    End Sub
+
+    Private Sub TextBox3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+        ThemedLabel34.Text = TextBox3.Text
+    End Sub
+
+    Private Sub TextBox4_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.GotFocus
+        ThemedLabel29.Visible = False
+    End Sub
+
+    Private Sub TextBox4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox4.KeyPress
+        ' α and β enclose the city in Settings(1), and "|" ends the sections of Config.db.
+        If e.KeyChar = "α" Or e.KeyChar = "β" Or e.KeyChar = "|" Then e.Handled = True
+    End Sub
+
+    Private Sub TextBox4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.LostFocus
+        ThemedLabel29.Visible = True
+    End Sub
+
+    Private Sub TextBox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
+        ThemedLabel29.Text = TextBox4.Text
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click
+        ColorDialog1.Color = sender.BackColor
+        If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then sender.BackColor = ColorDialog1.Color
+    End Sub
+
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint, PictureBox2.Paint, PictureBox3.Paint
+        ' A frame keeps a black swatch from vanishing into the glass.
+        e.Graphics.DrawRectangle(Pens.White, 0, 0, sender.Width - 1, sender.Height - 1)
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        ' The hand colours Form1_Load starts with: Lime, Blue and red at alpha 178.
+        PictureBox1.BackColor = Color.Lime
+        PictureBox2.BackColor = Color.Blue
+        PictureBox3.BackColor = Color.Red
+        TrackBar4.Value = 255
+        TrackBar2.Value = 255
+        TrackBar3.Value = 178
     End Sub
 End Class

@@ -555,6 +555,7 @@ Partial Class Form4
         Me.TextBox2.Enabled = False
         Me.TextBox2.ForeColor = System.Drawing.SystemColors.Window
         Me.TextBox2.Location = New System.Drawing.Point(171, 141)
+        Me.TextBox2.MaxLength = 2
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(33, 23)
         Me.TextBox2.TabIndex = 29
@@ -565,6 +566,7 @@ Partial Class Form4
         Me.TextBox1.Enabled = False
         Me.TextBox1.ForeColor = System.Drawing.SystemColors.Window
         Me.TextBox1.Location = New System.Drawing.Point(116, 140)
+        Me.TextBox1.MaxLength = 2
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(33, 23)
         Me.TextBox1.TabIndex = 28
