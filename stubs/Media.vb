@@ -65,9 +65,3 @@ Namespace Global.SpeechLib
         End Function
     End Class
 End Namespace
-Namespace Global.MultiLineGlassText
-    Public NotInheritable Class ShowGlass
-        Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal a As Integer, ByVal b As Integer)
-        End Sub
-    End Class
-End Namespace
