@@ -1,22 +1,33 @@
 ' ---- stubs/MultiLineGlassText.vb
 ' Stand-in for the MultiLineGlassText library, which draws several lines of themed text on a
-' window's glass: here the lines are drawn straight onto the window in the given bounds.
+' window's glass: here the lines are drawn onto the window itself, in the window's ForeColor.
 Namespace Global.MultiLineGlassText
     Public NotInheritable Class ShowGlass
-        ' Draws text (lines split on CR LF or LF) into bounds on the window hwnd, over the window's
-        ' background. glowSize and flags of the original (glow, DrawThemeTextEx options) have no
-        ' meaning without a compositor.
+        ' The texts drawn on each window, by bounds: the window paints them again on each repaint
+        ' (a later text in the same bounds replaces the earlier one).
+        Private Shared ReadOnly Drawn As New Dictionary(Of Control, Dictionary(Of Rectangle, Action(Of Graphics)))
+
+        ' Draws text (lines split on CR LF or LF) into bounds on the window hwnd. glowSize and flags
+        ' of the original (the glow and the theme-text options) mean nothing without a compositor.
         Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal glowSize As Integer, ByVal flags As Integer)
-            Dim c = System.Windows.Forms.Control.FromHandle(hwnd)
+            Dim c = Control.FromHandle(hwnd)
             If c Is Nothing Then Return
-            Using g = c.CreateGraphics(), back As New SolidBrush(c.BackColor)
-                g.FillRectangle(back, bounds)
-                Dim y = bounds.Top
-                For Each line In (text & "").Replace(vbCrLf, vbLf).Split(CChar(vbLf))
-                    TextRenderer.DrawText(g, line, font, New Rectangle(bounds.Left, y, bounds.Width, bounds.Bottom - y), Color.FromArgb(255, c.ForeColor), TextFormatFlags.NoPrefix Or TextFormatFlags.SingleLine)
-                    y += font.Height
-                Next
-            End Using
+            If Not Drawn.ContainsKey(c) Then
+                Drawn(c) = New Dictionary(Of Rectangle, Action(Of Graphics))
+                AddHandler c.Paint, Sub(sender, e)
+                                        For Each draw In Drawn(c).Values
+                                            draw(e.Graphics)
+                                        Next
+                                    End Sub
+                AddHandler c.Disposed, Sub() Drawn.Remove(c)
+            End If
+            Dim lines = (text & "").Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+            Drawn(c)(bounds) = Sub(g)
+                                   For i = 0 To lines.Length - 1
+                                       TextRenderer.DrawText(g, lines(i), font, New Rectangle(bounds.Left, bounds.Top + i * font.Height, bounds.Width, font.Height), Color.FromArgb(255, c.ForeColor), TextFormatFlags.NoPrefix Or TextFormatFlags.SingleLine)
+                                   Next
+                               End Sub
+            c.Invalidate(bounds)
         End Sub
     End Class
 End Namespace

@@ -87,7 +87,7 @@ Namespace Global.VistaControls.ThemeText
         End Sub
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
-            Dim flags = TextFormatFlags.WordBreak Or TextFormatFlags.NoPrefix Or
+            Dim flags = TextFormatFlags.WordBreak Or
                 {TextFormatFlags.Left, TextFormatFlags.Right, TextFormatFlags.HorizontalCenter}(_align) Or
                 {TextFormatFlags.Top, TextFormatFlags.Bottom, TextFormatFlags.VerticalCenter}(_valign)
             TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, Color.FromArgb(255, ForeColor), SystemColors.GrayText), flags)
