@@ -36,9 +36,3 @@ Namespace Global.AxWMPLib
         Public ReadOnly Property playState As WMPLib.WMPPlayState
     End Class
 End Namespace
-Namespace Global.MultiLineGlassText
-    Public NotInheritable Class ShowGlass
-        Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal a As Integer, ByVal b As Integer)
-        End Sub
-    End Class
-End Namespace
