@@ -4,15 +4,32 @@ Imports ClockNet.My.MyProject
 ' The task editor: Form5 lists and edits copies of Form1's task arrays, Form6 adds and edits one
 ' task, and Form5's save writes them through Form1.WriteTask to Task.db.
 Public Class EditorTests
-    ' Opens the editor as the menu does; the editor needs a saved main alarm.
-    Private Shared Function OpenEditor() As ClockNet.Form5
-        Dim f = Ui.MainForm()
-        If f.Alert(0) = "" Then f.Button2.PerformClick()
-        Forms.Form5.Show()
-        Return Forms.Form5
-    End Function
+    Private Shared ReadOnly Arrays As String() = {"Alert", "Tip", "MusicPath", "LoopTime", "FreqType", "Often", "Enable", "IsAutoX", "AutoCloseTime", "IsExec", "ExecPath", "TReadOrder", "PicturePath"}
 
-    ' Adds a task through Form6 as Form5's add button does, or edits row `row`.
+    ' Runs a test on the editor opened over a Task.db holding only a saved main alarm (07:30 daily),
+    ' then closes the editor and puts back Task.db and Form1's 13 task arrays.
+    Private Shared Sub WithEditor(ByVal test As Action(Of ClockNet.Form1, ClockNet.Form5))
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm()
+                   Dim db = Ui.DataFile("Task.db")
+                   Dim saved = IO.File.ReadAllBytes(db)
+                   Dim fields = Arrays.Select(Function(n) GetType(ClockNet.Form1).GetField(n)).ToArray()
+                   Dim keep = fields.Select(Function(x) x.GetValue(f)).ToArray()
+                   Try
+                       IO.File.WriteAllText(db, "1073000011111110000000000001P|Q|R|0000XA|1(默认)" & vbCrLf)
+                       Ui.CallPrivate(f, "ReadTask")
+                       Forms.Form5.Show()
+                       test(f, Forms.Form5)
+                   Finally
+                       If Application.OpenForms("Form6") IsNot Nothing Then Forms.Form6.Close()
+                       If Application.OpenForms("Form5") IsNot Nothing Then Forms.Form5.Close()
+                       IO.File.WriteAllBytes(db, saved)
+                       For i = 0 To fields.Length - 1 : fields(i).SetValue(f, keep(i)) : Next
+                   End Try
+               End Sub)
+    End Sub
+
+    ' Adds a task through Form6 as Form5's add button does, or edits list row `row`.
     Private Shared Sub Task(ByVal kind As Integer, ByVal fill As Action(Of ClockNet.Form6), Optional ByVal row As Integer = -1)
         If row = -1 Then
             Ui.CallPrivate(Forms.Form5, "PictureBox1_Click", Nothing, EventArgs.Empty)
@@ -33,115 +50,98 @@ Public Class EditorTests
 
     <Fact>
     Public Sub TasksOfEveryKindAddedInForm6AreSavedAndReadBack()
-        Ui.Run(Sub()
-                   Dim f = Ui.MainForm()
-                   Dim e5 = OpenEditor()
-                   Dim saved = IO.File.ReadAllBytes(Ui.DataFile("Task.db"))
-                   Dim n = e5.ListView1.Items.Count
-                   Task(0, Sub(d)
-                               d.ComboBox1.SelectedIndex = 7 : d.ComboBox2.SelectedIndex = 30 : d.ComboBox3.SelectedIndex = 0
-                               For Each c In {d.CheckBox1, d.CheckBox3, d.CheckBox4, d.CheckBox5, d.CheckBox7} : c.Checked = False : Next
-                               d.CheckBox2.Checked = True : d.CheckBox6.Checked = True
-                               d.TextBox4.Text = "起床" : d.TextBox2.Text = "3"
-                           End Sub)
-                   Task(1, Sub(d)
-                               d.CheckedListBox1.SetItemChecked(4, True) : d.CheckedListBox1.SetItemChecked(14, True)
-                           End Sub)
-                   Task(2, Sub(d)
-                               d.ComboBox1.SelectedIndex = 8 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
-                               d.TextBox5.Text = "2030" : d.TextBox6.Text = "1" : d.TextBox7.Text = "2"
-                               d.TextBox8.Text = "1" : d.TextBox9.Text = "30" : d.TextBox10.Text = ""
-                               d.CheckBox9.Checked = True : d.RadioButton1.Checked = True
-                           End Sub)
-                   Task(3, Sub(d)
-                               d.ComboBox1.SelectedIndex = 21 : d.ComboBox2.SelectedIndex = 5 : d.ComboBox3.SelectedIndex = 9
-                               d.TextBox5.Text = "2030" : d.TextBox6.Text = "12" : d.TextBox7.Text = "31"
-                               d.CheckBox8.Checked = True
-                               d.CheckBox9.Checked = True : d.RadioButton2.Checked = True : d.TextBox11.Text = "30"
-                               d.CheckBox10.Checked = True : d.TextBox12.Text = "true"
-                           End Sub)
-                   Task(4, Sub(d)
-                               d.ComboBox1.SelectedIndex = 10 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
-                               d.TextBox5.Text = "2030" : d.TextBox6.Text = "5" : d.TextBox7.Text = "6" : d.TextBox17.Text = "3600"
-                               d.ComboBox5.SelectedIndex = 2 : d.CheckBox11.Checked = False
-                           End Sub)
-                   Assert.True(e5.Enabled)
-                   Assert.Equal(n + 5, e5.ListView1.Items.Count)
-                   Assert.Equal({"每周一、五", "每月15,05日", "从2030年01月02日08:00:00起，每隔1时30分0秒", "2030年12月31日，已设置自动删除该项"},
-                                Enumerable.Range(n, 4).Select(Function(r) e5.ListView1.Items(r).SubItems(4).Text))
-                   Ui.CallPrivate(e5, "PictureBox4_Click", Nothing, EventArgs.Empty)
-                   f.Alert(0) = ""
-                   Ui.CallPrivate(f, "ReadTask")
-                   Assert.Equal(n + 6, IO.File.ReadAllLines(Ui.DataFile("Task.db")).Length)
-                   Assert.Equal({"1|073000|0|0100010000000000000|3|起床|(未设置)|0|00|0|X|1|(默认)",
-                                 "1|" & Mid(f.Alert(n + 2), 1, 6) & "|1|0000000000000015050|1||(未设置)|0|00|0|X|1|(默认)",
-                                 "1|080000|2|0000005400130010200|1||(未设置)|1|-1|0|X|1|(默认)",
-                                 "1|210509|3|1000130123100000000|1||(未设置)|1|30|1|true|1|(默认)",
-                                 "0|100000|4|2030050600000036000|1||(未设置)|0|00|0|X|2|(默认)"},
-                                Enumerable.Range(n + 1, 5).Select(Function(k) Record(f, k)))
-                   e5.Close()
-                   IO.File.WriteAllBytes(Ui.DataFile("Task.db"), saved)
-                   Ui.CallPrivate(f, "ReadTask")
-               End Sub)
+        WithEditor(Sub(f, e5)
+                       Task(0, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 7 : d.ComboBox2.SelectedIndex = 30 : d.ComboBox3.SelectedIndex = 0
+                                   For Each c In {d.CheckBox1, d.CheckBox3, d.CheckBox4, d.CheckBox5, d.CheckBox7} : c.Checked = False : Next
+                                   d.TextBox4.Text = "起床" : d.TextBox2.Text = "3"
+                               End Sub)
+                       Task(1, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 6 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
+                                   d.CheckedListBox1.SetItemChecked(4, True) : d.CheckedListBox1.SetItemChecked(14, True)
+                               End Sub)
+                       Task(2, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 8 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
+                                   d.TextBox5.Text = "2030" : d.TextBox6.Text = "1" : d.TextBox7.Text = "2"
+                                   d.TextBox8.Text = "1" : d.TextBox9.Text = "30" : d.TextBox10.Text = ""
+                                   d.CheckBox9.Checked = True : d.RadioButton1.Checked = True
+                               End Sub)
+                       Task(3, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 21 : d.ComboBox2.SelectedIndex = 5 : d.ComboBox3.SelectedIndex = 9
+                                   d.TextBox5.Text = "2030" : d.TextBox6.Text = "12" : d.TextBox7.Text = "31"
+                                   d.CheckBox8.Checked = True
+                                   d.CheckBox9.Checked = True : d.RadioButton2.Checked = True : d.TextBox11.Text = "30"
+                                   d.CheckBox10.Checked = True : d.TextBox12.Text = "true"
+                               End Sub)
+                       Task(4, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 10 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
+                                   d.TextBox5.Text = "2030" : d.TextBox6.Text = "5" : d.TextBox7.Text = "6" : d.TextBox17.Text = "3600"
+                                   d.ComboBox5.SelectedIndex = 2 : d.CheckBox11.Checked = False
+                               End Sub)
+                       Assert.True(e5.Enabled)
+                       Assert.Equal({"每周一、五", "每月15,05日", "从2030年01月02日08:00:00起，每隔1时30分0秒", "2030年12月31日，已设置自动删除该项", "倒计时"},
+                                    Enumerable.Range(0, 5).Select(Function(r) e5.ListView1.Items(r).SubItems(If(r = 4, 3, 4)).Text))
+                       Ui.CallPrivate(e5, "PictureBox4_Click", Nothing, EventArgs.Empty)
+                       f.Alert(0) = ""
+                       Ui.CallPrivate(f, "ReadTask")
+                       Assert.Equal(6, IO.File.ReadAllLines(Ui.DataFile("Task.db")).Length)
+                       Assert.Equal({"1|073000|0|0100010000000000000|3|起床|(未设置)|0|00|0|X|1|(默认)",
+                                     "1|060000|1|0000000000000015050|1||(未设置)|0|00|0|X|1|(默认)",
+                                     "1|080000|2|0000005400130010200|1||(未设置)|1|-1|0|X|1|(默认)",
+                                     "1|210509|3|1000130123100000000|1||(未设置)|1|30|1|true|1|(默认)",
+                                     "0|100000|4|2030050600000036000|1||(未设置)|0|00|0|X|2|(默认)"},
+                                    Enumerable.Range(1, 5).Select(Function(k) Record(f, k)))
+                   End Sub)
     End Sub
 
     ' Form1's scan takes the last day pair it reads as the day in a later month, so the layout
     ' Form6 writes (unused pairs first, days descending) must end on the earliest chosen day.
     <Fact>
     Public Sub MonthlyTaskIsScannedToItsFirstDayOfTheNextMonthNeverDay0()
-        Ui.Run(Sub()
-                   Dim f = Ui.MainForm()
-                   Dim e5 = OpenEditor()
-                   Task(1, Sub(d)
-                               d.ComboBox1.SelectedIndex = 0 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
-                               d.CheckedListBox1.SetItemChecked(0, True) : d.CheckedListBox1.SetItemChecked(1, True)
-                           End Sub)
-                   Dim k = e5.Alert.Length - 2
-                   e5.Close()
-                   Dim keep = {f.Alert, f.Enable, f.FreqType, f.Often}
-                   f.Alert = {e5.Alert(k)} : f.Enable = {1} : f.FreqType = {e5.FreqType(k)} : f.Often = {e5.Often(k)}
-                   Dim soon = GetType(ClockNet.Form1).GetField("SoonCache", BindingFlags.NonPublic Or BindingFlags.Instance)
-                   soon.SetValue(f, New Date)
-                   Ui.CallPrivate(f, "Timer1_Tick", Nothing, EventArgs.Empty)
-                   f.Alert = keep(0) : f.Enable = keep(1) : f.FreqType = keep(2) : f.Often = keep(3)
-                   ' On the 2nd the scan keeps today's day for the next month.
-                   Dim m = Now.AddMonths(1)
-                   Assert.Equal(New Date(m.Year, m.Month, If(Now.Day = 2, 2, 1)), soon.GetValue(f))
-               End Sub)
+        WithEditor(Sub(f, e5)
+                       Task(1, Sub(d)
+                                   d.ComboBox1.SelectedIndex = 0 : d.ComboBox2.SelectedIndex = 0 : d.ComboBox3.SelectedIndex = 0
+                                   d.CheckedListBox1.SetItemChecked(0, True) : d.CheckedListBox1.SetItemChecked(1, True)
+                               End Sub)
+                       f.Alert = {e5.Alert(1)} : f.Enable = {1} : f.FreqType = {e5.FreqType(1)} : f.Often = {e5.Often(1)}
+                       Dim soon = GetType(ClockNet.Form1).GetField("SoonCache", BindingFlags.NonPublic Or BindingFlags.Instance)
+                       soon.SetValue(f, New Date)
+                       Ui.CallPrivate(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                       ' On the 2nd the scan keeps today's day for the next month.
+                       Dim m = Now.AddMonths(1)
+                       Assert.Equal(New Date(m.Year, m.Month, If(Now.Day = 2, 2, 1)), soon.GetValue(f))
+                   End Sub)
     End Sub
 
     ' Moving, deleting, disabling, editing, cancelling and adding after a delete keep each task's
     ' 13 fields in one slot (tasks made with hour = loop count = tip number).
     <Fact>
     Public Sub ListJobsKeepEachTasksFieldsTogether()
-        Ui.Run(Sub()
-                   Dim e5 = OpenEditor()
-                   Dim n = e5.ListView1.Items.Count
-                   Dim make = Function(i As Integer) CType(Sub(d As ClockNet.Form6)
-                                                               d.ComboBox1.SelectedIndex = i : d.TextBox2.Text = i : d.TextBox4.Text = "t" & i
-                                                               d.CheckBox10.Checked = True : d.TextBox12.Text = "p" & i
-                                                           End Sub, Action(Of ClockNet.Form6))
-                   Dim order = Function() String.Join(" ", Enumerable.Range(n + 1, e5.ListView1.Items.Count - n).Select(
-                       Function(k) e5.Tip(k) & If(e5.Enable(k) = 0, "-", "") &
-                                   If(e5.Tip(k) = "t" & e5.LoopTime(k) And e5.ExecPath(k) = "p" & e5.LoopTime(k) And Mid(e5.Alert(k), 1, 2) = Format(e5.LoopTime(k), "00") And e5.Often(k) = e5.Often(n + 1), "", "?")))
-                   For i = 1 To 3 : Task(3, make(i)) : Next
-                   Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
-                   Forms.Form6.Button6.PerformClick()
-                   Assert.Equal("t1 t2 t3", order())
-                   e5.ListView1.Items(n).Selected = True
-                   Ui.CallPrivate(e5, "PictureBox10_Click", Nothing, EventArgs.Empty)
-                   Assert.Equal("t2 t1 t3", order())
-                   e5.ListView1.Items(n + 2).Selected = True
-                   Ui.CallPrivate(e5, "PictureBox9_Click", Nothing, EventArgs.Empty)
-                   Assert.Equal("t2 t3 t1", order())
-                   Ui.CallPrivate(e5, "PictureBox2_Click", Nothing, EventArgs.Empty)
-                   e5.ListView1.Items(n + 1).Selected = True
-                   Ui.CallPrivate(e5, "PictureBox6_Click", Nothing, EventArgs.Empty)
-                   Task(-1, make(5), n)
-                   Task(3, make(4))
-                   Assert.Equal("t5 t1- t4", order())
-                   e5.Close()
-               End Sub)
+        WithEditor(Sub(f, e5)
+                       Dim make = Function(i As Integer) CType(Sub(d As ClockNet.Form6)
+                                                                   d.ComboBox1.SelectedIndex = i : d.TextBox2.Text = i : d.TextBox4.Text = "t" & i
+                                                                   d.CheckBox10.Checked = True : d.TextBox12.Text = "p" & i
+                                                               End Sub, Action(Of ClockNet.Form6))
+                       Dim order = Function() String.Join(" ", Enumerable.Range(1, e5.ListView1.Items.Count).Select(
+                           Function(k) e5.Tip(k) & If(e5.Enable(k) = 0, "-", "") &
+                                       If(e5.Tip(k) = "t" & e5.LoopTime(k) And e5.ExecPath(k) = "p" & e5.LoopTime(k) And Mid(e5.Alert(k), 1, 2) = Format(e5.LoopTime(k), "00") And e5.Often(k) = e5.Often(1), "", "?")))
+                       For i = 1 To 3 : Task(3, make(i)) : Next
+                       Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
+                       Forms.Form6.Button6.PerformClick()
+                       Assert.Equal("t1 t2 t3", order())
+                       e5.ListView1.Items(0).Selected = True
+                       Ui.CallPrivate(e5, "PictureBox10_Click", Nothing, EventArgs.Empty)
+                       Assert.Equal("t2 t1 t3", order())
+                       e5.ListView1.Items(2).Selected = True
+                       Ui.CallPrivate(e5, "PictureBox9_Click", Nothing, EventArgs.Empty)
+                       Assert.Equal("t2 t3 t1", order())
+                       Ui.CallPrivate(e5, "PictureBox2_Click", Nothing, EventArgs.Empty)
+                       e5.ListView1.Items(1).Selected = True
+                       Ui.CallPrivate(e5, "PictureBox6_Click", Nothing, EventArgs.Empty)
+                       Task(-1, make(5), 0)
+                       Task(3, make(4))
+                       Assert.Equal("t5 t1- t4", order())
+                   End Sub)
     End Sub
 
     ' A task Form6 cannot store is refused with the code's TaskDialog and nothing is added.
@@ -150,21 +150,17 @@ Public Class EditorTests
     <InlineData(2, "时间间隔不能为零")>
     <InlineData(0, "请完成任务的设置")>
     Public Sub Form6RefusesMonthlyWithoutDayZeroIntervalAndEmptyField(ByVal kind As Integer, ByVal instruction As String)
-        Ui.Run(Sub()
-                   Dim e5 = OpenEditor()
-                   Dim n = e5.Alert.Length
-                   Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
-                   Dim d = Forms.Form6
-                   d.ComboBox4.SelectedIndex = kind
-                   d.TextBox8.Text = "0"
-                   If kind = 0 Then d.TextBox2.Text = ""
-                   Ui.Answer("OK")
-                   d.Button5.PerformClick()
-                   Assert.Contains(instruction, Ui.Dialogs.Last())
-                   Assert.True(d.Visible)
-                   d.Button6.PerformClick()
-                   Assert.Equal(n, e5.Alert.Length)
-                   e5.Close()
-               End Sub)
+        WithEditor(Sub(f, e5)
+                       Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
+                       Dim d = Forms.Form6
+                       d.ComboBox4.SelectedIndex = kind
+                       d.TextBox8.Text = "0"
+                       If kind = 0 Then d.TextBox2.Text = ""
+                       Ui.Answer("OK")
+                       d.Button5.PerformClick()
+                       Assert.Contains(instruction, Ui.Dialogs.Last())
+                       Assert.True(d.Visible)
+                       Assert.Equal(2, e5.Alert.Length)
+                   End Sub)
     End Sub
 End Class
