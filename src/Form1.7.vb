@@ -439,7 +439,7 @@ L0:
             TaskString = TaskString & StrConv(Tip(i), VbStrConv.Narrow) & "Q|" & MusicPath(i) & "R|"
             If FirstCreate Then
                 TaskString = TaskString & "0"
-                TaskString = TaskString & "0"
+                TaskString = TaskString & "00"
             Else
                 ' ReadTask expects IsAutoX as 1 character, AutoCloseTime as 2 and IsExec as 1,
                 ' then ExecPath.

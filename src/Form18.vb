@@ -136,6 +136,16 @@ Public Class Form18
         If (Form3.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition > 21 And Form2.AllowShut) Or Form3.AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Or Form3.AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsMediaEnded Or Form3.AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsReady Or Form3.AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsReconnecting Then Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Mono ignores Close on a disabled form, and the panel is disabled while shown (Form18_Shown),
+    ''' so it is enabled for the close and disabled again.
+    ''' </summary>
+    Public Shadows Sub Close()
+        Enabled = True
+        MyBase.Close()
+        Enabled = False
+    End Sub
+
     Sub Form18_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         VistaControls.Dwm.GlassHelper.HandleBackgroundPainting(Me, New VistaControls.Dwm.Margins(Me.Width, 0, ClientSize.Height, 0))
         VistaControls.Dwm.DwmManager.EnableGlassSheet(Me)
