@@ -16,6 +16,7 @@ Public Class Form2
     Public IAmOpened As Boolean = False
     Public AllowShut As Boolean = True
     Dim IsDWMed As Boolean = False
+    Dim TipTold As Boolean = False
 
     Private Sub Form2_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
     End Sub
@@ -107,8 +108,10 @@ err:
                 End If
                 If Application.OpenForms("Form3") IsNot Nothing Then
                     If Form3.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsStopped Then
-                        If Form1.TReadOrder(MeAlertI) = 2 Then
+                        ' The tip is read once, not on every tick until the window closes.
+                        If Form1.TReadOrder(MeAlertI) = 2 And Not TipTold Then
                             Form1.TellTip(Form1.Tip(MeAlertI))
+                            TipTold = True
                         End If
                     End If
                 End If

@@ -12,8 +12,8 @@ Public Class RingingTests
 
     ' A Task.db line (Enable, HHmmss, FreqType, 19-char Often, LoopTime P| Tip Q| MusicPath R|
     ' IsAutoX AutoCloseTime IsExec ExecPath A| TReadOrder PicturePath).
-    Private Shared Function Task(ByVal enable As String, ByVal alert As String, ByVal freq As String, ByVal often As String, ByVal loops As Integer, ByVal tip As String, ByVal music As String, Optional ByVal autoClose As String = "000") As String
-        Return enable & alert & freq & often & loops & "P|" & tip & "Q|" & music & "R|" & autoClose & "0XA|1(默认)"
+    Private Shared Function Task(ByVal enable As String, ByVal alert As String, ByVal freq As String, ByVal often As String, ByVal loops As Integer, ByVal tip As String, ByVal music As String, Optional ByVal autoClose As String = "000", Optional ByVal read As String = "1") As String
+        Return enable & alert & freq & often & loops & "P|" & tip & "Q|" & music & "R|" & autoClose & "0XA|" & read & "(默认)"
     End Function
 
     ' Loads the main alarm and the given tasks from Task.db, runs the body, then ends any ring and
@@ -121,6 +121,27 @@ Public Class RingingTests
                       Assert.False(M.Form2.IAmOpened)
                       Assert.Null(Application.OpenForms("Form3"))
                   End Sub)
+    End Sub
+
+    ' TReadOrder 1 reads the tip (speech stand-in output) when ringing starts, 2 once when the
+    ' 3-second ring has ended.
+    <Theory>
+    <InlineData("1", 1)>
+    <InlineData("2", 0)>
+    Public Sub TipIsReadOnceAtTheStartOrAfterTheRing(ByVal read As String, ByVal readAtStart As Integer)
+        Dim out = Console.Out, said As New IO.StringWriter()
+        Console.SetOut(said)
+        Try
+            WithTasks({Task("0", Format(Now, "HHmmss"), "0", "1111111000000000000", 1, "吃药", "(未设置)", "108", read)},
+                      Sub(f)
+                          Ring(f, 1)
+                          Assert.Equal(readAtStart, Text.RegularExpressions.Regex.Matches(said.ToString(), "吃药").Count)
+                          Ui.Pump(4000)
+                          Assert.Equal(1, Text.RegularExpressions.Regex.Matches(said.ToString(), "吃药").Count)
+                      End Sub)
+        Finally
+            Console.SetOut(out)
+        End Try
     End Sub
 
     <Theory>
