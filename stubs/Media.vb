@@ -183,6 +183,10 @@ Namespace Global.AxWMPLib
                     ' As in WMP, Esc or a double click leaves full screen.
                     AddHandler title.DoubleClick, Sub() fullScreen = False
                     AddHandler full.KeyDown, Sub(s, e) If e.KeyCode = Keys.Escape Then fullScreen = False
+                    ' The window follows the list and goes when playback ends.
+                    Dim clock As New Timer With {.Interval = 250, .Enabled = True}
+                    AddHandler clock.Tick, Sub() Advance()
+                    AddHandler full.Disposed, Sub() clock.Dispose()
                     full.Show()
                 ElseIf Not value And full IsNot Nothing Then
                     full.Dispose()
