@@ -86,6 +86,23 @@ Public Class RingingTests
                   End Sub)
     End Sub
 
+    ' Form4's 闹铃时全屏播放 (Settings(4) = "1").
+    <Theory>
+    <InlineData("1", True)>
+    <InlineData("0", False)>
+    Public Sub RingPlaysFullScreenOnlyWhenSet(ByVal setting As String, ByVal full As Boolean)
+        WithTasks({Task("0", "080000", "0", "1111111000000000000", 1, "", "(未设置)")},
+                  Sub(f)
+                      Dim saved = f.Settings(4)
+                      f.Settings(4) = setting
+                      Try
+                          Assert.Equal(full, Ring(f, 1).fullScreen)
+                      Finally
+                          f.Settings(4) = saved
+                      End Try
+                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub SnoozePausesAndHidesThenFormOneCountsDownAndRingsAgain()
         WithTasks({Task("0", "080000", "0", "1111111000000000000", 20, "", "(未设置)")},
