@@ -154,7 +154,7 @@ Partial Class AboutBox1
   'AboutBox1
   '
   Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 17.0!)
-  Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+  Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
   Me.ClientSize = New System.Drawing.Size(377, 160)
   Me.Controls.Add(Me.RichTextBox2)
   Me.Controls.Add(Me.RichTextBox1)

@@ -102,10 +102,10 @@ Public NotInheritable Class AboutBox1
     CaiDanText(2) += vbCrLf + "  生物。"
     CaiDanText(2) += vbCrLf + "        做极品强人，流极品强汗。信春哥，开四核。双核5000超超频，性能赶上940。"
     CaiDanText(2) += vbCrLf + "  要想永处不败地，就俩字儿——努力！"
-    ' Width and Height are the outer size, not the 377x160 ClientSize. The window grows on the
-    ' sixth click (ClickCount is still 5 here) and only from the small size, so it stays large
-    ' until ShowCount passes 3.
-    If Me.Width = 383 And Me.Height = 186 AndAlso ClickCount = 5 Then
+    ' The small size is the 377x160 ClientSize: the outer size around it depends on the
+    ' platform's frame. The window grows on the sixth click (ClickCount is still 5 here) and only
+    ' from the small size, so it stays large until ShowCount passes 3.
+    If Me.ClientSize = New Size(377, 160) AndAlso ClickCount = 5 Then
       Me.Width = 383 + 541
       Me.Height = 186 + 435
     End If
@@ -130,8 +130,7 @@ Public NotInheritable Class AboutBox1
     ' and hides the label. This includes the click that made the fourth draw.
     If ShowCount > 3 Then
       If ClickCount <= 6 Then
-        Me.Width = 383
-        Me.Height = 186
+        Me.ClientSize = New Size(377, 160)
         ThemedLabel67.Visible = False
       ElseIf ClickCount > 6 Then
         ClickCount = 0

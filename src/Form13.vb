@@ -99,7 +99,9 @@ Public Class Form13
                 ProcessName = Mid(TextBox1.Text, 1, Len(TextBox1.Text) - 4)
             End If
         End If
-        pProcess = System.Diagnostics.Process.GetProcesses()
+        ' Listed by name: under Mono, reading the name of a listed process that has ended since
+        ' throws, and the by-name list skips those.
+        pProcess = System.Diagnostics.Process.GetProcessesByName(ProcessName)
         Dim i As Integer
         For i = 0 To pProcess.Length - 1
             If pProcess(i).ProcessName = ProcessName Then
@@ -167,7 +169,7 @@ Public Class Form13
         ' Nothing below runs until now >= start + AddTime.
         If CacheTickTime2 - AddTime < CacheTickTime Then Exit Sub
         If CheckBox1.Checked = True Then
-            pProcess = System.Diagnostics.Process.GetProcesses()
+            pProcess = System.Diagnostics.Process.GetProcessesByName(ProcessName)
             Dim i As Integer
             For i = 0 To pProcess.Length - 1
                 ' Kills every process with the matched name, not only the first one.
