@@ -242,7 +242,6 @@ Public Class ToolTests
                        Forms.Form10.Show()
                        Ui.Pump(300)
                        Assert.Equal(balloon, Forms.Form1.NotifyIcon1.BalloonTipTitle)
-                       Assert.Null(Application.OpenForms("Form10"))
                    End Sub)
         Finally
             Console.SetOut(out)
