@@ -24,7 +24,6 @@ Partial Class Form8
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form8))
         Me.ThemedLabel1 = New VistaControls.ThemeText.ThemedLabel()
-        Me.ThemedLabel2 = New VistaControls.ThemeText.ThemedLabel()
         Me.Button1 = New VistaControls.Button()
         Me.Button2 = New VistaControls.Button()
         Me.Button3 = New VistaControls.Button()
@@ -33,21 +32,12 @@ Partial Class Form8
         'ThemedLabel1
         '
         Me.ThemedLabel1.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ThemedLabel1.Location = New System.Drawing.Point(10, 4)
+        Me.ThemedLabel1.Location = New System.Drawing.Point(10, 8)
         Me.ThemedLabel1.Name = "ThemedLabel1"
         Me.ThemedLabel1.Size = New System.Drawing.Size(310, 28)
         Me.ThemedLabel1.TabIndex = 0
         Me.ThemedLabel1.Text = "闹钟实用工具箱"
         Me.ThemedLabel1.TextAlignVertical = System.Windows.Forms.VisualStyles.VerticalAlignment.Center
-        '
-        'ThemedLabel2
-        '
-        Me.ThemedLabel2.Location = New System.Drawing.Point(10, 32)
-        Me.ThemedLabel2.Name = "ThemedLabel2"
-        Me.ThemedLabel2.Size = New System.Drawing.Size(310, 24)
-        Me.ThemedLabel2.TabIndex = 1
-        Me.ThemedLabel2.Text = "请选择要使用的工具："
-        Me.ThemedLabel2.TextAlignVertical = System.Windows.Forms.VisualStyles.VerticalAlignment.Center
         '
         'Button1
         '
@@ -55,7 +45,7 @@ Partial Class Form8
         Me.Button1.Location = New System.Drawing.Point(17, 70)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(96, 70)
-        Me.Button1.TabIndex = 2
+        Me.Button1.TabIndex = 1
         Me.Button1.Text = "日期时间" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "计算器"
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -65,7 +55,7 @@ Partial Class Form8
         Me.Button2.Location = New System.Drawing.Point(117, 70)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(96, 70)
-        Me.Button2.TabIndex = 3
+        Me.Button2.TabIndex = 2
         Me.Button2.Text = "计时器"
         Me.Button2.UseVisualStyleBackColor = True
         '
@@ -75,7 +65,7 @@ Partial Class Form8
         Me.Button3.Location = New System.Drawing.Point(217, 70)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(96, 70)
-        Me.Button3.TabIndex = 4
+        Me.Button3.TabIndex = 3
         Me.Button3.Text = "游戏时间" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "提醒"
         Me.Button3.UseVisualStyleBackColor = True
         '
@@ -88,7 +78,6 @@ Partial Class Form8
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.ThemedLabel2)
         Me.Controls.Add(Me.ThemedLabel1)
         Me.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -102,7 +91,6 @@ Partial Class Form8
 
     End Sub
     Friend WithEvents ThemedLabel1 As VistaControls.ThemeText.ThemedLabel
-    Friend WithEvents ThemedLabel2 As VistaControls.ThemeText.ThemedLabel
     Friend WithEvents Button1 As VistaControls.Button
     Friend WithEvents Button2 As VistaControls.Button
     Friend WithEvents Button3 As VistaControls.Button
