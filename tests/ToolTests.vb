@@ -136,6 +136,7 @@ Public Class ToolTests
                    End Sub)
         Finally
             If Not p.HasExited Then p.Kill()
+            IO.File.Delete(exe)
         End Try
     End Sub
 
