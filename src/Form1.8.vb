@@ -230,7 +230,7 @@ EndEvent:
 
 			' Form2 is recorded for restore only if it is open and the value read from Settings(0)
 			' gives 0.
-			If (Form2.IAmOpened = True) AndAlso (Val(Mid(Settings(0)(0), 2, 1)) = 0) Then
+			If (Form2.IAmOpened = True) AndAlso (Val(Mid(Settings(0), 2, 1)) = 0) Then
 				Form(1) = True
 			End If
 

@@ -32,9 +32,9 @@ Public Class Form2
         If RealClose = 0 Then
             e.Cancel = True
         End If
-        ' A "2" in the third position of this setting makes closing this window shut Form1 too.
-        ' That check runs even when this close is cancelled.
-        If Mid(Form1.Settings(0)(0), 3, 1) = "2" Then
+        ' A "1" in the third position of this setting (闹铃后自动退出) makes closing this window
+        ' shut Form1 too. That check runs even when this close is cancelled.
+        If Mid(Form1.Settings(0), 3, 1) = "1" Then
             Form1.RealClose = 1
             Form1.Close()
         End If
