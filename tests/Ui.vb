@@ -9,6 +9,8 @@ Public Module Ui
     Private Loop_ As Control
     Private Ready As New ManualResetEvent(False)
 
+    Private Declare Sub EndProcess Lib "libc" Alias "_exit" (ByVal status As Integer)
+
     Public Sub Run(ByVal action As Action)
         If Loop_ Is Nothing Then
             Dim t As New Thread(Sub()
@@ -22,9 +24,10 @@ Public Module Ui
             t.IsBackground = True
             t.Start()
             Ready.WaitOne()
-            ' At the end of the run the tray icon is taken away on its own thread, as the
-            ' program's exit would.
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Loop_.Invoke(Sub() ClockNet.My.MyProject.Forms.Form1.NotifyIcon1.Dispose())
+            ' The program ends itself at once (taskkill at exit), never through a runtime shutdown
+            ' that aborts its window thread mid-paint; the test run ends the same way once the
+            ' runner has written its summary (tests/run reads the result from it).
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() EndProcess(0)
         End If
         Dim err As Exception = Nothing
         Loop_.Invoke(Sub()
