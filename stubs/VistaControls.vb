@@ -91,6 +91,48 @@ Namespace Global.VistaControls.ThemeText
                 {TextFormatFlags.Left, TextFormatFlags.Right, TextFormatFlags.HorizontalCenter}(_align) Or
                 {TextFormatFlags.Top, TextFormatFlags.Bottom, TextFormatFlags.VerticalCenter}(_valign)
             TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, Color.FromArgb(255, ForeColor), SystemColors.GrayText), flags)
+            PassClicksThrough()
+        End Sub
+
+        ' The glass label lets the mouse through to a control it lies over (the designers lay
+        ' labels over the menu bar, text boxes and buttons). Under Mono each control is its own X11
+        ' window that would swallow the clicks, so the label's window gets an X input shape that
+        ' leaves out the parts over visible siblings behind it (checked at each paint, set when it
+        ' changes). Elsewhere (no Mono, no X) nothing.
+        Private _shape As String
+        <System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential)>
+        Private Structure XRectangle
+            Public X, Y As Short
+            Public Width, Height As UShort
+        End Structure
+        <System.Runtime.InteropServices.DllImport("libXext.so.6")>
+        Private Shared Sub XShapeCombineRectangles(ByVal display As IntPtr, ByVal window As IntPtr, ByVal kind As Integer, ByVal x As Integer, ByVal y As Integer, ByVal rects As XRectangle(), ByVal count As Integer, ByVal op As Integer, ByVal ordering As Integer)
+        End Sub
+        <System.Runtime.InteropServices.DllImport("libX11.so.6")>
+        Private Shared Function XFlush(ByVal display As IntPtr) As Integer
+        End Function
+        Private Sub PassClicksThrough()
+            Try
+                Dim forms = GetType(System.Windows.Forms.Control).Assembly
+                Dim x11 = forms.GetType("System.Windows.Forms.XplatUIX11")
+                If x11 Is Nothing OrElse Parent Is Nothing Then Return
+                Dim display = CType(x11.GetField("DisplayHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IntPtr)
+                If display = IntPtr.Zero Then Return
+                Dim hwnd = forms.GetType("System.Windows.Forms.Hwnd").GetMethod("ObjectFromHandle").Invoke(Nothing, {Handle})
+                Dim window = CType(hwnd.GetType().GetProperty("WholeWindow").GetValue(hwnd, Nothing), IntPtr)
+                Dim area As New Region(ClientRectangle)
+                For i = Parent.Controls.GetChildIndex(Me) + 1 To Parent.Controls.Count - 1
+                    Dim c = Parent.Controls(i)
+                    If c.Visible Then area.Exclude(New Rectangle(c.Left - Left, c.Top - Top, c.Width, c.Height))
+                Next
+                Dim rects = area.GetRegionScans(New Drawing2D.Matrix()).Select(Function(r) New XRectangle With {.X = CShort(r.X), .Y = CShort(r.Y), .Width = CUShort(r.Width), .Height = CUShort(r.Height)}).ToArray()
+                Dim key = window.ToString() & String.Concat(rects.Select(Function(r) String.Format(" {0},{1},{2},{3}", r.X, r.Y, r.Width, r.Height)))
+                If key = _shape Then Return
+                XShapeCombineRectangles(display, window, 2, 0, 0, rects, rects.Length, 0, 0) ' ShapeInput, ShapeSet, Unsorted
+                XFlush(display)
+                _shape = key
+            Catch
+            End Try
         End Sub
     End Class
 End Namespace
