@@ -16,6 +16,7 @@ Public Class Form2
     Public IAmOpened As Boolean = False
     Public AllowShut As Boolean = True
     Dim IsDWMed As Boolean = False
+    Dim TipTold As Boolean = False
 
     Private Sub Form2_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
     End Sub
@@ -31,9 +32,9 @@ Public Class Form2
         If RealClose = 0 Then
             e.Cancel = True
         End If
-        ' A "2" in the third position of this setting makes closing this window shut Form1 too.
-        ' That check runs even when this close is cancelled.
-        If Mid(Form1.Settings(0)(0), 3, 1) = "2" Then
+        ' A "1" in the third position of this setting (闹铃后自动退出) makes closing this window
+        ' shut Form1 too. That check runs even when this close is cancelled.
+        If Mid(Form1.Settings(0), 3, 1) = "1" Then
             Form1.RealClose = 1
             Form1.Close()
         End If
@@ -107,8 +108,10 @@ err:
                 End If
                 If Application.OpenForms("Form3") IsNot Nothing Then
                     If Form3.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsStopped Then
-                        If Form1.TReadOrder(MeAlertI) = 2 Then
+                        ' The tip is read once, not on every tick until the window closes.
+                        If Form1.TReadOrder(MeAlertI) = 2 And Not TipTold Then
                             Form1.TellTip(Form1.Tip(MeAlertI))
+                            TipTold = True
                         End If
                     End If
                 End If
