@@ -117,11 +117,13 @@ Partial Public Class Form1
         ReDim Preserve ExecPath(0)
         ReDim Preserve TReadOrder(0)
         ReDim Preserve PicturePath(0)
+        ReDim Preserve IsAutoX(0)
+        ReDim Preserve AutoCloseTime(0)
         Enable(0) = 1
         LoopTime(0) = 1
         IsExec(0) = 0
         ExecPath(0) = "X"
-        AutoCloseTime(0) = 0
+        AutoCloseTime(0) = "00"
         IsAutoX(0) = 0
         TReadOrder(0) = 1
         PicturePath(0) = "(默认)"
@@ -202,19 +204,19 @@ Partial Public Class Form1
             Next
         End If
     End Sub
-    Private Sub EnableClock()
+    Private Sub EnableClock() Handles button1s.Clicked
         CheckBox2.Checked = True
     End Sub
-    Private Sub DisableClock()
+    Private Sub DisableClock() Handles button2s.Clicked
         CheckBox2.Checked = False
     End Sub
-    Private Sub showconfig()
+    Private Sub showconfig() Handles button3s.Clicked
         Form4.Show()
     End Sub
-    Private Sub showtask()
+    Private Sub showtask() Handles button4s.Clicked
         Form5.Show()
     End Sub
-    Private Sub showtool()
+    Private Sub showtool() Handles button5s.Clicked
         Form8.Show()
     End Sub
     Private Sub CheckCommand(ByVal sender As Object, ByVal e As EventArgs)
@@ -405,5 +407,11 @@ L1:
     End Sub
 
     Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As EventArgs)
+        ' The user took alarms off the jump list; the tasks themselves stay, and the next save
+        ' lists them again.
+        NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
+        NotifyIcon1.BalloonTipTitle = "跳转列表已更改"
+        NotifyIcon1.BalloonTipText = "已从跳转列表中移除闹铃项目，闹铃本身不受影响。" & ControlChars.NewLine & Format(Now, "yyyy-MM-dd HH:mm:ss.") & Trim(Mid(Str(Now.Millisecond / 1000 + 0.0001), 3, 3))
+        NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 End Class

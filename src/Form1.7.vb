@@ -437,15 +437,10 @@ L0:
             ' record in the wrong place. StrConv Narrow turns full-width characters into
             ' half-width ones.
             TaskString = TaskString & StrConv(Tip(i), VbStrConv.Narrow) & "Q|" & MusicPath(i) & "R|"
-            If FirstCreate Then
-                TaskString = TaskString & "0"
-                TaskString = TaskString & "0"
-            Else
-                ' ReadTask expects IsAutoX as 1 character, AutoCloseTime as 2 and IsExec as 1,
-                ' then ExecPath.
-                TaskString = TaskString & Trim(Str(IsAutoX(i)))
-                TaskString = TaskString & AutoCloseTime(i)
-            End If
+            ' ReadTask expects IsAutoX as 1 character, AutoCloseTime as 2 and IsExec as 1,
+            ' then ExecPath.
+            TaskString = TaskString & Trim(Str(IsAutoX(i)))
+            TaskString = TaskString & AutoCloseTime(i)
             TaskString = TaskString & Trim(Str(IsExec(i)))
             TaskString = TaskString & ExecPath(i)
             TaskString = TaskString & "A|" & Trim(Str(TReadOrder(i))) & PicturePath(i) & vbCrLf

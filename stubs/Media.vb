@@ -34,6 +34,7 @@ Namespace Global.AxWMPLib
         Public ReadOnly Property Ctlcontrols As New WMPLib.IWMPControls()
         Public ReadOnly Property currentMedia As New WMPLib.IWMPMedia()
         Public ReadOnly Property playState As WMPLib.WMPPlayState
+        Public Property URL As String
     End Class
 End Namespace
 Namespace Global.SpeechLib

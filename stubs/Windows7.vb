@@ -48,5 +48,6 @@ Namespace Global.Windows7.DesktopIntegration
     End Class
     Public Class ThumbButton
         Public Property Enabled As Boolean
+        Public Event Clicked As System.EventHandler
     End Class
 End Namespace
