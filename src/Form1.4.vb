@@ -127,7 +127,7 @@ Partial Public Class Form1
         IsAutoX(0) = 0
         TReadOrder(0) = 1
         PicturePath(0) = "(默认)"
-        If File.Exists(Application.StartupPath & "\" & "Task.db") = True Then
+        If File.Exists(Application.StartupPath & "\" & "Task.db") = True AndAlso FileLen(Application.StartupPath & "\" & "Task.db") > 0 Then
             ReadTask()
             ' Alert is HHMMSS, two digits each, used directly as combo indices; "073005" selects
             ' 7, 30 and 5.
@@ -139,8 +139,8 @@ Partial Public Class Form1
                 CheckBox1.CheckState = CheckState.Checked
             End If
         Else
-            ' An empty Task.db is created so later starts read it; FirstCreate records this first
-            ' run.
+            ' An empty Task.db is created so later starts read it (an empty one keeps slot 0's
+            ' defaults above); FirstCreate records this first run.
             Dim mfile As FileStream = File.Create(Application.StartupPath & "\" & "Task.db")
             mfile.Close()
             mfile.Dispose()

@@ -42,26 +42,7 @@ Partial Public Class Form1
                     ' If Telled is already set at the hour, this hour is silent and the flag is
                     ' cleared, so the next hour speaks.
                     If Not Telled Then
-                        tmpStr = "3现在时间，"
-                        ' Settings(2) char 15 = 1 selects the 24-hour form. Otherwise the 12-hour
-                        ' hour is used with a part-of-day word chosen from Now.Hour.
-                        If Val(Trim(Mid(Settings(2), 15, 1))) = 1 Then
-                            tmpStr = tmpStr & Format(Now, "HH") & "点"
-                        Else
-                            If Now.Hour < 12 Then
-                                tmpStr = tmpStr & "上午"
-                            Else
-                                If Now.Hour = 12 Then
-                                    tmpStr = tmpStr & "中午"
-                                Else
-                                    tmpStr = tmpStr & "下午"
-                                End If
-                            End If
-                            ' Val drops the leading zero, and Str adds a leading space, so "07"
-                            ' becomes " 7".
-                            tmpStr = tmpStr & Str(Val(Format(Now, "hh"))) & "点"
-                        End If
-                        tmpStr = tmpStr & "整"
+                        tmpStr = HourSentence(Now)
                         ' The first installed voice is chosen on every announcement.
                         MyVoice.Voice = MyVoice.GetVoices(String.Empty, String.Empty).Item(0)
                         ' Async speech keeps the tick from blocking while the sentence is spoken.
@@ -121,7 +102,7 @@ Partial Public Class Form1
                                             AlertNumber = J
                                             Form2.Show()
                                         Else
-                                            SoGetMe = Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
+                                            SoGetMe = Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
                                             If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 Then
                                                 If DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
                                                     SoonTime = SoGetMe
@@ -139,7 +120,7 @@ Partial Public Class Form1
                                                             Exit For
                                                         End If
                                                     Next
-                                                    SoGetMe = DateAdd(DateInterval.Day, K, CDate(Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)))
+                                                    SoGetMe = DateAdd(DateInterval.Day, K, CDate(Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)))
                                                     If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
                                                         SoonTime = SoGetMe
                                                         Soon = J
@@ -307,5 +288,31 @@ Partial Public Class Form1
 L1:
         TaskDialog.Show("系统组件出现错误", "错误", "系统组件出现错误，小闹钟无法正常工作。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
     End Sub
+
+    ' The sentence spoken at the full hour, for the time given in Now.
+    Private Function HourSentence(ByVal Now As Date) As String
+        Dim tmpStr As String
+        tmpStr = "3现在时间，"
+        ' Settings(2) char 15 = 1 selects the 24-hour form. Otherwise the 12-hour
+        ' hour is used with a part-of-day word chosen from Now.Hour.
+        If Val(Trim(Mid(Settings(2), 15, 1))) = 1 Then
+            tmpStr = tmpStr & Format(Now, "HH") & "点"
+        Else
+            If Now.Hour < 12 Then
+                tmpStr = tmpStr & "上午"
+            Else
+                If Now.Hour = 12 Then
+                    tmpStr = tmpStr & "中午"
+                Else
+                    tmpStr = tmpStr & "下午"
+                End If
+            End If
+            ' Val drops the leading zero, and Str adds a leading space, so "07"
+            ' becomes " 7".
+            tmpStr = tmpStr & Str(Val(Format(Now, "hh"))) & "点"
+        End If
+        tmpStr = tmpStr & "整"
+        Return tmpStr
+    End Function
 
 End Class

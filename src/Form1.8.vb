@@ -479,6 +479,7 @@ EndEvent:
 			If ThemedLabel27.Text <> "" And ThemedLabel27.Text <> "(默认)" Then
 				If TaskDialog.Show("是否设置为默认图片？", "取消选择", "是否设置为默认图片？" & vbCrLf & "点是设置为默认图片，点否保持当前设置。", TaskDialogButton.Yes Or TaskDialogButton.No, TaskDialogIcon.SecurityWarning) = Result.Yes Then
 					ThemedLabel27.Text = "(默认)"
+					PicturePath(0) = ThemedLabel27.Text
 				End If
 			End If
 		End If
