@@ -406,12 +406,11 @@ L1:
         NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 
-    Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As EventArgs)
-        ' The user took alarms off the jump list; the tasks themselves stay, and the next save
-        ' lists them again.
+    Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As UserRemovedItemsEventArgs)
+        ' The user took alarms off the jump list; the alarms themselves stay set.
         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
         NotifyIcon1.BalloonTipTitle = "跳转列表已更改"
-        NotifyIcon1.BalloonTipText = "已从跳转列表中移除闹铃项目，闹铃本身不受影响。" & ControlChars.NewLine & Format(Now, "yyyy-MM-dd HH:mm:ss.") & Trim(Mid(Str(Now.Millisecond / 1000 + 0.0001), 3, 3))
+        NotifyIcon1.BalloonTipText = "已从跳转列表中移除：" & Join(e.RemovedItems, "，") & ControlChars.NewLine & "闹铃本身不受影响。" & ControlChars.NewLine & Format(Now, "yyyy-MM-dd HH:mm:ss.") & Trim(Mid(Str(Now.Millisecond / 1000 + 0.0001), 3, 3))
         NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 End Class
