@@ -158,8 +158,6 @@ Partial Public Class Form1
             CheckBox3.Checked = 0
             HorizontalPanel2.Enabled = 0
         ElseIf TReadOrder(0) <> 0 Then
-            CheckBox3.Checked = True
-            HorizontalPanel2.Enabled = True
             If TReadOrder(0) = 1 Then
                 RadioButton6.Checked = True
             ElseIf TReadOrder(0) = 2 Then
@@ -170,6 +168,9 @@ Partial Public Class Form1
                 HorizontalPanel2.Enabled = True
                 RadioButton6.Checked = True
             End If
+            ' Checked after the choice above: checking the box with no choice made picks 1.
+            CheckBox3.Checked = True
+            HorizontalPanel2.Enabled = True
         End If
         TextBox1.Text = LoopTime(0)
         SplashScreen.ProgressBar1.Value = 60

@@ -15,13 +15,17 @@ Public Class MainTests
                        f.CheckBox1.Checked = True
                        f.TextBox4.Text = "起床"
                        f.TextBox1.Text = "3"
+                       f.CheckBox3.Checked = True
+                       f.RadioButton5.Checked = True
                        f.Button2.PerformClick()
-                       Assert.Equal("1073005011111110000000000003P|起床Q|R|0000XA|1(默认)", IO.File.ReadAllLines(db)(0))
+                       Assert.Equal("1073005011111110000000000003P|起床Q|R|0000XA|2(默认)", IO.File.ReadAllLines(db)(0))
                        f.ComboBox1.SelectedIndex = 0
                        f.TextBox4.Text = ""
                        f.TextBox1.Text = "1"
+                       f.CheckBox3.Checked = False
+                       f.RadioButton5.Checked = False
                        Ui.CallPrivate(f, "Form1_Load", f, EventArgs.Empty)
-                       Assert.Equal(New Object() {7, 30, 5, "起床", "3"}, New Object() {f.ComboBox1.SelectedIndex, f.ComboBox2.SelectedIndex, f.ComboBox3.SelectedIndex, f.TextBox4.Text, f.TextBox1.Text})
+                       Assert.Equal(New Object() {7, 30, 5, "起床", "3", True}, New Object() {f.ComboBox1.SelectedIndex, f.ComboBox2.SelectedIndex, f.ComboBox3.SelectedIndex, f.TextBox4.Text, f.TextBox1.Text, f.RadioButton5.Checked})
                        ' A missing loop count is refused with its dialog and nothing is written.
                        f.TextBox1.Text = ""
                        Ui.Answer("OK")
