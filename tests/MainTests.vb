@@ -7,6 +7,7 @@ Public Class MainTests
                    Dim f = Ui.MainForm()
                    Dim db = Ui.DataFile("Task.db")
                    Dim old = IO.File.ReadAllText(db)
+                   Ui.CallPrivate(f, "Form1_Load", f, EventArgs.Empty)
                    Try
                        f.RadioButton1.Checked = True
                        f.ComboBox1.SelectedIndex = 7
@@ -137,6 +138,7 @@ Public Class MainTests
                    Dim f = Ui.MainForm()
                    Dim db = Ui.DataFile("Task.db")
                    Dim old = IO.File.ReadAllText(db)
+                   Ui.CallPrivate(f, "Form1_Load", f, EventArgs.Empty)
                    Try
                        f.RadioButton2.Checked = True
                        f.RadioButton3.Checked = True
