@@ -117,15 +117,17 @@ Partial Public Class Form1
         ReDim Preserve ExecPath(0)
         ReDim Preserve TReadOrder(0)
         ReDim Preserve PicturePath(0)
+        ReDim Preserve IsAutoX(0)
+        ReDim Preserve AutoCloseTime(0)
         Enable(0) = 1
         LoopTime(0) = 1
         IsExec(0) = 0
         ExecPath(0) = "X"
-        AutoCloseTime(0) = 0
+        AutoCloseTime(0) = "00"
         IsAutoX(0) = 0
         TReadOrder(0) = 1
         PicturePath(0) = "(默认)"
-        If File.Exists(Application.StartupPath & "\" & "Task.db") = True Then
+        If File.Exists(Application.StartupPath & "\" & "Task.db") = True AndAlso FileLen(Application.StartupPath & "\" & "Task.db") > 0 Then
             ReadTask()
             ' Alert is HHMMSS, two digits each, used directly as combo indices; "073005" selects
             ' 7, 30 and 5.
@@ -137,8 +139,8 @@ Partial Public Class Form1
                 CheckBox1.CheckState = CheckState.Checked
             End If
         Else
-            ' An empty Task.db is created so later starts read it; FirstCreate records this first
-            ' run.
+            ' An empty Task.db is created so later starts read it (an empty one keeps slot 0's
+            ' defaults above); FirstCreate records this first run.
             Dim mfile As FileStream = File.Create(Application.StartupPath & "\" & "Task.db")
             mfile.Close()
             mfile.Dispose()
@@ -156,8 +158,6 @@ Partial Public Class Form1
             CheckBox3.Checked = 0
             HorizontalPanel2.Enabled = 0
         ElseIf TReadOrder(0) <> 0 Then
-            CheckBox3.Checked = True
-            HorizontalPanel2.Enabled = True
             If TReadOrder(0) = 1 Then
                 RadioButton6.Checked = True
             ElseIf TReadOrder(0) = 2 Then
@@ -168,6 +168,9 @@ Partial Public Class Form1
                 HorizontalPanel2.Enabled = True
                 RadioButton6.Checked = True
             End If
+            ' Checked after the choice above: checking the box with no choice made picks 1.
+            CheckBox3.Checked = True
+            HorizontalPanel2.Enabled = True
         End If
         TextBox1.Text = LoopTime(0)
         SplashScreen.ProgressBar1.Value = 60
@@ -202,19 +205,19 @@ Partial Public Class Form1
             Next
         End If
     End Sub
-    Private Sub EnableClock()
+    Private Sub EnableClock() Handles button1s.Clicked
         CheckBox2.Checked = True
     End Sub
-    Private Sub DisableClock()
+    Private Sub DisableClock() Handles button2s.Clicked
         CheckBox2.Checked = False
     End Sub
-    Private Sub showconfig()
+    Private Sub showconfig() Handles button3s.Clicked
         Form4.Show()
     End Sub
-    Private Sub showtask()
+    Private Sub showtask() Handles button4s.Clicked
         Form5.Show()
     End Sub
-    Private Sub showtool()
+    Private Sub showtool() Handles button5s.Clicked
         Form8.Show()
     End Sub
     Private Sub CheckCommand(ByVal sender As Object, ByVal e As EventArgs)
@@ -404,6 +407,11 @@ L1:
         NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 
-    Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub jumpManager_UserRemovedItems(ByVal sender As Object, ByVal e As UserRemovedItemsEventArgs)
+        ' The user took alarms off the jump list; the alarms themselves stay set.
+        NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
+        NotifyIcon1.BalloonTipTitle = "跳转列表已更改"
+        NotifyIcon1.BalloonTipText = "已从跳转列表中移除：" & Join(e.RemovedItems, "，") & ControlChars.NewLine & "闹铃本身不受影响。" & ControlChars.NewLine & Format(Now, "yyyy-MM-dd HH:mm:ss.") & Trim(Mid(Str(Now.Millisecond / 1000 + 0.0001), 3, 3))
+        NotifyIcon1.ShowBalloonTip(3000)
     End Sub
 End Class
