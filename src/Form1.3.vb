@@ -106,9 +106,10 @@ Partial Public Class Form1
     Sub SetColor(ByVal sender As Object)
         Dim ctrl As System.Windows.Forms.Control
         ' sender is late bound and must expose Controls; only direct children are recolored, not
-        ' nested ones.
+        ' nested ones. The colour is opaque: Windows drops the alpha when it draws text, Mono
+        ' would draw the lists' text invisible.
         For Each ctrl In sender.Controls
-            ctrl.ForeColor = Color.FromArgb(0, 0, 41, 99)
+            ctrl.ForeColor = Color.FromArgb(255, 0, 41, 99)
         Next
     End Sub
 
