@@ -38,6 +38,7 @@ Partial Class Form7
         'ThemedLabel1
         '
         Me.ThemedLabel1.Font = New System.Drawing.Font("Microsoft YaHei", 10.5!)
+        Me.ThemedLabel1.ForeColor = System.Drawing.Color.White
         Me.ThemedLabel1.Location = New System.Drawing.Point(12, 12)
         Me.ThemedLabel1.Name = "ThemedLabel1"
         Me.ThemedLabel1.Size = New System.Drawing.Size(190, 24)
