@@ -28,6 +28,7 @@ Partial Class Form20
         'ThemedLabel2
         '
         Me.ThemedLabel2.Font = New System.Drawing.Font("Microsoft YaHei", 10.5!)
+        Me.ThemedLabel2.ForeColor = System.Drawing.Color.White
         Me.ThemedLabel2.Location = New System.Drawing.Point(12, 12)
         Me.ThemedLabel2.Name = "ThemedLabel2"
         Me.ThemedLabel2.Size = New System.Drawing.Size(190, 24)
@@ -37,6 +38,7 @@ Partial Class Form20
         'ThemedLabel1
         '
         Me.ThemedLabel1.Font = New System.Drawing.Font("Microsoft YaHei", 15.75!, System.Drawing.FontStyle.Bold)
+        Me.ThemedLabel1.ForeColor = System.Drawing.Color.White
         Me.ThemedLabel1.Location = New System.Drawing.Point(12, 40)
         Me.ThemedLabel1.Name = "ThemedLabel1"
         Me.ThemedLabel1.Size = New System.Drawing.Size(190, 36)
