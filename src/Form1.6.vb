@@ -42,7 +42,26 @@ Partial Public Class Form1
                     ' If Telled is already set at the hour, this hour is silent and the flag is
                     ' cleared, so the next hour speaks.
                     If Not Telled Then
-                        tmpStr = HourSentence(Now)
+                        tmpStr = "3现在时间，"
+                        ' Settings(2) char 15 = 1 selects the 24-hour form. Otherwise the 12-hour
+                        ' hour is used with a part-of-day word chosen from Now.Hour.
+                        If Val(Trim(Mid(Settings(2), 15, 1))) = 1 Then
+                            tmpStr = tmpStr & Format(Now, "HH") & "点"
+                        Else
+                            If Now.Hour < 12 Then
+                                tmpStr = tmpStr & "上午"
+                            Else
+                                If Now.Hour = 12 Then
+                                    tmpStr = tmpStr & "中午"
+                                Else
+                                    tmpStr = tmpStr & "下午"
+                                End If
+                            End If
+                            ' Val drops the leading zero, and Str adds a leading space, so "07"
+                            ' becomes " 7".
+                            tmpStr = tmpStr & Str(Val(Format(Now, "hh"))) & "点"
+                        End If
+                        tmpStr = tmpStr & "整"
                         ' The first installed voice is chosen on every announcement.
                         MyVoice.Voice = MyVoice.GetVoices(String.Empty, String.Empty).Item(0)
                         ' Async speech keeps the tick from blocking while the sentence is spoken.
@@ -288,31 +307,5 @@ Partial Public Class Form1
 L1:
         TaskDialog.Show("系统组件出现错误", "错误", "系统组件出现错误，小闹钟无法正常工作。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
     End Sub
-
-    ' The sentence spoken at the full hour, for the time given in Now.
-    Private Function HourSentence(ByVal Now As Date) As String
-        Dim tmpStr As String
-        tmpStr = "3现在时间，"
-        ' Settings(2) char 15 = 1 selects the 24-hour form. Otherwise the 12-hour
-        ' hour is used with a part-of-day word chosen from Now.Hour.
-        If Val(Trim(Mid(Settings(2), 15, 1))) = 1 Then
-            tmpStr = tmpStr & Format(Now, "HH") & "点"
-        Else
-            If Now.Hour < 12 Then
-                tmpStr = tmpStr & "上午"
-            Else
-                If Now.Hour = 12 Then
-                    tmpStr = tmpStr & "中午"
-                Else
-                    tmpStr = tmpStr & "下午"
-                End If
-            End If
-            ' Val drops the leading zero, and Str adds a leading space, so "07"
-            ' becomes " 7".
-            tmpStr = tmpStr & Str(Val(Format(Now, "hh"))) & "点"
-        End If
-        tmpStr = tmpStr & "整"
-        Return tmpStr
-    End Function
 
 End Class

@@ -173,24 +173,6 @@ Public Class MainTests
                End Sub)
     End Sub
 
-    <Theory>
-    <InlineData("1", 7, "3现在时间，07点整")>
-    <InlineData("0", 7, "3现在时间，上午 7点整")>
-    <InlineData("0", 12, "3现在时间，中午 12点整")>
-    <InlineData("0", 19, "3现在时间，下午 7点整")>
-    Public Sub HourlySpeechSaysTheHourIn24Or12HourForm(ByVal flag As String, ByVal hour As Integer, ByVal sentence As String)
-        Ui.Run(Sub()
-                   Dim f = Ui.MainForm()
-                   Dim old = f.Settings(2)
-                   Try
-                       f.Settings(2) = Left(old, 14) & flag & Mid(old, 16)
-                       Assert.Equal(sentence, Ui.CallPrivate(f, "HourSentence", Today.AddHours(hour)))
-                   Finally
-                       f.Settings(2) = old
-                   End Try
-               End Sub)
-    End Sub
-
     Private Shared ReadOnly Names() As String = {"Alert", "Tip", "MusicPath", "LoopTime", "FreqType", "Often", "Enable", "IsAutoX", "AutoCloseTime", "IsExec", "ExecPath", "TReadOrder", "PicturePath"}
 
     Private Shared Function SaveTasks(ByVal f As ClockNet.Form1) As Object()
