@@ -418,6 +418,21 @@ Partial Public Class Form4
         End If
     End Sub
 
+    ' Once the last of its parts is unchecked, a date or 节气 report has nothing left to say and
+    ' is turned off, which greys its panel. 干支 (CheckBox25) only picks the form of 月/日, and the
+    ' time always gives the hour, so neither counts as a part.
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged, CheckBox11.CheckedChanged, CheckBox12.CheckedChanged, CheckBox13.CheckedChanged
+        If Not (CheckBox10.Checked Or CheckBox11.Checked Or CheckBox12.Checked Or CheckBox13.Checked) Then CheckBox9.Checked = False
+    End Sub
+
+    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox21.CheckedChanged, CheckBox22.CheckedChanged, CheckBox23.CheckedChanged, CheckBox24.CheckedChanged, CheckBox26.CheckedChanged
+        If Not (CheckBox21.Checked Or CheckBox22.Checked Or CheckBox23.Checked Or CheckBox24.Checked Or CheckBox26.Checked) Then CheckBox14.Checked = False
+    End Sub
+
+    Private Sub CheckBox38_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox38.CheckedChanged, CheckBox39.CheckedChanged
+        If Not (CheckBox38.Checked Or CheckBox39.Checked) Then CheckBox36.Checked = False
+    End Sub
+
     Private Sub CheckBox35_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox35.CheckedChanged
         If CheckBox35.Checked = True Then
             ThemedLabel61.Text = 24
@@ -472,6 +487,11 @@ Partial Public Class Form4
         ThemedLabel29.Visible = False
     End Sub
 
+    Private Sub TextBox4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox4.KeyPress
+        ' α and β enclose the city in Settings(1), and "|" ends the sections of Config.db.
+        If e.KeyChar = "α" Or e.KeyChar = "β" Or e.KeyChar = "|" Then e.Handled = True
+    End Sub
+
     Private Sub TextBox4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.LostFocus
         ThemedLabel29.Visible = True
     End Sub
@@ -483,6 +503,11 @@ Partial Public Class Form4
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click
         ColorDialog1.Color = sender.BackColor
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then sender.BackColor = ColorDialog1.Color
+    End Sub
+
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint, PictureBox2.Paint, PictureBox3.Paint
+        ' A frame keeps a black swatch from vanishing into the glass.
+        e.Graphics.DrawRectangle(Pens.White, 0, 0, sender.Width - 1, sender.Height - 1)
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click

@@ -104,6 +104,20 @@ Public Class ConfigTests
                End Sub)
     End Sub
 
+    ' Unchecking the last part of a report turns the report off.
+    <Fact>
+    Public Sub LastPartOffTurnsItsReportOff()
+        Ui.Run(Sub()
+                   Dim s = Save(Sub(x)
+                                    x.CheckBox38.Checked = False
+                                    Assert.True(x.CheckBox36.Checked)
+                                    x.CheckBox39.Checked = False
+                                    Assert.False(x.Panel7.Enabled)
+                                End Sub)
+                   Assert.Equal("000", Mid(s(2), 18, 3))
+               End Sub)
+    End Sub
+
     ' The city lies between α and β, the weather period after β; an empty or zero period is 1.
     <Theory>
     <InlineData("上海", "30", "30")>
