@@ -61,7 +61,9 @@ Public Class Form2
         VistaControls.Dwm.DwmManager.EnableGlassSheet(Me)
         Me.RealClose = 0
         Me.CheckBox1.CheckState = CheckState.Checked
-
+        ' Mono scales the form's height down more than its controls; the window keeps room for
+        ' GroupBox1, the snooze row, as designed.
+        Me.ClientSize = New Size(ClientSize.Width, Math.Max(ClientSize.Height, GroupBox1.Bottom + 5))
     End Sub
 
     Private Sub SeeIfExec()
@@ -215,6 +217,11 @@ err:
         If IsDWMed = False Then
             VistaControls.Dwm.DwmManager.EnableGlassSheet(Me)
             IsDWMed = True
+            ' Mono stacks the controls of the window remade for ShowInTaskbar in reverse; the snooze
+            ' row gets its designed order back, so its label no longer covers the minutes box.
+            For Each c As Control In GroupBox1.Controls.Cast(Of Control).Reverse().ToList()
+                c.BringToFront()
+            Next
         End If
         ' The window moves 5 pixels every 10 ms tick until it sits fully inside the working area.
         If Me.Top > (Me.myscr.WorkingArea.Bottom - Me.Height) Then

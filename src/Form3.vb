@@ -29,6 +29,7 @@ Public Class Form3
             Form1.TellTip(Form1.Tip(i))
         End If
         Form18.Show()
+        Form18.Form18_Shown(sender, e)
     End Sub
 
 End Class

@@ -47,6 +47,30 @@ Public Class RingingTests
         Return M.Form3.AxWindowsMediaPlayer1
     End Function
 
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XTranslateCoordinates(ByVal display As IntPtr, ByVal source As IntPtr, ByVal target As IntPtr, ByVal x As Integer, ByVal y As Integer, ByRef targetX As Integer, ByRef targetY As Integer, ByRef child As IntPtr) As Boolean
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XCloseDisplay(ByVal display As IntPtr) As Integer
+    End Function
+
+    ' The X window that a click at the middle of the control reaches: the deepest one there.
+    Private Shared Function WindowOnTop(ByVal c As Control) As IntPtr
+        Dim display = XOpenDisplay(IntPtr.Zero), window = c.Parent.Handle, child As IntPtr, x = c.Left + c.Width \ 2, y = c.Top + c.Height \ 2
+        XTranslateCoordinates(display, window, window, x, y, x, y, child)
+        Do While child <> IntPtr.Zero
+            Dim inner As IntPtr
+            XTranslateCoordinates(display, window, child, x, y, x, y, inner)
+            window = child
+            child = inner
+        Loop
+        XCloseDisplay(display)
+        Return window
+    End Function
+
     <Fact>
     Public Sub DueOneTimeAlarmRingsItsFileAndDismissRemovesItFromTaskDb()
         Dim song = IO.Path.Combine(IO.Path.GetTempPath(), "ringing-test.wav")
@@ -103,12 +127,29 @@ Public Class RingingTests
                   End Sub)
     End Sub
 
+    ' Form18 (what plays) comes on screen at every ring of a run, not only the first.
+    <Fact>
+    Public Sub EveryRingShowsWhatPlays()
+        WithTasks({Task("0", "080000", "0", "1111111000000000000", 20, "", "(未设置)")},
+                  Sub(f)
+                      For n = 1 To 2
+                          Ring(f, 1)
+                          Assert.True(M.Form18.Left > 0 And M.Form18.Top > 0)
+                          M.Form2.Button1.PerformClick()
+                          Ui.Pump(300)
+                          Assert.True(M.Form18.Left < 0)
+                      Next
+                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub SnoozePausesAndHidesThenFormOneCountsDownAndRingsAgain()
         WithTasks({Task("0", "080000", "0", "1111111000000000000", 20, "", "(未设置)")},
                   Sub(f)
                       f.CheckBox2.Checked = True
                       Dim p = Ring(f, 1)
+                      Assert.True(M.Form2.ClientRectangle.Contains(M.Form2.GroupBox1.Bounds))
+                      Assert.Contains(WindowOnTop(M.Form2.TextBox1), {M.Form2.TextBox1.Handle, M.Form2.ThemedLabel8.Handle})
                       M.Form2.TextBox1.Text = "2"
                       M.Form2.Button2.PerformClick()
                       Assert.False(M.Form2.Visible)
