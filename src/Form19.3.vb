@@ -38,7 +38,7 @@ Partial Public Class Form19
         AddMon = Form11.GetYLDate(Year_, Month_, Day_, False, 5, False)
         Dim tn As Integer = 0
         Select Case Mid(Mid(Form11.GetYLDate(Year_, Month_, Day_, False, 4, False), 3, 2), 1, 1)
-            Case "甲", "已" : tn = tn + 2
+            Case "甲", "己" : tn = tn + 2
             Case "乙", "庚" : tn = tn + 4
             Case "丙", "辛" : tn = tn + 6
             Case "丁", "壬" : tn = tn + 8

@@ -106,6 +106,20 @@ Public Class CalendarTests
                End Sub)
     End Sub
 
+    ' The month's stem follows the year's stem; 2029 is a 己 year.
+    <Fact>
+    Public Sub Form19ShowsTheMonthStemOfAJiYear()
+        Ui.Run(Sub()
+                   Dim f19 = ClockNet.My.MyProject.Forms.Form19
+                   f19.Year = 2029 : f19.Month = 3 : f19.Day = 15
+                   f19.Show()
+                   f19.Execute()
+                   Dim text = f19.ThemedLabel9.Text
+                   f19.Close()
+                   Assert.Contains("丁卯月", text)
+               End Sub)
+    End Sub
+
     <Theory>
     <InlineData("11111000000000000000")>
     <InlineData("10011000000001110000")>

@@ -173,6 +173,25 @@ Public Class MainTests
                End Sub)
     End Sub
 
+    ' The jump list built when the taskbar button is made counts a countdown task down to its
+    ' own end (start plus period).
+    <Fact>
+    Public Sub JumpListCountsDownToTheCountdownTasksEnd()
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm()
+                   Dim saved = SaveTasks(f)
+                   Try
+                       Dim start = Now.AddSeconds(-86)
+                       SetTask(f, Format(start, "HHmmss"), "4", Format(start, "yyyyMMdd") & "00000001710")
+                       f.Alert(0) = "070000"
+                       Windows7.DesktopIntegration.TaskbarHost.Deliver(f, Windows7.DesktopIntegration.Windows7Taskbar.TaskbarButtonCreatedMessage, 0, 0)
+                       Assert.Matches("剩余 8[45] / 171 秒", Windows7.DesktopIntegration.JumpListManager.Shown("小闹钟概念版")(0).Title)
+                   Finally
+                       RestoreTasks(f, saved)
+                   End Try
+               End Sub)
+    End Sub
+
     Private Shared ReadOnly Names() As String = {"Alert", "Tip", "MusicPath", "LoopTime", "FreqType", "Often", "Enable", "IsAutoX", "AutoCloseTime", "IsExec", "ExecPath", "TReadOrder", "PicturePath"}
 
     Private Shared Function SaveTasks(ByVal f As ClockNet.Form1) As Object()
