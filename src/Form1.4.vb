@@ -321,7 +321,7 @@ Partial Public Class Form1
                         With userTasks(i - 1)
                             ' For type 4, Often holds the year in characters 1-4, the month in
                             ' 5-6, the day in 7-8 and a period in seconds from character 9. The
-                            ' title shows the seconds left until dNow plus that period, against that period.
+                            ' title shows the seconds left until dNow plus that period, and the period.
                             If FreqType(i) = 4 Then
                                 dNow = Convert.ToDateTime(Trim(Str(Mid(Often(i), 1, 4))) & "-" & Trim(Mid(Often(i), 5, 2)) & "-" & Trim(Mid(Often(i), 7, 2)) & " " & Mid(Alert(i), 1, 2) & ":" & Mid(Alert(i), 3, 2) & ":" & Mid(Alert(i), 5, 2))
                                 .Title = "[" & Trim(Str(i)) & "] 剩余 " & Trim(Str(DateDiff(DateInterval.Second, Now, DateAdd(DateInterval.Second, Val(Mid(Often(i), 9, 10)), dNow)))) & " / " & Trim(Str(Val(Mid(Often(i), 9, 10)))) & " 秒 "
