@@ -29,13 +29,12 @@ Partial Public Class Form19
             End If
         Next
         For i = 0 To Form11.FestivalStr3.Length - 1 Step 1
-            ' DateB works out to the day after the shown date. For 2024-2-9: 1900-11-30 plus 10
-            ' days gives 1900-12-10, plus 2 months gives 1901-2-10, plus 123 years gives
-            ' 2024-2-10.
-            Dim DateB As Date = Convert.ToDateTime("1900-11-30")
-            DateB = DateAdd(DateInterval.Day, Day + 1, DateB)
+            ' DateB works out to the day after the shown date. For 2024-2-9: 1900-12-1 plus 2
+            ' months gives 1901-2-1, plus 123 years gives 2024-2-1, plus 9 days gives 2024-2-10.
+            Dim DateB As Date = Convert.ToDateTime("1900-12-01")
             DateB = DateAdd(DateInterval.Month, Month, DateB)
             DateB = DateAdd(DateInterval.Year, Year - 1901, DateB)
+            DateB = DateAdd(DateInterval.Day, Day, DateB)
             ' And binds tighter than Or here. An entry matches if its first four characters equal
             ' the mode-1 lunar text. An entry with "99" in characters 3-4 also matches when its
             ' first two characters agree and the mode-3 value differs from the next day's.

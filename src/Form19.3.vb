@@ -13,7 +13,7 @@ Partial Public Class Form19
     Private Function toJD(ByVal Year_ As Integer, ByVal Month_ As Integer, ByVal Day_ As Integer) As Double
         Dim Y As Integer
         Dim M As Integer
-        Dim B As Integer
+        Dim B As Double
         Y = Year_
         M = Month_
         B = 0
@@ -116,11 +116,11 @@ Partial Public Class Form19
                         Ksj = Convert.ToDateTime(Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "-" & Trim(Mid(Form1.Often(F), 14, 2)) & "-" & Trim(Mid(Form1.Often(F), 16, 2)) & " " & Trim(Mid(Form1.Alert(F), 1, 2)) & ":" & Trim(Mid(Form1.Alert(F), 3, 2)) & ":" & Trim(Mid(Form1.Alert(F), 5, 2)))
                         tmp = DateDiff(DateInterval.Second, Ksj, NowDay)
                         If tmp > 0 Then
-                            ' The alarm is listed when its latest occurrence at or before NowDay
-                            ' is less than 86400 s earlier. Example: interval 3600 and tmp 7200
+                            ' The alarm is listed when its next occurrence at or after NowDay
+                            ' is less than 86400 s later. Example: interval 3600 and tmp 7200
                             ' give 0, so it is listed. Any interval under a day matches whenever
                             ' tmp > 0.
-                            If (tmp Mod Val(Mid(Form1.Often(F), 1, 10))) < 86400 Then
+                            If (Val(Mid(Form1.Often(F), 1, 10)) - tmp Mod Val(Mid(Form1.Often(F), 1, 10))) Mod Val(Mid(Form1.Often(F), 1, 10)) < 86400 Then
                                 If Form1.Tip(F) = "" Then
                                     SomeRs = "　　[" & F & "] (未定义响铃提示)" & vbCrLf
                                 Else

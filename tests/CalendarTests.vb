@@ -106,7 +106,8 @@ Public Class CalendarTests
                End Sub)
     End Sub
 
-    ' The month's stem follows the year's stem; 2029 is a 己 year.
+    ' The month's stem follows the year's stem; 2029 is a 己 year. The Julian day carries the
+    ' time of day (JD 2462210.5 is 2029-03-15 00:00).
     <Fact>
     Public Sub Form19ShowsTheMonthStemOfAJiYear()
         Ui.Run(Sub()
@@ -117,6 +118,30 @@ Public Class CalendarTests
                    Dim text = f19.ThemedLabel9.Text
                    f19.Close()
                    Assert.Contains("丁卯月", text)
+                   Assert.InRange(Val(Mid(text, text.IndexOf("儒略日") + 4)) - 2462210.5 - Now.TimeOfDay.TotalDays, -0.0001, 0.0001)
+               End Sub)
+    End Sub
+
+    ' An interval task every two days from 2029-03-10 08:00 rings on the 14th, not the 15th.
+    <Fact>
+    Public Sub Form19ListsAnIntervalTaskOnTheDaysItRings()
+        Ui.Run(Sub()
+                   Dim f = Ui.MainForm()
+                   Dim keep = {f.Alert, f.Enable, f.FreqType, f.Often, f.Tip}
+                   Try
+                       f.Alert = {"", "080000"} : f.Enable = {1, 1} : f.FreqType = {"0", "2"}
+                       f.Often = {"", "0000172800129031000"} : f.Tip = {"", "interval"}
+                       For Each d In {14, 15}
+                           Dim f19 = ClockNet.My.MyProject.Forms.Form19
+                           f19.Year = 2029 : f19.Month = 3 : f19.Day = d
+                           f19.Show()
+                           f19.Execute()
+                           Assert.Equal(d = 14, f19.RichTextBox3.Text.Contains("interval"))
+                           f19.Close()
+                       Next
+                   Finally
+                       f.Alert = keep(0) : f.Enable = keep(1) : f.FreqType = keep(2) : f.Often = keep(3) : f.Tip = keep(4)
+                   End Try
                End Sub)
     End Sub
 
