@@ -93,7 +93,7 @@ Public Class Form5
             ThemedLabel11.Text = "注意：正常情况下，若任务弹出提示后未及时关闭提示，则下一次任务提示将被自动忽略(包括主界面设置)。"
         End If
         ReDim Alert(0 To Form1.Alert.Length - 1)
-        ReDim Tip(0 To Form1.Tip.Length - 2)
+        ReDim Tip(0 To Form1.Tip.Length - 1)
         ReDim MusicPath(0 To Form1.MusicPath.Length - 1)
         ReDim LoopTime(0 To Form1.LoopTime.Length - 1)
         ReDim FreqType(0 To Form1.Often.Length - 1)
@@ -420,18 +420,18 @@ Public Class Form5
                 PicturePath(I) = PicturePath(I + 1)
             Next
             ReDim Preserve Alert(0 To Alert.Length - 2)
-            ReDim Preserve Tip(0 To Alert.Length - 2)
-            ReDim Preserve MusicPath(0 To Alert.Length - 2)
-            ReDim Preserve LoopTime(0 To Alert.Length - 2)
-            ReDim Preserve FreqType(0 To Alert.Length - 2)
-            ReDim Preserve Often(0 To Alert.Length - 2)
-            ReDim Preserve Enable(0 To Alert.Length - 2)
-            ReDim Preserve IsAutoX(0 To Alert.Length - 2)
-            ReDim Preserve AutoCloseTime(0 To Alert.Length - 2)
-            ReDim Preserve IsExec(0 To Alert.Length - 2)
-            ReDim Preserve ExecPath(0 To Alert.Length - 2)
-            ReDim Preserve TReadOrder(0 To Alert.Length - 2)
-            ReDim Preserve PicturePath(0 To Alert.Length - 2)
+            ReDim Preserve Tip(0 To Tip.Length - 2)
+            ReDim Preserve MusicPath(0 To MusicPath.Length - 2)
+            ReDim Preserve LoopTime(0 To LoopTime.Length - 2)
+            ReDim Preserve FreqType(0 To FreqType.Length - 2)
+            ReDim Preserve Often(0 To Often.Length - 2)
+            ReDim Preserve Enable(0 To Enable.Length - 2)
+            ReDim Preserve IsAutoX(0 To IsAutoX.Length - 2)
+            ReDim Preserve AutoCloseTime(0 To AutoCloseTime.Length - 2)
+            ReDim Preserve IsExec(0 To IsExec.Length - 2)
+            ReDim Preserve ExecPath(0 To ExecPath.Length - 2)
+            ReDim Preserve TReadOrder(0 To TReadOrder.Length - 2)
+            ReDim Preserve PicturePath(0 To PicturePath.Length - 2)
             ReFreshList()
             RedIt()
         End If
@@ -498,6 +498,7 @@ Public Class Form5
     End Sub
 
     Private Sub PictureBox9_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox9.Click
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim saveIndex As Integer = ListView1.SelectedItems.Item(0).Index
         If ListView1.SelectedItems.Item(0).Index > 0 Then
             ' Row r sits in slot r+1, so this exchanges it with the row above (slot r).
@@ -510,6 +511,7 @@ Public Class Form5
     End Sub
 
     Private Sub PictureBox10_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox10.Click
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim saveIndex As Integer = ListView1.SelectedItems.Item(0).Index
         If ListView1.SelectedItems.Item(0).Index < ListView1.Items.Count - 1 Then
             ' Exchanges slot r+1 with slot r+2, the row below.

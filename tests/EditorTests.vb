@@ -113,8 +113,8 @@ Public Class EditorTests
                    End Sub)
     End Sub
 
-    ' Moving, deleting, disabling, editing, cancelling and adding after a delete keep each task's
-    ' 13 fields in one slot (tasks made with hour = loop count = tip number).
+    ' Moving, deleting, disabling, editing, cancelling, adding after a delete and saving after a
+    ' delete keep each task's 13 fields in one slot (tasks made with hour = loop count = tip number).
     <Fact>
     Public Sub ListJobsKeepEachTasksFieldsTogether()
         WithEditor(Sub(f, e5)
@@ -129,6 +129,11 @@ Public Class EditorTests
                        Ui.CallPrivate(e5, "PictureBox1_Click", Nothing, EventArgs.Empty)
                        Forms.Form6.Button6.PerformClick()
                        Assert.Equal("t1 t2 t3", order())
+                       ' Up and down with no row selected leave the list as it is.
+                       Assert.Equal(0, e5.ListView1.SelectedItems.Count)
+                       Ui.CallPrivate(e5, "PictureBox9_Click", Nothing, EventArgs.Empty)
+                       Ui.CallPrivate(e5, "PictureBox10_Click", Nothing, EventArgs.Empty)
+                       Assert.Equal("t1 t2 t3", order())
                        e5.ListView1.Items(0).Selected = True
                        Ui.CallPrivate(e5, "PictureBox10_Click", Nothing, EventArgs.Empty)
                        Assert.Equal("t2 t1 t3", order())
@@ -141,6 +146,24 @@ Public Class EditorTests
                        Task(-1, make(5), 0)
                        Task(3, make(4))
                        Assert.Equal("t5 t1- t4", order())
+                       ' Saved, reopened, a task deleted and saved while the main window refuses to
+                       ' write (no loop count): Form1 keeps 13 arrays of one length, and a reopened
+                       ' editor lists and saves every task with its tip.
+                       Ui.CallPrivate(e5, "PictureBox4_Click", Nothing, EventArgs.Empty)
+                       e5.Close() : e5 = Forms.Form5 : e5.Show()
+                       e5.ListView1.Items(0).Selected = True
+                       Ui.CallPrivate(e5, "PictureBox2_Click", Nothing, EventArgs.Empty)
+                       Dim count = f.TextBox1.Text
+                       f.TextBox1.Text = ""
+                       Ui.Answer("OK")
+                       Ui.CallPrivate(e5, "PictureBox4_Click", Nothing, EventArgs.Empty)
+                       f.TextBox1.Text = count
+                       Assert.Contains("请完成闹铃的设置", Ui.Dialogs.Last())
+                       Assert.Equal({f.Alert.Length}, Arrays.Select(Function(n) CType(GetType(ClockNet.Form1).GetField(n).GetValue(f), Array).Length).Distinct())
+                       e5.Close() : e5 = Forms.Form5 : e5.Show()
+                       Assert.Equal("t1- t4", order())
+                       Ui.CallPrivate(e5, "PictureBox4_Click", Nothing, EventArgs.Empty)
+                       Assert.Equal({"t1", "t4"}, IO.File.ReadAllLines(Ui.DataFile("Task.db")).Skip(1).Select(Function(l) Split(Split(l, "P|")(1), "Q|")(0)))
                    End Sub)
     End Sub
 
