@@ -305,11 +305,12 @@ Public Class Form5
         ' Errors are ignored so the rebuild still happens when nothing is selected and
         ' SelectedItems.Item(0) fails.
         On Error Resume Next
-        ' The index is read before Clear, which drops the selection.
-        Dim l As Integer = ListView1.SelectedItems.Item(0).Index
+        ' The index is read before Clear, which drops the selection; it stays -1 with none.
+        Dim l As Integer = -1
+        l = ListView1.SelectedItems.Item(0).Index
         ListView1.Items.Clear()
         ReadTask()
-        If l > ListView1.SelectedItems.Item(0).Index Then
+        If l = -1 Or l > ListView1.Items.Count - 1 Then
             For I As Integer = 0 To ListView1.Items.Count - 1
                 ListView1.Items(I).Selected = False
             Next
@@ -506,7 +507,7 @@ Public Class Form5
         End If
         ReFreshList()
         RedIt()
-        ' Rebuilding the list clears the selection, so it is set again on the moved row.
+        ' Rebuilding the list selects the same row again, so the selection moves to the moved row.
         If saveIndex > 0 Then ListView1.Items(saveIndex - 1).Selected = True
     End Sub
 
