@@ -14,7 +14,7 @@ Partial Public Class Form4
         ThemedLabel21.ForeColor = Color.Gray
         ThemedLabel24.ForeColor = Color.Gray
         ThemedLabel6.Text = "  " & ComboBox1.Text
-        ThemedLabel11.Text = ComboBox1.SelectedItem
+        ThemedLabel11.Text = ComboBox2.SelectedItem
         ThemedLabel8.ForeColor = Color.Gray
         Settings(0) = Form1.Settings(0)
         Settings(1) = Form1.Settings(1)
@@ -196,8 +196,9 @@ Partial Public Class Form4
         Dim objDialog As New OpenFileDialog
         objDialog.Filter = "媒体文件或播放列表|*.mp3;*.wav;*.mid;*.snd;*.au;*.aif;*.wma;*.midi;*.rmi;*.wm;*.asx;*.wax;*.m3u;*.wpl;*.wmx;*.search-wx;"
         objDialog.FilterIndex = 1
-        objDialog.ShowDialog()
-        ThemedLabel12.Text = objDialog.FileName
+        If objDialog.ShowDialog() = DialogResult.OK Then
+            ThemedLabel12.Text = objDialog.FileName
+        End If
 
     End Sub
 

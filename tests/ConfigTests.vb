@@ -48,6 +48,11 @@ Public Class ConfigTests
                                     x.CheckBox9.Checked = False
                                     x.TrackBar1.Value = 15
                                     x.CheckBox40.Checked = True
+                                    ' A ring file chosen before stays when the file picker is cancelled.
+                                    x.RadioButton2.Checked = True
+                                    x.ThemedLabel12.Text = "C:\a.wav"
+                                    Ui.Answer("Cancel")
+                                    x.Button5.PerformClick()
                                 End Sub,
                                 Sub(x)
                                     applied = {f.RealClose, f.BeforeMinute, f.BeforeSecond, f.MyVoice.Rate}
@@ -60,6 +65,7 @@ Public Class ConfigTests
                    Assert.Equal({1, 5, 7, 5}, applied)
                    Assert.Equal("2", Mid(s(0), 5, 1))
                    Assert.Equal("10507", Mid(s(0), 8, 1) & Mid(s(0), 10, 4))
+                   Assert.Equal("1C:\a.wav", Mid(s(0), 6, 1) & Mid(s(0), 14))
                    Assert.Equal("0", Mid(s(2), 1, 1))
                    Assert.Equal({"15", "1"}, {s(3), s(4)})
                    Assert.Equal(0, f.RealClose)
