@@ -265,8 +265,8 @@ Public Class Form6
         End Select
 
         If K = 0 Then
-            ' Add: all 13 arrays grow from Alert's length (Tip is one shorter, and after a delete
-            ' all but Alert are), and the task takes the old spare slot, leaving a new spare.
+            ' Add: all 13 arrays grow from Alert's length, and the task takes the old spare slot,
+            ' leaving a new spare.
             Dim L As Integer = Form5.Alert.Length
             ReDim Preserve Form5.Alert(0 To L)
             ReDim Preserve Form5.Tip(0 To L)
