@@ -33,14 +33,15 @@ Public Class Form12
         ShowTime()
     End Sub
     ''' <summary>
-    ''' Elapsed ms splits into fields. Example: 3725042 gives h=1, m=62 Mod 60=2, s=3725 Mod 60=5,
-    ''' ms=42, shown as "01:02:05." and "042".
+    ''' Elapsed ms, read once, splits into fields. Example: 3725042 gives h=1, m=62 Mod 60=2,
+    ''' s=3725 Mod 60=5, ms=42, shown as "01:02:05." and "042".
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ms = (GetTickCount() - Val(aidfn)) Mod 1000
-        h = Int(Int(Int((GetTickCount() - Val(aidfn)) / 1000) / 60) / 60)
-        m = Int(Int(Int((GetTickCount() - Val(aidfn)) / 1000) / 60) Mod 60)
-        s = Int((GetTickCount() - Val(aidfn)) / 1000) Mod 60
+        Dim t As Double = GetTickCount() - Val(aidfn)
+        ms = t Mod 1000
+        h = Int(Int(Int(t / 1000) / 60) / 60)
+        m = Int(Int(Int(t / 1000) / 60) Mod 60)
+        s = Int(t / 1000) Mod 60
 
         ms = Trim(Str(ms))
         If Val(h) < 10 Then h = "0" & h
@@ -74,15 +75,16 @@ Public Class Form12
         ShowTime()
     End Sub
     ''' <summary>
-    ''' The fraction is worked out again at the moment of stopping instead of keeping the last
-    ''' tick's digits.
+    ''' The time is worked out again at the moment of stopping instead of keeping the last tick's
+    ''' digits: label and fraction come from one tick.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Button2.Enabled = True : Button1.Enabled = False : Button3.Enabled = False : Button4.Enabled = True
         Timer1.Enabled = False
         ' From here aidfn holds only the padded fraction, not the start tick. Lap/Split is
         ' disabled at the same time, so nothing reads it as a start.
-        aidfn = Str((GetTickCount() - Val(aidfn)) Mod 1000)
+        Timer1_Tick(sender, e)
+        aidfn = Str(Val(ms))
         If RadioButton4.Checked = True Then
             If Val(aidfn) < 100 And Val(aidfn) > 9 Then
                 aidfn = "0" & Trim(aidfn)
@@ -102,7 +104,8 @@ Public Class Form12
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' i runs 1..8, filling Record(0..7). The ninth press only disables the button.
         If i < 9 Then
-            Dim b As String = Trim(Str((GetTickCount() - Val(aidfn)) Mod 1000))
+            Timer1_Tick(sender, e)
+            Dim b As String = Trim(Str(Val(ms)))
             If RadioButton4.Checked = True Then
                 If Val(b) < 100 And Val(b) > 9 Then
                     b = "0" & b
@@ -114,7 +117,7 @@ Public Class Form12
                 b = Trim(Str(Int(25 * Val(b) / 1000)))
                 If Val(b) < 10 Then b = "0" & b
             End If
-            ' The h:m:s part comes from the last tick's label, and the fraction is taken now.
+            ' The h:m:s label was just refreshed from the same tick as the fraction.
             Record(i - 1) = ThemedLabel1.Text & b
 
             ' Split: each entry after the first is the ms since the first press, so Minus(0) is
