@@ -164,8 +164,9 @@ Public Class Form13
         ThemedLabel6.Text = "进程已被监视，剩余" & Trim(Str(CacheTickTime + AddTime - CacheTickTime2)) & "秒"
         ThemedLabel16.ForeColor = Color.Gray
         ProgressBar1.Style = ProgressBarStyle.Continuous
-        ' Percent elapsed, e.g. 150 / 600 * 100 = 25.
-        ProgressBar1.Value = (CacheTickTime2 - CacheTickTime) / AddTime * 100
+        ' Percent elapsed, e.g. 150 / 600 * 100 = 25. Set only while time is left, so it stays
+        ' below 100 and a limit of 0 is never divided by.
+        If CacheTickTime2 - CacheTickTime < AddTime Then ProgressBar1.Value = (CacheTickTime2 - CacheTickTime) / AddTime * 100
         ' Nothing below runs until now >= start + AddTime.
         If CacheTickTime2 - AddTime < CacheTickTime Then Exit Sub
         If CheckBox1.Checked = True Then
@@ -194,6 +195,9 @@ Public Class Form13
         ThemedLabel16.ForeColor = Color.FromArgb(0, 0, 41, 99)
         Exit Sub
 1:
+        ' Stopped first so ticks arriving while the dialog is open do not show it again, and the
+        ' form may close.
+        Timer2.Enabled = False : RealClose = 1
         VistaControls.TaskDialog.TaskDialog.Show("系统拒绝您的操作", "错误", "您没有相应的权限结束程序。请联系您的管理员。", VistaControls.TaskDialog.TaskDialogButton.OK, VistaControls.TaskDialog.TaskDialogIcon.SecurityError)
     End Sub
 End Class

@@ -126,6 +126,23 @@ Public Class ToolTests
                        Forms.Form8.Show()
                        Forms.Form8.Button3.PerformClick()
                        Dim f = Forms.Form13
+                       ' A tick that comes only after the limit has passed (a stall), and a limit of 0,
+                       ' end the watch with the reminder, not the permission dialog.
+                       Ui.Answer("OK")
+                       For Each limit In {"1", "0"}
+                           Fill(f, "TextBox1", "h8gametest.exe", "TextBox4", limit)
+                           f.ComboBox1.SelectedIndex = 2
+                           f.Button2.PerformClick()
+                           Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+                           f.Timer2.Enabled = False
+                           Threading.Thread.Sleep(If(limit = "1", 2100, 0))
+                           Ui.CallPrivate(f, "Timer2_Tick_1", f, EventArgs.Empty)
+                           Assert.NotNull(Application.OpenForms("Form14"))
+                           Forms.Form14.Close()
+                       Next
+                       Fill(f, "TextBox4", "")
+                       f.Button2.PerformClick()
+                       Assert.Contains("请完成设置", Ui.Dialogs.Last())
                        Fill(f, "TextBox1", "h8gametest.exe", "TextBox4", "2")
                        f.ComboBox1.SelectedIndex = 2
                        f.CheckBox1.Checked = True
