@@ -191,9 +191,11 @@ Public Class Form17
         ' DateDiff returns Long. A gap above Integer.MaxValue seconds (about 68 years) overflows
         ' here and jumps to L0, which blanks the gap.
         timespace = DateDiff(DateInterval.Second, time1, time2)
-        ' When the end is not after the start, the gap box keeps whatever it showed before.
+        ' When the end is not after the start, the gap is cleared as for invalid input.
         If timespace > 0 Then
             TextBox7.Text = timespace
+        Else
+            TextBox7.Text = ""
         End If
         Return
 L0:
@@ -201,18 +203,20 @@ L0:
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        ' Now is read six times, so the fields can straddle a second boundary. Trim drops the
-        ' leading space that Str puts before positive numbers.
-        TextBox14.Text = Trim(Str(Now.Year))
-        TextBox13.Text = Trim(Str(Now.Month))
-        TextBox12.Text = Trim(Str(Now.Day))
-        TextBox11.Text = Trim(Str(Now.Hour))
-        TextBox10.Text = Trim(Str(Now.Minute))
-        TextBox9.Text = Trim(Str(Now.Second))
+        ' Now is read once, so all fields come from the same moment. Trim drops the leading
+        ' space that Str puts before positive numbers.
+        Dim t As DateTime = Now
+        TextBox14.Text = Trim(Str(t.Year))
+        TextBox13.Text = Trim(Str(t.Month))
+        TextBox12.Text = Trim(Str(t.Day))
+        TextBox11.Text = Trim(Str(t.Hour))
+        TextBox10.Text = Trim(Str(t.Minute))
+        TextBox9.Text = Trim(Str(t.Second))
     End Sub
 
     Private Sub CommandLink1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandLink1.Click
-        ' An empty gap means Calc failed, so nothing is written and the dialog stays open.
+        ' An empty gap means Calc failed or the end is not after the start, so nothing is written
+        ' and the dialog stays open.
         If TextBox7.Text <> "" Then
             Form6.TextBox17.Text = TextBox7.Text
             Form6.TextBox5.Text = TextBox14.Text

@@ -62,6 +62,24 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Public Sub DateCalculatorOfTheCountdownClearsTheGapOnceTheEndIsNotAfterTheStart()
+        Ui.Run(Sub()
+                   Dim f = Forms.Form17
+                   f.Show()
+                   Fill(f, "TextBox14", "2024", "TextBox13", "1", "TextBox12", "1", "TextBox11", "8", "TextBox10", "0", "TextBox9", "0",
+                        "TextBox6", "2024", "TextBox5", "1", "TextBox4", "1", "TextBox3", "8", "TextBox2", "1", "TextBox1", "0")
+                   Assert.Equal("60", f.TextBox7.Text)
+                   f.TextBox2.Text = "0"
+                   Assert.Equal("", f.TextBox7.Text)
+                   Ui.Answer("OK")
+                   f.CommandLink1.PerformClick()
+                   Ui.Pump(200)
+                   Assert.Contains("请检查有关项目是否填写完整", Ui.Dialogs.Last())
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StopwatchRecordsLapsFromGetTickCount()
         Ui.Run(Sub()
                    Ui.MainForm()
