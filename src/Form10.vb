@@ -25,6 +25,7 @@ Public Class Form10
                 Dim downloader As WebClient
                 downloader = New WebClient '创建 WebClient 对象
                 getbytes = downloader.DownloadData("http://www.time.ac.cn/stime.asp") '把网站上的数据读到内存中，getbytes中
+                downloader.Dispose()
 
                 Dim tempSecond As Integer = Now.Second
 
@@ -52,8 +53,8 @@ Public Class Form10
                 timeDate = timeDate & tempa2(0) & ":" & tempa2(1) & ":" & tempa2(2)
 
                 Dim tempTime As DateTime = Convert.ToDateTime(timeDate)
-                tempSecond = Now.Second - tempSecond
-                DateAdd(DateInterval.Second, tempSecond, tempTime)
+                tempSecond = (Now.Second - tempSecond + 60) Mod 60
+                tempTime = DateAdd(DateInterval.Second, tempSecond, tempTime)
                 timeDate = Format(tempTime, "yyyy-MM-dd HH:mm:ss")
                 Today = timeDate
                 TimeOfDay = timeDate
