@@ -13,17 +13,17 @@ Public Class Form16
         ' Uses the same margins as the background painting, so dragging works wherever glass is
         ' drawn.
         GlassHelper.HandleFormMovementOnGlass(Me, New Margins(Width, 0, ClientSize.Height, 0))
-        ' Opacity 0.85 becomes 85. The slider only accepts 1 to 100, so an opacity that rounds
-        ' below 1 (under 0.005) throws here.
+        ' Opacity 0.85 becomes 85, shown as 15% transparent. The slider only accepts 1 to 100, so
+        ' an opacity that rounds below 1 (under 0.005) throws here.
         TrackBar1.Value = CInt(Form1.Opacity * 100)
         If TrackBar1.Value = 100 Then
             ThemedLabel1.Text = "完全不透明"
             ThemedLabel2.Text = ""
         ElseIf TrackBar1.Value > 19 Then
-            ThemedLabel1.Text = TrackBar1.Value & "%透明"
+            ThemedLabel1.Text = (100 - TrackBar1.Value) & "%透明"
             ThemedLabel2.Text = ""
         ElseIf TrackBar1.Value > 0 Then
-            ThemedLabel1.Text = TrackBar1.Value & "%透明"
+            ThemedLabel1.Text = (100 - TrackBar1.Value) & "%透明"
             ThemedLabel2.Text = "警告：" & ThemedLabel1.Text & " 可能会导致窗口看不见！"
         Else
             ThemedLabel1.Text = "完全透明"
@@ -39,10 +39,10 @@ Public Class Form16
             ThemedLabel1.Text = "完全不透明"
             ThemedLabel2.Text = ""
         ElseIf TrackBar1.Value > 19 Then
-            ThemedLabel1.Text = TrackBar1.Value & "%透明"
+            ThemedLabel1.Text = (100 - TrackBar1.Value) & "%透明"
             ThemedLabel2.Text = ""
         ElseIf TrackBar1.Value > 0 Then
-            ThemedLabel1.Text = TrackBar1.Value & "%透明"
+            ThemedLabel1.Text = (100 - TrackBar1.Value) & "%透明"
             ThemedLabel2.Text = "警告：" & ThemedLabel1.Text & " 可能会导致窗口看不见！"
         Else
             ThemedLabel1.Text = "完全透明"
