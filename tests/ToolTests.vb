@@ -62,6 +62,24 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Public Sub DateCalculatorOfTheCountdownClearsTheGapOnceTheEndIsNotAfterTheStart()
+        Ui.Run(Sub()
+                   Dim f = Forms.Form17
+                   f.Show()
+                   Fill(f, "TextBox14", "2024", "TextBox13", "1", "TextBox12", "1", "TextBox11", "8", "TextBox10", "0", "TextBox9", "0",
+                        "TextBox6", "2024", "TextBox5", "1", "TextBox4", "1", "TextBox3", "8", "TextBox2", "1", "TextBox1", "0")
+                   Assert.Equal("60", f.TextBox7.Text)
+                   f.TextBox2.Text = "0"
+                   Assert.Equal("", f.TextBox7.Text)
+                   Ui.Answer("OK")
+                   f.CommandLink1.PerformClick()
+                   Ui.Pump(200)
+                   Assert.Contains("请检查有关项目是否填写完整", Ui.Dialogs.Last())
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StopwatchRecordsLapsFromGetTickCount()
         Ui.Run(Sub()
                    Ui.MainForm()
@@ -79,6 +97,14 @@ Public Class ToolTests
                    Assert.Matches("^0:00\.[4-7]\d\d$", f.ThemedLabel9.Text)
                    f.Button4.PerformClick()
                    Assert.Equal("", f.ThemedLabel6.Text & f.ThemedLabel9.Text)
+                   ' Lap and Stop pressed before the timer has shown the new second still give it.
+                   f.Button2.PerformClick()
+                   Threading.Thread.Sleep(1200)
+                   f.Button1.PerformClick()
+                   Assert.Matches("^00:00:0[12]\.\d{3}$", f.ThemedLabel6.Text)
+                   Threading.Thread.Sleep(1000)
+                   f.Button3.PerformClick()
+                   Assert.Matches("^00:00:0[23]\.\d{3}$", f.ThemedLabel1.Text & f.ThemedLabel2.Text)
                    f.Close()
                    Forms.Form8.Close()
                End Sub)
@@ -118,6 +144,23 @@ Public Class ToolTests
                        Forms.Form8.Show()
                        Forms.Form8.Button3.PerformClick()
                        Dim f = Forms.Form13
+                       ' A tick that comes only after the limit has passed (a stall), and a limit of 0,
+                       ' end the watch with the reminder, not the permission dialog.
+                       Ui.Answer("OK")
+                       For Each limit In {"1", "0"}
+                           Fill(f, "TextBox1", "h8gametest.exe", "TextBox4", limit)
+                           f.ComboBox1.SelectedIndex = 2
+                           f.Button2.PerformClick()
+                           Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+                           f.Timer2.Enabled = False
+                           Threading.Thread.Sleep(If(limit = "1", 2100, 0))
+                           Ui.CallPrivate(f, "Timer2_Tick_1", f, EventArgs.Empty)
+                           Assert.NotNull(Application.OpenForms("Form14"))
+                           Forms.Form14.Close()
+                       Next
+                       Fill(f, "TextBox4", "")
+                       f.Button2.PerformClick()
+                       Assert.Contains("请完成设置", Ui.Dialogs.Last())
                        Fill(f, "TextBox1", "h8gametest.exe", "TextBox4", "2")
                        f.ComboBox1.SelectedIndex = 2
                        f.CheckBox1.Checked = True
