@@ -154,12 +154,13 @@ Partial Public Class Form1
                                     Before(1) = 0
                                     ' For monthly alarms, Often holds nine two-digit day numbers
                                     ' at chars 1, 3, …, 17. Before(0) ends as the smallest listed
-                                    ' day on or after today, or 0 if there is none.
+                                    ' day still to ring this month (today until its time), or 0 if
+                                    ' there is none; Before(1) as the smallest listed day.
                                     For Deg = 1 To 18 Step 2
                                         If Val(Mid(Often(J), Deg, 2)) < Before(0) Or Before(0) = 0 Then
-                                            If Val(Mid(Often(J), Deg, 2)) >= CompleteDateAddTime.Day Then Before(0) = Val(Mid(Often(J), Deg, 2))
-                                            Before(1) = Val(Mid(Often(J), Deg, 2))
+                                            If (Val(Mid(Often(J), Deg, 2)) > CompleteDateAddTime.Day Or Val(Mid(Often(J), Deg, 2)) = CompleteDateAddTime.Day And Format(CompleteDateAddTime, "HHmmss") <= Alert(J)) And Val(Mid(Often(J), Deg, 2)) <= Date.DaysInMonth(CompleteDateAddTime.Year, CompleteDateAddTime.Month) Then Before(0) = Val(Mid(Often(J), Deg, 2))
                                         End If
+                                        If Val(Mid(Often(J), Deg, 2)) > 0 And (Val(Mid(Often(J), Deg, 2)) < Before(1) Or Before(1) = 0) Then Before(1) = Val(Mid(Often(J), Deg, 2))
                                     Next
 
                                     If Before(0) = CompleteDateAddTime.Day AndAlso Format(CompleteDateAddTime, "HH") & Format(CompleteDateAddTime, "mm") & Format(CompleteDateAddTime, "ss") = Alert(J) Then

@@ -94,8 +94,8 @@ Public Class EditorTests
                    End Sub)
     End Sub
 
-    ' Form1's scan takes the last day pair it reads as the day in a later month, so the layout
-    ' Form6 writes (unused pairs first, days descending) must end on the earliest chosen day.
+    ' Form1's scan takes the earliest listed day that is still to ring this month, else the
+    ' earliest listed day in the next month that has it, whatever the order of the day pairs.
     <Fact>
     Public Sub MonthlyTaskIsScannedToItsFirstDayOfTheNextMonthNeverDay0()
         WithEditor(Sub(f, e5)
@@ -107,9 +107,24 @@ Public Class EditorTests
                        Dim soon = GetType(ClockNet.Form1).GetField("SoonCache", BindingFlags.NonPublic Or BindingFlags.Instance)
                        soon.SetValue(f, New Date)
                        Ui.CallPrivate(f, "Timer1_Tick", Nothing, EventArgs.Empty)
-                       ' On the 2nd the scan keeps today's day for the next month.
-                       Dim m = Now.AddMonths(1)
-                       Assert.Equal(New Date(m.Year, m.Month, If(Now.Day = 2, 2, 1)), soon.GetValue(f))
+                       ' On the 1st, past 00:00, the 2nd is still to come this month.
+                       Dim m = If(Now.Day = 1, Now, Now.AddMonths(1))
+                       Assert.Equal(New Date(m.Year, m.Month, If(Now.Day = 1, 2, 1)), soon.GetValue(f))
+                       ' Other layouts a Task.db can hold, scanned on April 20 about noon (shifted
+                       ' there by the early-ring minutes): 05 and 10, ascending, give May 5; 25 and
+                       ' 20, today's 00:00 being past, April 25; 31, not in April, May 31.
+                       Dim keep = {f.BeforeMinute, f.BeforeSecond}
+                       Dim april = New Date(Now.Year + 1, 4, 20, 12, 0, 0)
+                       Try
+                           f.BeforeMinute = DateDiff(DateInterval.Minute, Now, april) : f.BeforeSecond = 0
+                           For Each c In {("000000000000000510", New Date(april.Year, 5, 5)), ("000000000000002520", New Date(april.Year, 4, 25)), ("000000000000000031", New Date(april.Year, 5, 31))}
+                               f.Often = {c.Item1 & "0"}
+                               Ui.CallPrivate(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                               Assert.Equal(c.Item2, soon.GetValue(f))
+                           Next
+                       Finally
+                           f.BeforeMinute = keep(0) : f.BeforeSecond = keep(1)
+                       End Try
                    End Sub)
     End Sub
 

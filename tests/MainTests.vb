@@ -69,10 +69,10 @@ Public Class MainTests
                            If Not due Then marks((t.DayOfWeek + 3) Mod 7) = "1"c
                            often = New String(marks) & "000000000000"
                            expect = t.Date.AddDays(3) + at.TimeOfDay
-                       Case "1" ' monthly: today's day; once past, the same day next month
+                       Case "1" ' monthly: today's day; once past, that day in the next month that has it
                            at = If(due, t, t.AddSeconds(-1))
                            often = "0000000000000000" & Format(t, "dd") & "0"
-                           expect = at.AddMonths(1)
+                           expect = Enumerable.Range(1, 12).Select(Function(k) at.AddMonths(k)).First(Function(d) d.Day = at.Day)
                        Case "2" ' periodic every 600 s: rings on a multiple after the start, else at the next one
                            at = t.AddSeconds(If(due, -1200, -1450))
                            often = "0000000600" & Format(at.Year - 1900, "000") & Format(at, "MMdd") & "00"
