@@ -21,8 +21,8 @@ Partial Public Class Form1
         ' this as the time since Windows started.
         PC1 = PC1 / PFC '\\PC1 就是读出来的当前系统时间，单位秒
         SetColor(sender)
-        ' True only when the major version is at least 6 and the minor at least 1, as in 6.1.
-        If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+        ' True from version 6.1 on, as in 6.1 and 10.0.
+        If Environment.OSVersion.Version >= New Version(6, 1) Then
             ReduceMemoryT = New System.Threading.Thread(AddressOf ReduceMemory)
             ReduceMemoryT.Start()
         End If
@@ -243,7 +243,7 @@ Partial Public Class Form1
         Dim jumpManager As JumpListManager = Nothing
         ' This runs on every message: the AppID is set and a new JumpListManager is made each
         ' time.
-        If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+        If Environment.OSVersion.Version >= New Version(6, 1) Then
             Windows7Taskbar.SetCurrentProcessAppId(APP_ID)
             jumpManager = New JumpListManager(APP_ID)
         End If

@@ -374,7 +374,7 @@ Partial Public Class Form1
         ' At 500 ms per tick and a cutoff after 8 ticks, the message stays up for about 4.5
         ' seconds.
         Timer2.Interval = 500
-        If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+        If Environment.OSVersion.Version >= New Version(6, 1) Then
             SendMessage(Me.Handle, Windows7Taskbar.TaskbarButtonCreatedMessage, &H1, &H1)
         End If
 

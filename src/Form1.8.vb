@@ -367,27 +367,27 @@ EndEvent:
 				End If
 				' Taskbar progress and overlay calls are made only when the OS version check
 				' passes. Below that, only the title changes.
-				If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+				If Environment.OSVersion.Version >= New Version(6, 1) Then
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.Error)
 					' In Error state the bar is shown full, with value 1 of 1.
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressValue(Me.Handle, 1, 1)
 				End If
 			ElseIf TitleBarCount <= 18 And My.Application.OpenForms("Form11") IsNot Nothing Then
 				Text = Form11.ThemedLabel24.Text
-				If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+				If Environment.OSVersion.Version >= New Version(6, 1) Then
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.Paused)
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressValue(Me.Handle, Form11.ProgressBar3.Value, 100)
 				End If
 			ElseIf TitleBarCount <= 27 And My.Application.OpenForms("Form11") IsNot Nothing Then
 				Text = Form11.ThemedLabel25.Text
-				If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+				If Environment.OSVersion.Version >= New Version(6, 1) Then
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.Normal)
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressValue(Me.Handle, Form11.ProgressBar2.Value, 100)
 				End If
 			ElseIf TitleBarCount <= 36 Then
 				' The day name loses its first two characters before it is placed in the title.
 				Text = Format(Now, "M-d(" & Mid(Format(Now, "dddd"), 3) & ") " & Form11.GetYLDate(Now.Year, Now.Month, Now.Day, False, 0, True))
-				If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+				If Environment.OSVersion.Version >= New Version(6, 1) Then
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.Indeterminate)
 				End If
 			ElseIf TitleBarCount <= 45 Then
@@ -399,13 +399,13 @@ EndEvent:
 						Text = Text & Format(Form11.GetTerms(Now.Year, Form11.JieQiOrder), "d" & Mid(Form11.ThemedLabel6.Text, 6, 2))
 					End If
 				End If
-				If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+				If Environment.OSVersion.Version >= New Version(6, 1) Then
 					Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.Indeterminate)
 				End If
 			End If
 		Else
 			Text = VersionShort
-			If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+			If Environment.OSVersion.Version >= New Version(6, 1) Then
 				Windows7.DesktopIntegration.Windows7Taskbar.SetProgressState(Me.Handle, Windows7.DesktopIntegration.Windows7Taskbar.ThumbnailProgressState.NoProgress)
 			End If
 		End If
@@ -438,7 +438,7 @@ EndEvent:
 		' If setting the overlay icon fails, execution resumes, so the enabled state of the two
 		' buttons is still updated.
 		On Error Resume Next
-		If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+		If Environment.OSVersion.Version >= New Version(6, 1) Then
 			If CheckBox2.Checked = True Then
 				Windows7.DesktopIntegration.Windows7Taskbar.SetTaskbarOverlayIcon(Me.Handle, Form15.Icon, "小闹钟.Net 目前已启用")
 				button1s.Enabled = False

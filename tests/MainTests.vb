@@ -180,13 +180,21 @@ Public Class MainTests
         Ui.Run(Sub()
                    Dim f = Ui.MainForm()
                    Dim saved = SaveTasks(f)
+                   ' Mono keeps Environment.OSVersion in its field os.
+                   Dim os = GetType(Environment).GetField("os", BindingFlags.NonPublic Or BindingFlags.Static), real = Environment.OSVersion
                    Try
                        Dim start = Now.AddSeconds(-86)
                        SetTask(f, Format(start, "HHmmss"), "4", Format(start, "yyyyMMdd") & "00000001710")
                        f.Alert(0) = "070000"
                        Windows7.DesktopIntegration.TaskbarHost.Deliver(f, Windows7.DesktopIntegration.Windows7Taskbar.TaskbarButtonCreatedMessage, 0, 0)
                        Assert.Matches("剩余 8[45] / 171 秒", Windows7.DesktopIntegration.JumpListManager.Shown("小闹钟概念版")(0).Title)
+                       ' A later system, such as version 7.0 (10.0 on Windows 10), builds it as well.
+                       os.SetValue(Nothing, New OperatingSystem(real.Platform, New Version(7, 0)))
+                       f.Tip(1) = "7.0"
+                       Ui.CallPrivate(f, "WndProc", Message.Create(f.Handle, Windows7.DesktopIntegration.Windows7Taskbar.TaskbarButtonCreatedMessage, IntPtr.Zero, IntPtr.Zero))
+                       Assert.EndsWith("7.0", Windows7.DesktopIntegration.JumpListManager.Shown("小闹钟概念版")(0).Title)
                    Finally
+                       os.SetValue(Nothing, real)
                        RestoreTasks(f, saved)
                    End Try
                End Sub)
