@@ -70,14 +70,15 @@ Partial Public Class Form1
                 Button1.Text = "确定"
                 ThemedLabel15.Text = Button1.Text
             Else
-                ' The total must be below 86400, one day, so the hour index stays within 0–23.
-                If Val(TextBox2.Text) < 86400 Then
+                ' The total must be from 0 to below 86400, one day, so the hour index stays within
+                ' 0–23.
+                If Val(TextBox2.Text) >= 0 And Val(TextBox2.Text) < 86400 Then
                     ' For example, 3725 seconds gives hour 1, then Int(3725/60) = 62, Mod 60 = 2
                     ' minutes, and 3725 Mod 60 = 5 seconds, which is 01:02:05. Text that is not a
-                    ' number reads as 0.
+                    ' number reads as 0, and a fraction of a second is dropped.
                     ComboBox1.SelectedIndex = Int(Val(TextBox2.Text) / 3600)
                     ComboBox2.SelectedIndex = Int(Val(TextBox2.Text) / 60) Mod 60
-                    ComboBox3.SelectedIndex = Val(TextBox2.Text) Mod 60
+                    ComboBox3.SelectedIndex = Int(Val(TextBox2.Text)) Mod 60
                 Else
                     TaskDialog.Show("数值太大", "错误", "此处仅能设置最大86400秒的倒计时，请重新输入！", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
                 End If

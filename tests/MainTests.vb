@@ -154,6 +154,18 @@ Public Class MainTests
                        f.TextBox2.Text = "86400"
                        f.Button1.PerformClick()
                        Assert.Contains("86400", Ui.Dialogs.Last())
+                       ' Pasted text gets past the digit filter: a negative count is refused
+                       ' too, and a fraction of a second is dropped.
+                       Dim shown = Ui.Dialogs.Count
+                       Ui.Answer("OK")
+                       f.Button1.PerformClick()
+                       f.TextBox2.Text = "-5"
+                       f.Button1.PerformClick()
+                       Assert.Equal(shown + 1, Ui.Dialogs.Count)
+                       f.Button1.PerformClick()
+                       f.TextBox2.Text = "59.5"
+                       f.Button1.PerformClick()
+                       Assert.Equal({0, 0, 59}, {f.ComboBox1.SelectedIndex, f.ComboBox2.SelectedIndex, f.ComboBox3.SelectedIndex})
                        f.RadioButton4.Checked = True
                        Dim target = Now.AddHours(-1)
                        f.ComboBox1.SelectedIndex = target.Hour
