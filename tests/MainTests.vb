@@ -98,6 +98,12 @@ Public Class MainTests
                            Assert.Equal(-1, f.AlertNumber)
                            Ui.CallPrivate(f, "Timer4_Tick", f, EventArgs.Empty)
                            Assert.Equal("下次闹铃：" & Format(expect, "yyyy-MM-dd HH:mm:ss"), f.ThemedLabel23.Text)
+                           If kind = "0" Then ' a weekly time still ahead today is next today
+                               f.Alert(1) = Format(t.AddMinutes(1), "HHmmss")
+                               Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+                               Ui.CallPrivate(f, "Timer4_Tick", f, EventArgs.Empty)
+                               Assert.Equal("下次闹铃：" & Format(t.AddMinutes(1), "yyyy-MM-dd HH:mm:ss"), f.ThemedLabel23.Text)
+                           End If
                        End If
                    Finally
                        CloseRing()
