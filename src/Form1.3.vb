@@ -33,7 +33,7 @@ Partial Public Class Form1
         Do
             Dim Mem As Process = Process.GetCurrentProcess
             Try
-                Mem.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+                Mem.MaxWorkingSet = Mem.MaxWorkingSet
             Catch ex As System.ComponentModel.Win32Exception
                 Exit Sub ' the system keeps no working-set limit to trim (Mono)
             End Try

@@ -497,33 +497,37 @@ L0:
         ReDim TReadOrder(Count2 - 1)
         ReDim PicturePath(Count2 - 1)
 
-        For Loop1 = 1 To Count2 - 1
-            TaskString = ss.ReadLine
-            ' "A|" is split without a limit, so any text after a second "A|" is lost. A line
-            ' without it raises an index error.
-            TaskDB2 = Split(TaskString, "A|")(1)
-            TaskString = Split(TaskString, "A|")(0)
-            Dim CountDown2() As String = Split(TaskString, "P|", 2)
-            Dim FileName2() As String = Split(CountDown2(1), "Q|", 2)
-            Dim FileName3() As String = Split(FileName2(1), "R|", 2)
-            FileName2(1) = FileName3(0)
-            t_reader = FileName3(1)
-            Enable(Loop1 - 1) = Mid(CountDown2(0), 1, 1)
-            Alert(Loop1 - 1) = Mid(CountDown2(0), 2, 6)
-            Tip(Loop1 - 1) = FileName2(0)
-            FreqType(Loop1 - 1) = Mid(CountDown2(0), 8, 1)
-            Often(Loop1 - 1) = Mid(CountDown2(0), 9, 19)
-            MusicPath(Loop1 - 1) = FileName2(1)
-            LoopTime(Loop1 - 1) = Mid(CountDown2(0), 28)
-            IsAutoX(Loop1 - 1) = Val(Mid(t_reader, 1, 1))
-            AutoCloseTime(Loop1 - 1) = Mid(t_reader, 2, 2)
-            IsExec(Loop1 - 1) = Val(Mid(t_reader, 4, 1))
-            ExecPath(Loop1 - 1) = Mid(t_reader, 5)
-            TReadOrder(Loop1 - 1) = Mid(TaskDB2, 1, 1)
-            PicturePath(Loop1 - 1) = Mid(TaskDB2, 2)
+        Try
+            For Loop1 = 1 To Count2 - 1
+                TaskString = ss.ReadLine
+                ' "A|" is split without a limit, so any text after a second "A|" is lost. A line
+                ' without it raises an index error.
+                TaskDB2 = Split(TaskString, "A|")(1)
+                TaskString = Split(TaskString, "A|")(0)
+                Dim CountDown2() As String = Split(TaskString, "P|", 2)
+                Dim FileName2() As String = Split(CountDown2(1), "Q|", 2)
+                Dim FileName3() As String = Split(FileName2(1), "R|", 2)
+                FileName2(1) = FileName3(0)
+                t_reader = FileName3(1)
+                Enable(Loop1 - 1) = Mid(CountDown2(0), 1, 1)
+                Alert(Loop1 - 1) = Mid(CountDown2(0), 2, 6)
+                Tip(Loop1 - 1) = FileName2(0)
+                FreqType(Loop1 - 1) = Mid(CountDown2(0), 8, 1)
+                Often(Loop1 - 1) = Mid(CountDown2(0), 9, 19)
+                MusicPath(Loop1 - 1) = FileName2(1)
+                LoopTime(Loop1 - 1) = Mid(CountDown2(0), 28)
+                IsAutoX(Loop1 - 1) = Val(Mid(t_reader, 1, 1))
+                AutoCloseTime(Loop1 - 1) = Mid(t_reader, 2, 2)
+                IsExec(Loop1 - 1) = Val(Mid(t_reader, 4, 1))
+                ExecPath(Loop1 - 1) = Mid(t_reader, 5)
+                TReadOrder(Loop1 - 1) = Mid(TaskDB2, 1, 1)
+                PicturePath(Loop1 - 1) = Mid(TaskDB2, 2)
 
-        Next Loop1
-        ss.Close()
+            Next Loop1
+        Finally
+            ' A line that does not parse still closes the reader, so the file can be written.
+            ss.Close()
+        End Try
         ' The first entry is always enabled after a load, even when the file is empty and nothing
         ' was read.
         Enable(0) = 1
