@@ -70,14 +70,15 @@ Partial Public Class Form1
                 Button1.Text = "确定"
                 ThemedLabel15.Text = Button1.Text
             Else
-                ' The total must be below 86400, one day, so the hour index stays within 0–23.
-                If Val(TextBox2.Text) < 86400 Then
+                ' The total must be from 0 to below 86400, one day, so the hour index stays within
+                ' 0–23.
+                If Val(TextBox2.Text) >= 0 And Val(TextBox2.Text) < 86400 Then
                     ' For example, 3725 seconds gives hour 1, then Int(3725/60) = 62, Mod 60 = 2
                     ' minutes, and 3725 Mod 60 = 5 seconds, which is 01:02:05. Text that is not a
-                    ' number reads as 0.
+                    ' number reads as 0, and a fraction of a second is dropped.
                     ComboBox1.SelectedIndex = Int(Val(TextBox2.Text) / 3600)
                     ComboBox2.SelectedIndex = Int(Val(TextBox2.Text) / 60) Mod 60
-                    ComboBox3.SelectedIndex = Val(TextBox2.Text) Mod 60
+                    ComboBox3.SelectedIndex = Int(Val(TextBox2.Text)) Mod 60
                 Else
                     TaskDialog.Show("数值太大", "错误", "此处仅能设置最大86400秒的倒计时，请重新输入！", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
                 End If
@@ -374,7 +375,7 @@ Partial Public Class Form1
         ' At 500 ms per tick and a cutoff after 8 ticks, the message stays up for about 4.5
         ' seconds.
         Timer2.Interval = 500
-        If Environment.OSVersion.Version.Major >= 6 And Environment.OSVersion.Version.Minor >= 1 Then
+        If Environment.OSVersion.Version >= New Version(6, 1) Then
             SendMessage(Me.Handle, Windows7Taskbar.TaskbarButtonCreatedMessage, &H1, &H1)
         End If
 
@@ -496,33 +497,37 @@ L0:
         ReDim TReadOrder(Count2 - 1)
         ReDim PicturePath(Count2 - 1)
 
-        For Loop1 = 1 To Count2 - 1
-            TaskString = ss.ReadLine
-            ' "A|" is split without a limit, so any text after a second "A|" is lost. A line
-            ' without it raises an index error.
-            TaskDB2 = Split(TaskString, "A|")(1)
-            TaskString = Split(TaskString, "A|")(0)
-            Dim CountDown2() As String = Split(TaskString, "P|", 2)
-            Dim FileName2() As String = Split(CountDown2(1), "Q|", 2)
-            Dim FileName3() As String = Split(FileName2(1), "R|", 2)
-            FileName2(1) = FileName3(0)
-            t_reader = FileName3(1)
-            Enable(Loop1 - 1) = Mid(CountDown2(0), 1, 1)
-            Alert(Loop1 - 1) = Mid(CountDown2(0), 2, 6)
-            Tip(Loop1 - 1) = FileName2(0)
-            FreqType(Loop1 - 1) = Mid(CountDown2(0), 8, 1)
-            Often(Loop1 - 1) = Mid(CountDown2(0), 9, 19)
-            MusicPath(Loop1 - 1) = FileName2(1)
-            LoopTime(Loop1 - 1) = Mid(CountDown2(0), 28)
-            IsAutoX(Loop1 - 1) = Val(Mid(t_reader, 1, 1))
-            AutoCloseTime(Loop1 - 1) = Mid(t_reader, 2, 2)
-            IsExec(Loop1 - 1) = Val(Mid(t_reader, 4, 1))
-            ExecPath(Loop1 - 1) = Mid(t_reader, 5)
-            TReadOrder(Loop1 - 1) = Mid(TaskDB2, 1, 1)
-            PicturePath(Loop1 - 1) = Mid(TaskDB2, 2)
+        Try
+            For Loop1 = 1 To Count2 - 1
+                TaskString = ss.ReadLine
+                ' "A|" is split without a limit, so any text after a second "A|" is lost. A line
+                ' without it raises an index error.
+                TaskDB2 = Split(TaskString, "A|")(1)
+                TaskString = Split(TaskString, "A|")(0)
+                Dim CountDown2() As String = Split(TaskString, "P|", 2)
+                Dim FileName2() As String = Split(CountDown2(1), "Q|", 2)
+                Dim FileName3() As String = Split(FileName2(1), "R|", 2)
+                FileName2(1) = FileName3(0)
+                t_reader = FileName3(1)
+                Enable(Loop1 - 1) = Mid(CountDown2(0), 1, 1)
+                Alert(Loop1 - 1) = Mid(CountDown2(0), 2, 6)
+                Tip(Loop1 - 1) = FileName2(0)
+                FreqType(Loop1 - 1) = Mid(CountDown2(0), 8, 1)
+                Often(Loop1 - 1) = Mid(CountDown2(0), 9, 19)
+                MusicPath(Loop1 - 1) = FileName2(1)
+                LoopTime(Loop1 - 1) = Mid(CountDown2(0), 28)
+                IsAutoX(Loop1 - 1) = Val(Mid(t_reader, 1, 1))
+                AutoCloseTime(Loop1 - 1) = Mid(t_reader, 2, 2)
+                IsExec(Loop1 - 1) = Val(Mid(t_reader, 4, 1))
+                ExecPath(Loop1 - 1) = Mid(t_reader, 5)
+                TReadOrder(Loop1 - 1) = Mid(TaskDB2, 1, 1)
+                PicturePath(Loop1 - 1) = Mid(TaskDB2, 2)
 
-        Next Loop1
-        ss.Close()
+            Next Loop1
+        Finally
+            ' A line that does not parse still closes the reader, so the file can be written.
+            ss.Close()
+        End Try
         ' The first entry is always enabled after a load, even when the file is empty and nothing
         ' was read.
         Enable(0) = 1

@@ -69,10 +69,10 @@ Public Class MainTests
                            If Not due Then marks((t.DayOfWeek + 3) Mod 7) = "1"c
                            often = New String(marks) & "000000000000"
                            expect = t.Date.AddDays(3) + at.TimeOfDay
-                       Case "1" ' monthly: today's day; once past, the same day next month
+                       Case "1" ' monthly: today's day; once past, that day in the next month that has it
                            at = If(due, t, t.AddSeconds(-1))
                            often = "0000000000000000" & Format(t, "dd") & "0"
-                           expect = at.AddMonths(1)
+                           expect = Enumerable.Range(1, 12).Select(Function(k) at.AddMonths(k)).First(Function(d) d.Day = at.Day)
                        Case "2" ' periodic every 600 s: rings on a multiple after the start, else at the next one
                            at = t.AddSeconds(If(due, -1200, -1450))
                            often = "0000000600" & Format(at.Year - 1900, "000") & Format(at, "MMdd") & "00"
@@ -98,6 +98,12 @@ Public Class MainTests
                            Assert.Equal(-1, f.AlertNumber)
                            Ui.CallPrivate(f, "Timer4_Tick", f, EventArgs.Empty)
                            Assert.Equal("下次闹铃：" & Format(expect, "yyyy-MM-dd HH:mm:ss"), f.ThemedLabel23.Text)
+                           If kind = "0" Then ' a weekly time still ahead today is next today
+                               f.Alert(1) = Format(t.AddMinutes(1), "HHmmss")
+                               Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+                               Ui.CallPrivate(f, "Timer4_Tick", f, EventArgs.Empty)
+                               Assert.Equal("下次闹铃：" & Format(t.AddMinutes(1), "yyyy-MM-dd HH:mm:ss"), f.ThemedLabel23.Text)
+                           End If
                        End If
                    Finally
                        CloseRing()
@@ -154,6 +160,18 @@ Public Class MainTests
                        f.TextBox2.Text = "86400"
                        f.Button1.PerformClick()
                        Assert.Contains("86400", Ui.Dialogs.Last())
+                       ' Pasted text gets past the digit filter: a negative count is refused
+                       ' too, and a fraction of a second is dropped.
+                       Dim shown = Ui.Dialogs.Count
+                       Ui.Answer("OK")
+                       f.Button1.PerformClick()
+                       f.TextBox2.Text = "-5"
+                       f.Button1.PerformClick()
+                       Assert.Equal(shown + 1, Ui.Dialogs.Count)
+                       f.Button1.PerformClick()
+                       f.TextBox2.Text = "59.5"
+                       f.Button1.PerformClick()
+                       Assert.Equal({0, 0, 59}, {f.ComboBox1.SelectedIndex, f.ComboBox2.SelectedIndex, f.ComboBox3.SelectedIndex})
                        f.RadioButton4.Checked = True
                        Dim target = Now.AddHours(-1)
                        f.ComboBox1.SelectedIndex = target.Hour
@@ -180,13 +198,21 @@ Public Class MainTests
         Ui.Run(Sub()
                    Dim f = Ui.MainForm()
                    Dim saved = SaveTasks(f)
+                   ' Mono keeps Environment.OSVersion in its field os.
+                   Dim os = GetType(Environment).GetField("os", BindingFlags.NonPublic Or BindingFlags.Static), real = Environment.OSVersion
                    Try
                        Dim start = Now.AddSeconds(-86)
                        SetTask(f, Format(start, "HHmmss"), "4", Format(start, "yyyyMMdd") & "00000001710")
                        f.Alert(0) = "070000"
                        Windows7.DesktopIntegration.TaskbarHost.Deliver(f, Windows7.DesktopIntegration.Windows7Taskbar.TaskbarButtonCreatedMessage, 0, 0)
                        Assert.Matches("剩余 8[45] / 171 秒", Windows7.DesktopIntegration.JumpListManager.Shown("小闹钟概念版")(0).Title)
+                       ' A later system, such as version 7.0 (10.0 on Windows 10), builds it as well.
+                       os.SetValue(Nothing, New OperatingSystem(real.Platform, New Version(7, 0)))
+                       f.Tip(1) = "7.0"
+                       Ui.CallPrivate(f, "WndProc", Message.Create(f.Handle, Windows7.DesktopIntegration.Windows7Taskbar.TaskbarButtonCreatedMessage, IntPtr.Zero, IntPtr.Zero))
+                       Assert.EndsWith("7.0", Windows7.DesktopIntegration.JumpListManager.Shown("小闹钟概念版")(0).Title)
                    Finally
+                       os.SetValue(Nothing, real)
                        RestoreTasks(f, saved)
                    End Try
                End Sub)
