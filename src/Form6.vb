@@ -247,8 +247,7 @@ Public Class Form6
                 Next
                 Oft &= "000000000000"
             Case 1
-                ' Unused "00" pairs come first and the days follow in descending order, so the
-                ' last pair Form1's scan reads (its day for a later month) is never 00.
+                ' Unused "00" pairs come first and the days follow in descending order.
                 Oft = StrDup((9 - CheckedListBox1.CheckedIndices.Count) * 2, "0")
                 For I As Integer = 30 To 0 Step -1
                     If CheckedListBox1.GetItemChecked(I) Then Oft &= Format(I + 1, "00")

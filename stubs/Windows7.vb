@@ -170,7 +170,7 @@ Namespace Global.Windows7.DesktopIntegration
         Private Shared hook As SendMessageProc
 
         <System.Runtime.InteropServices.UnmanagedFunctionPointer(System.Runtime.InteropServices.CallingConvention.Cdecl)>
-        Friend Delegate Function SendMessageProc(ByVal hwnd As Long, ByVal msg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+        Friend Delegate Function SendMessageProc(ByVal hwnd As Long, ByVal msg As Integer, ByVal wParam As Long, ByVal lParam As Long) As Long
         <System.Runtime.InteropServices.DllImport("user32")>
         Private Shared Sub SetSendMessageHook(ByVal hook As SendMessageProc)
         End Sub
@@ -214,10 +214,10 @@ Namespace Global.Windows7.DesktopIntegration
             Return CType(args(0), System.Windows.Forms.Message).Result.ToInt64()
         End Function
 
-        Private Shared Function SendMessage(ByVal hwnd As Long, ByVal msg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+        Private Shared Function SendMessage(ByVal hwnd As Long, ByVal msg As Integer, ByVal wParam As Long, ByVal lParam As Long) As Long
             Dim window As System.Windows.Forms.Control = System.Windows.Forms.Control.FromHandle(New System.IntPtr(hwnd))
             If window Is Nothing Then Return 0
-            Return Deliver(window, CInt(msg), wParam, lParam)
+            Return Deliver(window, msg, wParam, lParam)
         End Function
 
         ' The taskbar makes a button for each window in it that is shown, and tells the window.

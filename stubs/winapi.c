@@ -19,11 +19,11 @@ int64_t QueryPerformanceCounter(int64_t *count) { *count = boot_ns(); return 1; 
 int64_t QueryPerformanceFrequency(int64_t *freq) { *freq = 1000000000; return 1; }
 uint32_t GetTickCount(void) { return (uint32_t)(boot_ns() / 1000000); }
 
-typedef int64_t (*send_message_fn)(int64_t hwnd, int64_t msg, int64_t wparam, int64_t lparam);
+typedef int64_t (*send_message_fn)(int64_t hwnd, uint32_t msg, int64_t wparam, int64_t lparam);
 static send_message_fn send_message_hook;
 
 void SetSendMessageHook(send_message_fn hook) { send_message_hook = hook; }
-int64_t SendMessageA(int64_t hwnd, int64_t msg, int64_t wparam, int64_t lparam)
+int64_t SendMessageA(int64_t hwnd, uint32_t msg, int64_t wparam, int64_t lparam)
 {
     return send_message_hook ? send_message_hook(hwnd, msg, wparam, lparam) : 0;
 }
