@@ -1108,4 +1108,50 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents 工具TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 程序配置CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 任务编辑器MToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 闹钟实用工具箱BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 网络对时NToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 窗口透明度设置TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助主题HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 意见反馈ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 关于小闹钟AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button2 As VistaControls.Button
+    Friend WithEvents Button3 As VistaControls.Button
+    Friend WithEvents ThemedLabel5 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ThemedLabel6 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CommandLink1 As VistaControls.CommandLink
+    Friend WithEvents TrackBar3 As System.Windows.Forms.TrackBar
+    Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents ThemedLabel7 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ThemedLabel8 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ThemedLabel10 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ThemedLabel9 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ProgressBar1 As VistaControls.ProgressBar
+    Friend WithEvents ProgressBar2 As VistaControls.ProgressBar
+    Friend WithEvents ProgressBar3 As VistaControls.ProgressBar
+    Friend WithEvents ThemedLabel16 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents ThemedLabel17 As VistaControls.ThemeText.ThemedLabel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 显示主界面ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 程序配置ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 任务编辑器ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 闹钟实用工具箱ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 重置窗口透明度ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 帮助主题ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

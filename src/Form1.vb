@@ -8,6 +8,9 @@ Imports System.ComponentModel
 Imports VistaControls.Dwm
 Imports WMPLib
 Imports Windows7.DesktopIntegration
+Imports ClockNet.Tools
+Imports AxWMPLib
+Imports System.Security.Cryptography
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
