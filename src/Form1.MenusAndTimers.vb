@@ -485,12 +485,12 @@ EndEvent:
 		End If
 	End Sub
 
-	Public Sub TellTip(ByVal _tmpstr As String)
-		tmpStr = _tmpstr
+	Public Sub TellTip(ByVal TipText As String)
+		SpeechText = TipText
 		' The first installed voice is always used. The Async flag returns at once while speech
 		' goes on.
 		MyVoice.Voice = MyVoice.GetVoices.Item(0)
-		MyVoice.Speak(tmpStr, SpeechLib.SpeechVoiceSpeakFlags.SVSFlagsAsync)
+		MyVoice.Speak(SpeechText, SpeechLib.SpeechVoiceSpeakFlags.SVSFlagsAsync)
 	End Sub
 
 	Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged

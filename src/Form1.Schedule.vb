@@ -15,7 +15,7 @@ Partial Public Class Form1
         Dim J As Integer
         Dim K As Integer
         Dim L As Integer
-        Dim Deg As Integer
+        Dim DayPos As Integer
         Dim DayDate As Date
         SoonTime = Nothing
         ' Alarms are compared with this shifted time, not the clock, so they fire early by
@@ -42,30 +42,30 @@ Partial Public Class Form1
                     ' If Telled is already set at the hour, this hour is silent and the flag is
                     ' cleared, so the next hour speaks.
                     If Not Telled Then
-                        tmpStr = "3现在时间，"
+                        SpeechText = "3现在时间，"
                         ' Settings(2) char 15 = 1 selects the 24-hour form. Otherwise the 12-hour
                         ' hour is used with a part-of-day word chosen from Now.Hour.
                         If Val(Trim(Mid(Settings(2), 15, 1))) = 1 Then
-                            tmpStr = tmpStr & Format(Now, "HH") & "点"
+                            SpeechText = SpeechText & Format(Now, "HH") & "点"
                         Else
                             If Now.Hour < 12 Then
-                                tmpStr = tmpStr & "上午"
+                                SpeechText = SpeechText & "上午"
                             Else
                                 If Now.Hour = 12 Then
-                                    tmpStr = tmpStr & "中午"
+                                    SpeechText = SpeechText & "中午"
                                 Else
-                                    tmpStr = tmpStr & "下午"
+                                    SpeechText = SpeechText & "下午"
                                 End If
                             End If
                             ' Val drops the leading zero, and Str adds a leading space, so "07"
                             ' becomes " 7".
-                            tmpStr = tmpStr & Str(Val(Format(Now, "hh"))) & "点"
+                            SpeechText = SpeechText & Str(Val(Format(Now, "hh"))) & "点"
                         End If
-                        tmpStr = tmpStr & "整"
+                        SpeechText = SpeechText & "整"
                         ' The first installed voice is chosen on every announcement.
                         MyVoice.Voice = MyVoice.GetVoices(String.Empty, String.Empty).Item(0)
                         ' Async speech keeps the tick from blocking while the sentence is spoken.
-                        MyVoice.Speak(tmpStr, SpeechLib.SpeechVoiceSpeakFlags.SVSFlagsAsync)
+                        MyVoice.Speak(SpeechText, SpeechLib.SpeechVoiceSpeakFlags.SVSFlagsAsync)
                         Telled = True
                     Else
                         Telled = False
@@ -121,27 +121,27 @@ Partial Public Class Form1
                                             AlertNumber = J
                                             Form2.Show()
                                         Else
-                                            SoGetMe = Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
-                                            If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 Then
-                                                If DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                                    SoonTime = SoGetMe
+                                            CandidateTime = Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
+                                            If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 Then
+                                                If DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                                    SoonTime = CandidateTime
                                                     Soon = J
                                                 Else
                                                     ' This finds the next enabled weekday after today,
                                                     ' wrapping the mask index. On a Saturday (DayOfWeek
-                                                    ' 6), K = 1 gives ik = 8, which wraps to 1 (Sunday).
+                                                    ' 6), K = 1 gives WeekdayIndex = 8, which wraps to 1 (Sunday).
                                                     ' K = 7 lands on today's weekday next week.
                                                     For K = 1 To 7
-                                                        ik = CompleteDateAddTime.DayOfWeek + 1 + K
-                                                        If ik > 7 Then ik = ik - 7
-                                                        If Mid(Often(J), ik, 1) = 1 Then
+                                                        WeekdayIndex = CompleteDateAddTime.DayOfWeek + 1 + K
+                                                        If WeekdayIndex > 7 Then WeekdayIndex = WeekdayIndex - 7
+                                                        If Mid(Often(J), WeekdayIndex, 1) = 1 Then
                                                             AddDay = K
                                                             Exit For
                                                         End If
                                                     Next
-                                                    SoGetMe = DateAdd(DateInterval.Day, K, CDate(Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)))
-                                                    If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                                        SoonTime = SoGetMe
+                                                    CandidateTime = DateAdd(DateInterval.Day, K, CDate(Format(CompleteDateAddTime, "yyyy-MM-dd ") & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)))
+                                                    If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                                        SoonTime = CandidateTime
                                                         Soon = J
                                                     End If
                                                 End If
@@ -156,11 +156,11 @@ Partial Public Class Form1
                                     ' at chars 1, 3, …, 17. Before(0) ends as the smallest listed
                                     ' day still to ring this month (today until its time), or 0 if
                                     ' there is none; Before(1) as the smallest listed day.
-                                    For Deg = 1 To 18 Step 2
-                                        If Val(Mid(Often(J), Deg, 2)) < Before(0) Or Before(0) = 0 Then
-                                            If (Val(Mid(Often(J), Deg, 2)) > CompleteDateAddTime.Day Or Val(Mid(Often(J), Deg, 2)) = CompleteDateAddTime.Day And Format(CompleteDateAddTime, "HHmmss") <= Alert(J)) And Val(Mid(Often(J), Deg, 2)) <= Date.DaysInMonth(CompleteDateAddTime.Year, CompleteDateAddTime.Month) Then Before(0) = Val(Mid(Often(J), Deg, 2))
+                                    For DayPos = 1 To 18 Step 2
+                                        If Val(Mid(Often(J), DayPos, 2)) < Before(0) Or Before(0) = 0 Then
+                                            If (Val(Mid(Often(J), DayPos, 2)) > CompleteDateAddTime.Day Or Val(Mid(Often(J), DayPos, 2)) = CompleteDateAddTime.Day And Format(CompleteDateAddTime, "HHmmss") <= Alert(J)) And Val(Mid(Often(J), DayPos, 2)) <= Date.DaysInMonth(CompleteDateAddTime.Year, CompleteDateAddTime.Month) Then Before(0) = Val(Mid(Often(J), DayPos, 2))
                                         End If
-                                        If Val(Mid(Often(J), Deg, 2)) > 0 And (Val(Mid(Often(J), Deg, 2)) < Before(1) Or Before(1) = 0) Then Before(1) = Val(Mid(Often(J), Deg, 2))
+                                        If Val(Mid(Often(J), DayPos, 2)) > 0 And (Val(Mid(Often(J), DayPos, 2)) < Before(1) Or Before(1) = 0) Then Before(1) = Val(Mid(Often(J), DayPos, 2))
                                     Next
 
                                     If Before(0) = CompleteDateAddTime.Day AndAlso Format(CompleteDateAddTime, "HH") & Format(CompleteDateAddTime, "mm") & Format(CompleteDateAddTime, "ss") = Alert(J) Then
@@ -175,7 +175,7 @@ Partial Public Class Form1
                                     Else
                                         If Before(0) >= CompleteDateAddTime.Day Then
                                             If Before(0) <= Date.DaysInMonth(CompleteDateAddTime.Year, CompleteDateAddTime.Month) Then
-                                                SoGetMe = CompleteDateAddTime.Year & "-" & CompleteDateAddTime.Month & "-" & Before(0) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
+                                                CandidateTime = CompleteDateAddTime.Year & "-" & CompleteDateAddTime.Month & "-" & Before(0) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
                                             End If
                                         Else
                                             ' This looks up to 12 months ahead for the first month
@@ -184,18 +184,18 @@ Partial Public Class Form1
                                             For L = 1 To 12
                                                 DayDate = DateAdd(DateInterval.Month, L, CompleteDateAddTime)
                                                 If Before(1) <= Date.DaysInMonth(DayDate.Year, DayDate.Month) Then
-                                                    SoGetMe = DayDate.Year & "-" & DayDate.Month & "-" & Before(1) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
+                                                    CandidateTime = DayDate.Year & "-" & DayDate.Month & "-" & Before(1) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
                                                     Exit For
                                                 End If
                                             Next
                                         End If
                                         ' If the built date has already passed, the alarm moves to
                                         ' the same day of the following month.
-                                        If DateDiff(DateInterval.Second, SoGetMe, CompleteDateAddTime) > 0 Then SoGetMe = DateAdd(DateInterval.Month, 1, SoGetMe)
+                                        If DateDiff(DateInterval.Second, CandidateTime, CompleteDateAddTime) > 0 Then CandidateTime = DateAdd(DateInterval.Month, 1, CandidateTime)
                                         ' And binds before Or, so an empty SoonTime takes the
                                         ' candidate without the future check.
-                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                            SoonTime = SoGetMe
+                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                            SoonTime = CandidateTime
                                             Soon = J
                                         End If
                                     End If
@@ -204,13 +204,13 @@ Partial Public Class Form1
                                     ' chars 1-10, the year minus 1900 in 11-13, the month in 14-15
                                     ' and the day in 16-17. The start time comes from Alert. A
                                     ' stored year of 120 means 2020.
-                                    SoGetMe = Trim(Str(Val(Mid(Often(J), 11, 3)) + 1900)) & "-" & Trim(Mid(Often(J), 14, 2)) & "-" & Trim(Mid(Often(J), 16, 2)) & " " & Trim(Mid(Alert(J), 1, 2)) & ":" & Trim(Mid(Alert(J), 3, 2)) & ":" & Trim(Mid(Alert(J), 5, 2))
+                                    CandidateTime = Trim(Str(Val(Mid(Often(J), 11, 3)) + 1900)) & "-" & Trim(Mid(Often(J), 14, 2)) & "-" & Trim(Mid(Often(J), 16, 2)) & " " & Trim(Mid(Alert(J), 1, 2)) & ":" & Trim(Mid(Alert(J), 3, 2)) & ":" & Trim(Mid(Alert(J), 5, 2))
                                     ' An interval alarm fires only after its start instant has
-                                    ' passed (DiffDate > 0) and only when the elapsed seconds are
+                                    ' passed (Elapsed > 0) and only when the elapsed seconds are
                                     ' an exact multiple of the interval.
-                                    DiffDate = DateDiff(DateInterval.Second, SoGetMe, CompleteDateAddTime)
-                                    If DiffDate > 0 Then
-                                        If DiffDate Mod Val(Mid(Often(J), 1, 10)) = 0 Then
+                                    Elapsed = DateDiff(DateInterval.Second, CandidateTime, CompleteDateAddTime)
+                                    If Elapsed > 0 Then
+                                        If Elapsed Mod Val(Mid(Often(J), 1, 10)) = 0 Then
                                             If My.Application.OpenForms(Form2.ToString()) Is Nothing = False And Val(Mid(Settings(0), 2, 1)) Then
                                                 If Not Alert(Form2.MeAlertI) = Alert(J) Then
                                                     Form3.Close()
@@ -223,14 +223,14 @@ Partial Public Class Form1
                                             ' Rebuilding the time from its parts keeps whole
                                             ' seconds only, so the next-firing time carries no
                                             ' fraction of a second.
-                                            SoGetMe = CompleteDateAddTime.Year & "-" & CompleteDateAddTime.Month & "-" & CompleteDateAddTime.Day & " " & CompleteDateAddTime.Hour & ":" & CompleteDateAddTime.Minute & ":" & CompleteDateAddTime.Second
+                                            CandidateTime = CompleteDateAddTime.Year & "-" & CompleteDateAddTime.Month & "-" & CompleteDateAddTime.Day & " " & CompleteDateAddTime.Hour & ":" & CompleteDateAddTime.Minute & ":" & CompleteDateAddTime.Second
                                             ' The next interval firing is now plus the interval
                                             ' minus the elapsed remainder. For example, an
                                             ' interval of 600 with 1450 s elapsed gives 1450 Mod
                                             ' 600 = 250, so the next firing is 350 s away.
-                                            SoGetMe = DateAdd(DateInterval.Second, Val(Mid(Often(J), 1, 10)) - Floor(DiffDate Mod Val(Mid(Often(J), 1, 10))), SoGetMe)
-                                            If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                                SoonTime = SoGetMe
+                                            CandidateTime = DateAdd(DateInterval.Second, Val(Mid(Often(J), 1, 10)) - Floor(Elapsed Mod Val(Mid(Often(J), 1, 10))), CandidateTime)
+                                            If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                                SoonTime = CandidateTime
                                                 Soon = J
                                             End If
                                         End If
@@ -249,9 +249,9 @@ Partial Public Class Form1
                                         AlertNumber = J
                                         Form2.Show()
                                     Else
-                                        SoGetMe = Val(Mid(Often(J), 5, 3)) + 1900 & "-" & Trim(Mid(Often(J), 8, 2)) & "-" & Trim(Mid(Often(J), 10, 2)) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
-                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                            SoonTime = SoGetMe
+                                        CandidateTime = Val(Mid(Often(J), 5, 3)) + 1900 & "-" & Trim(Mid(Often(J), 8, 2)) & "-" & Trim(Mid(Often(J), 10, 2)) & " " & Mid(Alert(J), 1, 2) & ":" & Mid(Alert(J), 3, 2) & ":" & Mid(Alert(J), 5, 2)
+                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                            SoonTime = CandidateTime
                                             Soon = J
                                         End If
                                     End If
@@ -271,9 +271,9 @@ Partial Public Class Form1
                                         AlertNumber = J
                                         Form2.Show()
                                     Else
-                                        SoGetMe = DateAdd(DateInterval.Second, DateDiff(DateInterval.Second, CompleteDateAddTime, FreqFour), CompleteDateAddTime)
-                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, SoGetMe) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, SoGetMe) > 0 Then
-                                            SoonTime = SoGetMe
+                                        CandidateTime = DateAdd(DateInterval.Second, DateDiff(DateInterval.Second, CompleteDateAddTime, FreqFour), CompleteDateAddTime)
+                                        If SoonTime = Nothing Or DateDiff(DateInterval.Second, SoonTime, CandidateTime) < 0 And DateDiff(DateInterval.Second, CompleteDateAddTime, CandidateTime) > 0 Then
+                                            SoonTime = CandidateTime
                                             Soon = J
                                         End If
                                     End If

@@ -191,7 +191,7 @@ Partial Public Class Form1
     ''' is not registered, the COMException is raised from New, before any control exists.
     ''' </summary>
     Public MyVoice As SpVoice = New SpVoiceClass
-    Dim tmpStr As String
+    Dim SpeechText As String
     Dim Telled As Boolean = False
     Dim LastAeroState As Boolean
     Public BuildTime As String = "20100810-1237"
@@ -204,9 +204,9 @@ Partial Public Class Form1
     Dim FreqFour As Date
     Dim CompleteDateAddTime As Date
     Dim AddDay As Integer
-    Dim SoGetMe As Date
-    Dim ik As Integer
-    Dim DiffDate As Integer
+    Dim CandidateTime As Date
+    Dim WeekdayIndex As Integer
+    Dim Elapsed As Integer
     Dim TanShuiRemain As Integer
     Dim DisplayStyle As Boolean = True
     Dim NextString As String

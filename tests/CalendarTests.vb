@@ -159,7 +159,7 @@ Public Class CalendarTests
                    Dim n = Now
                    f.ReportTime()
                    f1.Settings(2) = saved
-                   Dim spoken = GetType(ClockNet.Form1).GetField("tmpStr", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f1)
+                   Dim spoken = GetType(ClockNet.Form1).GetField("SpeechText", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f1)
                    Dim lunar = f.GetYLDate(n.Year, n.Month, n.Day, False, 4, False)
                    Dim hour12 = If(n.Hour < 12, "上午", If(n.Hour = 12, "中午", "下午")) & Format(n, "%h") & "点，"
                    Dim expected = {"今天是" & n.Year & "年" & n.Month & "月" & n.Day & "日星期" & "日一二三四五六"(n.DayOfWeek) & "，",
