@@ -114,35 +114,35 @@ EndEvent:
 	End Sub
 
 	''' <summary>
-	''' Polls DWM composition. When composition turns off it records which forms are open in Form().
+	''' Polls DWM composition. When composition turns off it records which forms are open in ReopenForm().
 	''' When it returns, glass is reapplied and those forms are shown once.
 	''' </summary>
 	Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
 		Dim dwmEnabled As Boolean = False
 		DwmIsCompositionEnabled(dwmEnabled)
 		If dwmEnabled Then
-			' Form(0) marks that glass is already on the main window, so the restore block runs
+			' ReopenForm(0) marks that glass is already on the main window, so the restore block runs
 			' once per return of composition, not on every tick.
-			If Form(0) <> True Then
+			If ReopenForm(0) <> True Then
 				VistaControls.Dwm.DwmManager.EnableGlassSheet(Me)
 				Invalidate()
 				Show()
 
-				If Form(1) Then
+				If ReopenForm(1) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form2)
 					Form2.Invalidate()
 					Form2.Show()
 				End If
 
-				If Form(3) Then
+				If ReopenForm(3) Then
 					VistaControls.Dwm.DwmManager.EnableGlassFrame(Form4, New VistaControls.Dwm.Margins(30, 30, Form4.ClientSize.Height - 50, 10))
 					Form4.Invalidate()
 					Form4.Show()
 				End If
 
-				If Form(4) Then
+				If ReopenForm(4) Then
 					VistaControls.Dwm.DwmManager.EnableGlassFrame(Form5, New VistaControls.Dwm.Margins(10, 10, 80, 34))
-					If Form(5) Then
+					If ReopenForm(5) Then
 						VistaControls.Dwm.DwmManager.EnableGlassFrame(Form6, New VistaControls.Dwm.Margins(10, 10, 8, 50))
 						Form6.Invalidate()
 						Form6.Show()
@@ -156,106 +156,106 @@ EndEvent:
 					End If
 				End If
 
-				If Form(7) Then
+				If ReopenForm(7) Then
 					VistaControls.Dwm.DwmManager.EnableGlassFrame(Form8, New VistaControls.Dwm.Margins(10, 10, Form8.ClientSize.Height - 100, 10))
 					Form8.Invalidate()
 					Form8.Show()
 				End If
 
-				If Form(8) Then
+				If ReopenForm(8) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form9)
 					Form9.Invalidate()
 					Form9.Show()
 				End If
 
-				If Form(10) Then
+				If ReopenForm(10) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form11)
 					Form11.Invalidate()
 					Form11.Show()
 				End If
 
-				If Form(11) Then
+				If ReopenForm(11) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form12)
 					Form12.Invalidate()
 					Form12.Show()
 				End If
 
-				If Form(12) Then
+				If ReopenForm(12) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form13)
 					Form13.Invalidate()
 					Form13.Show()
 				End If
 
-				If Form(13) Then
+				If ReopenForm(13) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form14)
 					Form14.Invalidate()
 					Form14.Show()
 				End If
 
-				If Form(14) Then
+				If ReopenForm(14) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form16)
 					Form16.Invalidate()
 					Form16.Show()
 				End If
 
-				If Form(15) Then
+				If ReopenForm(15) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form18)
 					Form18.Invalidate()
 					Form18.Show()
 				End If
 
-				If Form(16) Then
+				If ReopenForm(16) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form19)
 					Form19.Invalidate()
 					Form19.Show()
 				End If
 
-				If Form(17) Then
+				If ReopenForm(17) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(AboutBox1)
 					AboutBox1.Invalidate()
 					AboutBox1.Show()
 				End If
 
-				If Form(18) Then
+				If ReopenForm(18) Then
 					VistaControls.Dwm.DwmManager.EnableGlassSheet(Form20)
 					Form20.Invalidate()
 					Form20.Show()
 				End If
 
-				Form(0) = True
+				ReopenForm(0) = True
 			End If
 			LastAeroState = True
 		Else
-			Form(0) = False
+			ReopenForm(0) = False
 
 			' Form2 is recorded for restore only if it is open and the value read from Settings(0)
 			' gives 0.
 			If (Form2.IAmOpened = True) AndAlso (Val(Mid(Settings(0), 2, 1)) = 0) Then
-				Form(1) = True
+				ReopenForm(1) = True
 			End If
 
-			If My.Application.OpenForms("Form4") IsNot Nothing Then Form(3) = True
-			If My.Application.OpenForms("Form5") IsNot Nothing Then Form(4) = True
-			If My.Application.OpenForms("Form6") IsNot Nothing Then Form(5) = True
-			If My.Application.OpenForms("Form8") IsNot Nothing Then Form(7) = True
-			If My.Application.OpenForms("Form9") IsNot Nothing Then Form(8) = True
+			If My.Application.OpenForms("Form4") IsNot Nothing Then ReopenForm(3) = True
+			If My.Application.OpenForms("Form5") IsNot Nothing Then ReopenForm(4) = True
+			If My.Application.OpenForms("Form6") IsNot Nothing Then ReopenForm(5) = True
+			If My.Application.OpenForms("Form8") IsNot Nothing Then ReopenForm(7) = True
+			If My.Application.OpenForms("Form9") IsNot Nothing Then ReopenForm(8) = True
 			' Form11 is closed while composition is off and reopened by the restore block above.
 			' Form19 below is handled the same way.
 			If My.Application.OpenForms("Form11") IsNot Nothing Then
 				Form11.Close()
-				Form(10) = True
+				ReopenForm(10) = True
 			End If
-			If My.Application.OpenForms("Form12") IsNot Nothing Then Form(11) = True
-			If My.Application.OpenForms("Form13") IsNot Nothing Then Form(12) = True
-			If My.Application.OpenForms("Form14") IsNot Nothing Then Form(13) = True
-			If My.Application.OpenForms("Form16") IsNot Nothing Then Form(14) = True
-			If My.Application.OpenForms("Form18") IsNot Nothing Then Form(15) = True
+			If My.Application.OpenForms("Form12") IsNot Nothing Then ReopenForm(11) = True
+			If My.Application.OpenForms("Form13") IsNot Nothing Then ReopenForm(12) = True
+			If My.Application.OpenForms("Form14") IsNot Nothing Then ReopenForm(13) = True
+			If My.Application.OpenForms("Form16") IsNot Nothing Then ReopenForm(14) = True
+			If My.Application.OpenForms("Form18") IsNot Nothing Then ReopenForm(15) = True
 			If My.Application.OpenForms("Form19") IsNot Nothing Then
 				Form19.Close()
-				Form(16) = True
+				ReopenForm(16) = True
 			End If
-			If My.Application.OpenForms("AboutBox1") IsNot Nothing Then Form(17) = True
-			If My.Application.OpenForms("Form20") IsNot Nothing Then Form(18) = True
+			If My.Application.OpenForms("AboutBox1") IsNot Nothing Then ReopenForm(17) = True
+			If My.Application.OpenForms("Form20") IsNot Nothing Then ReopenForm(18) = True
 
 			' The balloon appears only on the tick where composition goes from on to off. The next
 			' off tick clears AeroShutdownTipped, because LastAeroState is then False.

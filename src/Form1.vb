@@ -159,7 +159,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Nineteen flags, indexes 0 to 18.
     ''' </summary>
-    Private Form(18) As Boolean
+    Private ReopenForm(18) As Boolean
     Private SoonTime As Date
     ''' <summary>
     ''' -1 lies outside any zero-based array index, so it cannot be mistaken for a real position.
