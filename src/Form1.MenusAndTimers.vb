@@ -68,7 +68,7 @@ EE:
 		Form5.Show()
 	End Sub
 
-	Private Sub 日期时间计算器DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 闹钟实用工具箱BToolStripMenuItem.Click
+	Private Sub 闹钟实用工具箱BToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 闹钟实用工具箱BToolStripMenuItem.Click
 		Form8.Show()
 	End Sub
 

@@ -394,28 +394,28 @@ L0:
 
     Public Sub RealSave(ByVal strFilePath As String)
         Dim Range As Integer
-        Dim t As Integer
+        Dim LineCount As Integer
         Dim TaskString As String
         Dim sr As System.IO.StreamReader
         Dim sw As System.IO.StreamWriter
-        Dim Lists As String = ""
+        Dim Line As String = ""
 
-        t = 0
+        LineCount = 0
 
         ' The file must already exist, because it is read before it is rewritten.
         sr = New System.IO.StreamReader(strFilePath)
 
-        ' The count includes the final Nothing read, so t equals the number of lines plus 1, and t
-        ' = 1 means the file is empty.
-        While Not IsNothing(Lists)
-            Lists = sr.ReadLine
-            t = t + 1
+        ' The count includes the final Nothing read, so LineCount equals the number of lines plus 1,
+        ' and LineCount = 1 means the file is empty.
+        While Not IsNothing(Line)
+            Line = sr.ReadLine
+            LineCount = LineCount + 1
         End While
         sr.Close()
 
         sw = New System.IO.StreamWriter(strFilePath, False)
 
-        If t = 1 Then
+        If LineCount = 1 Then
             Range = Alert.Length - 1
         Else
             ' After ReadTask the arrays hold one unused slot at the end, which is skipped here.
@@ -458,72 +458,72 @@ L0:
     End Function
 
     Private Sub ReadTask()
-        Dim TaskDB2 As String
+        Dim ReadOrderAndPicture As String
         Dim TaskString As String
-        Dim Count2 As Integer
-        Dim Lists As String = ""
+        Dim LineCount As Integer
+        Dim Line As String = ""
         Dim sr As StreamReader
         Dim ss As StreamReader
 
-        Dim t_reader As String
+        Dim ExecFields As String
 
-        Count2 = 0
+        LineCount = 0
         ' Two readers are opened on the same file: the first only counts lines, and the second
         ' parses them.
         sr = New StreamReader(Application.StartupPath + "\Task.db")
 
         ss = New StreamReader(Application.StartupPath + "\Task.db")
 
-        While Not IsNothing(Lists)
-            Lists = sr.ReadLine
-            Count2 = Count2 + 1
+        While Not IsNothing(Line)
+            Line = sr.ReadLine
+            LineCount = LineCount + 1
         End While
         sr.Close()
 
         ' The arrays get one element more than the file has lines, so the last slot stays empty.
         ' RealSave depends on this when it chooses its range.
-        ReDim Alert(Count2 - 1)
-        ReDim Tip(Count2 - 1)
+        ReDim Alert(LineCount - 1)
+        ReDim Tip(LineCount - 1)
 
-        ReDim MusicPath(Count2 - 1)
-        ReDim LoopTime(Count2 - 1)
-        ReDim Often(Count2 - 1)
-        ReDim Enable(Count2 - 1)
-        ReDim FreqType(Count2 - 1)
-        ReDim IsAutoX(Count2 - 1)
-        ReDim AutoCloseTime(Count2 - 1)
-        ReDim IsExec(Count2 - 1)
-        ReDim ExecPath(Count2 - 1)
-        ReDim TReadOrder(Count2 - 1)
-        ReDim PicturePath(Count2 - 1)
+        ReDim MusicPath(LineCount - 1)
+        ReDim LoopTime(LineCount - 1)
+        ReDim Often(LineCount - 1)
+        ReDim Enable(LineCount - 1)
+        ReDim FreqType(LineCount - 1)
+        ReDim IsAutoX(LineCount - 1)
+        ReDim AutoCloseTime(LineCount - 1)
+        ReDim IsExec(LineCount - 1)
+        ReDim ExecPath(LineCount - 1)
+        ReDim TReadOrder(LineCount - 1)
+        ReDim PicturePath(LineCount - 1)
 
         Try
-            For Loop1 = 1 To Count2 - 1
+            For LineNo = 1 To LineCount - 1
                 TaskString = ss.ReadLine
                 ' "A|" is split without a limit, so any text after a second "A|" is lost. A line
                 ' without it raises an index error.
-                TaskDB2 = Split(TaskString, "A|")(1)
+                ReadOrderAndPicture = Split(TaskString, "A|")(1)
                 TaskString = Split(TaskString, "A|")(0)
-                Dim CountDown2() As String = Split(TaskString, "P|", 2)
-                Dim FileName2() As String = Split(CountDown2(1), "Q|", 2)
-                Dim FileName3() As String = Split(FileName2(1), "R|", 2)
-                FileName2(1) = FileName3(0)
-                t_reader = FileName3(1)
-                Enable(Loop1 - 1) = Mid(CountDown2(0), 1, 1)
-                Alert(Loop1 - 1) = Mid(CountDown2(0), 2, 6)
-                Tip(Loop1 - 1) = FileName2(0)
-                FreqType(Loop1 - 1) = Mid(CountDown2(0), 8, 1)
-                Often(Loop1 - 1) = Mid(CountDown2(0), 9, 19)
-                MusicPath(Loop1 - 1) = FileName2(1)
-                LoopTime(Loop1 - 1) = Mid(CountDown2(0), 28)
-                IsAutoX(Loop1 - 1) = Val(Mid(t_reader, 1, 1))
-                AutoCloseTime(Loop1 - 1) = Mid(t_reader, 2, 2)
-                IsExec(Loop1 - 1) = Val(Mid(t_reader, 4, 1))
-                ExecPath(Loop1 - 1) = Mid(t_reader, 5)
-                TReadOrder(Loop1 - 1) = Mid(TaskDB2, 1, 1)
-                PicturePath(Loop1 - 1) = Mid(TaskDB2, 2)
+                Dim Parts() As String = Split(TaskString, "P|", 2)
+                Dim TipParts() As String = Split(Parts(1), "Q|", 2)
+                Dim MusicParts() As String = Split(TipParts(1), "R|", 2)
+                TipParts(1) = MusicParts(0)
+                ExecFields = MusicParts(1)
+                Enable(LineNo - 1) = Mid(Parts(0), 1, 1)
+                Alert(LineNo - 1) = Mid(Parts(0), 2, 6)
+                Tip(LineNo - 1) = TipParts(0)
+                FreqType(LineNo - 1) = Mid(Parts(0), 8, 1)
+                Often(LineNo - 1) = Mid(Parts(0), 9, 19)
+                MusicPath(LineNo - 1) = TipParts(1)
+                LoopTime(LineNo - 1) = Mid(Parts(0), 28)
+                IsAutoX(LineNo - 1) = Val(Mid(ExecFields, 1, 1))
+                AutoCloseTime(LineNo - 1) = Mid(ExecFields, 2, 2)
+                IsExec(LineNo - 1) = Val(Mid(ExecFields, 4, 1))
+                ExecPath(LineNo - 1) = Mid(ExecFields, 5)
+                TReadOrder(LineNo - 1) = Mid(ReadOrderAndPicture, 1, 1)
+                PicturePath(LineNo - 1) = Mid(ReadOrderAndPicture, 2)
 
-            Next Loop1
+            Next LineNo
         Finally
             ' A line that does not parse still closes the reader, so the file can be written.
             ss.Close()
