@@ -33,7 +33,6 @@ Partial Public Class Form1
 		' the same tokens, so a setting that contains such a token would shift the fields.
 		SW.WriteLine(Settings(0) & "P|" & Settings(1) & "Q|" & Settings(2) & "K|" & Settings(3) & "Z|" & Settings(4) & "M|" & Settings(5))
 		SW.Close()
-		SW = Nothing
 		DisplayString = "  程序设置已保存！"
 		NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
 		NotifyIcon1.BalloonTipTitle = "设置保存成功"
@@ -99,11 +98,11 @@ EndEvent:
 		Else
 			' A Date equal to Nothing means no alarm is set. The label is also blanked during the
 			' final second before SoonTime.
-			If (CType(SoonTime, Date) <> Nothing) And (DateDiff(DateInterval.Second, Now(), SoonTime) > 1) Then
+			If (SoonTime <> Nothing) And (DateDiff(DateInterval.Second, Now(), SoonTime) > 1) Then
 				If (DisplayStyle = True) Then
 					ThemedLabel23.Text = "下次闹铃：" & Format(SoonCache, "yyyy-MM-dd HH:mm:ss")
 				Else
-					ThemedLabel23.Text = "下次闹铃：剩余 " & CStr(DateDiff(DateInterval.Second, Now(), SoonTime)) & " 秒"
+					ThemedLabel23.Text = "下次闹铃：剩余 " & DateDiff(DateInterval.Second, Now(), SoonTime) & " 秒"
 				End If
 				NextString = "下次：" & Format(SoonCache, "HH:mm MM-dd")
 			Else
@@ -326,11 +325,9 @@ EndEvent:
 	End Sub
 
 	Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
-		Dim tmpAsc As Integer
 		' Only digits 48 to 57 and backspace 8 get through. Text pasted into the box does not
 		' raise KeyPress.
-		tmpAsc = Asc(e.KeyChar)
-		Select Case tmpAsc
+		Select Case Asc(e.KeyChar)
 			Case 48 To 57
 				e.Handled = False
 			Case 8 '退格

@@ -38,7 +38,7 @@ Partial Public Class Form1
         ThemedLabel5.Text = "  " & Format(Now, "yyyy") & "年" & Format(Now, "m") & " " & Format(Now, "dddd") & " " & Format(Now, "HH") & ":" & Format(Now, "mm") & ":" & Format(Now, "ss")
     End Sub
     Private Sub TextBox4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.MouseHover
-        Call ShowTip()
+        ShowTip()
 
         ThemedLabel5.Text = "  此处填写自定义闹铃提示语。"
     End Sub
@@ -133,7 +133,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ProgressBar1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressBar3.MouseHover, ProgressBar2.MouseHover, ProgressBar1.MouseHover
-        Call ShowTip()
+        ShowTip()
 
         If Me.Height < 200 Then
             ThemedLabel5.Text = "  点击进入详细设置。"

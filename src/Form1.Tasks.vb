@@ -431,9 +431,9 @@ L0:
             ' ReadTask reads this part by position: Enable at 1, Alert at 2–7, FreqType at 8,
             ' Often at 9–27, and LoopTime from 28. So Enable and FreqType must each be one
             ' character, and Often must be exactly 19.
-            TaskString = TaskString & Trim(Str(Enable(i))) & "" & Alert(i) & ""
-            TaskString = TaskString & FreqType(i) & "" & Often(i)
-            TaskString = TaskString & "" & Trim(Str(LoopTime(i))) & "P|"
+            TaskString = TaskString & Trim(Str(Enable(i))) & Alert(i)
+            TaskString = TaskString & FreqType(i) & Often(i)
+            TaskString = TaskString & Trim(Str(LoopTime(i))) & "P|"
             ' Tip and paths must not contain "P|", "Q|", "R|" or "A|", or ReadTask will split the
             ' record in the wrong place. StrConv Narrow turns full-width characters into
             ' half-width ones.
@@ -449,7 +449,6 @@ L0:
         Next i
 
         sw.Close()
-        sw = Nothing
 
     End Sub
 
@@ -596,8 +595,7 @@ L0:
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        Dim keyascii As Integer = Asc(e.KeyChar)
-        Select Case keyascii
+        Select Case Asc(e.KeyChar)
             ' Only digits and backspace get through. Pasted text still reaches TextChanged.
             Case 48 To 57    '数字
                 e.Handled = False
