@@ -574,8 +574,7 @@ L0:
         End If
         Retval = ofdMusic.ShowDialog()
 
-        ' 1 and 6 are DialogResult.OK and DialogResult.Yes.
-        If Retval = 1 Or Retval = 6 Then
+        If Retval = DialogResult.OK Or Retval = DialogResult.Yes Then
             ThemedLabel20.Text = ofdMusic.FileName
             MusicPath(0) = ThemedLabel20.Text
         Else
@@ -613,7 +612,7 @@ L0:
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         ' A tenth digit replaces the entry with Int32's maximum, so LoopTime always fits an
         ' Integer.
-        If Val(TextBox1.Text) > 2147483647 Or Len(TextBox1.Text) > 9 Then
+        If Val(TextBox1.Text) > Integer.MaxValue Or Len(TextBox1.Text) > 9 Then
             TextBox1.Text = "2147483647"
         End If
         ThemedLabel21.Text = TextBox1.Text
