@@ -52,7 +52,7 @@ Public Class Form2
             ' Each LenC unit gets 15 pixels. For example, 30 Chinese characters give LenC 60, so
             ' the label is 900 pixels wide. It starts just past the right edge for the scroll in
             ' Timer2.
-            Me.ThemedLabel1.Width = Int(15 * LenC(Form1.Tip(MeAlertI)))
+            Me.ThemedLabel1.Width = 15 * LenC(Form1.Tip(MeAlertI))
             Me.ThemedLabel1.Left = Me.Width
         End If
         Me.Timer1.Enabled = True
@@ -145,11 +145,9 @@ err:
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        Dim Kca As Integer
         ' Only digits 0-9 and Backspace (8) are accepted, so the snooze field holds a whole number
         ' of minutes.
-        Kca = Asc(e.KeyChar)
-        Select Case Kca
+        Select Case Asc(e.KeyChar)
             Case 48 To 57
                 e.Handled = False
             Case 8
