@@ -76,7 +76,7 @@ Public Class Form2
         End If
         Exit Sub
 err:
-        VistaControls.TaskDialog.TaskDialog.Show("无法执行指定的程序", "错误", "无法执行指定的程序，请检查您的设置是否正确。", VistaControls.TaskDialog.TaskDialogButton.OK, 65529)
+        VistaControls.TaskDialog.TaskDialog.Show("无法执行指定的程序", "错误", "无法执行指定的程序，请检查您的设置是否正确。", VistaControls.TaskDialog.TaskDialogButton.OK, VistaControls.TaskDialog.TaskDialogIcon.SecurityError)
     End Sub
 
     Public Sub ShowTip()
