@@ -252,15 +252,15 @@ err:
     ''' "闹钟ab" gives 6.
     ''' </summary>
     Function LenC(ByVal ps As String) As Integer
-        Dim bytstr As Int32 = 0
+        Dim Units As Int32 = 0
         For i As Int32 = 1 To Len(ps)
             If AscW(Mid(ps, i, 1)) > 256 Then
-                bytstr += 2
+                Units += 2
             Else
-                bytstr += 1
+                Units += 1
             End If
         Next
-        Return bytstr
+        Return Units
     End Function
 
     Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -314,9 +314,9 @@ err:
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' An empty field gives Val 0, so the snooze time is now.
-        Dim MyDate As DateTime = DateAdd(DateInterval.Minute, Val(Me.TextBox1.Text), Now())
+        Dim SnoozeEnd As DateTime = DateAdd(DateInterval.Minute, Val(Me.TextBox1.Text), Now())
         ' Later is stored as HHmmss, the same shape as the alarm times.
-        Form1.Later = Format(MyDate, "HH") & Format(MyDate, "mm") & Format(MyDate, "ss")
+        Form1.Later = Format(SnoozeEnd, "HH") & Format(SnoozeEnd, "mm") & Format(SnoozeEnd, "ss")
         Form1.TanShui = True
         Me.MeAlertI = Form1.AlertNumber
         If Form3.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying Then
