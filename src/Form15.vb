@@ -6,10 +6,10 @@ Public Class Form15
     Public MemoryUsage As Double
     Public processcount As Integer
     Public ThreadCount As Integer
-    Dim PfmcCounter As New Diagnostics.PerformanceCounter("Processor", "% Processor Time", "_Total")
-    Dim PfmcCounter2 As New Diagnostics.PerformanceCounter("Memory", "Available Bytes", "")
-    Dim PfmcCounter3 As New Diagnostics.PerformanceCounter("System", "Processes", "")
-    Dim PfmcCounter4 As New Diagnostics.PerformanceCounter("System", "Threads", "")
+    Dim CpuCounter As New Diagnostics.PerformanceCounter("Processor", "% Processor Time", "_Total")
+    Dim MemoryCounter As New Diagnostics.PerformanceCounter("Memory", "Available Bytes", "")
+    Dim ProcessCounter As New Diagnostics.PerformanceCounter("System", "Processes", "")
+    Dim ThreadCounter As New Diagnostics.PerformanceCounter("System", "Threads", "")
     Private Sub Form15_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim t1 As New Thread(AddressOf GetTotalMemory)
         t1.Start()
@@ -20,13 +20,13 @@ Public Class Form15
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         On Error GoTo error1
         ' The first read of this counter returns 0.
-        CPULoad = PfmcCounter.NextValue()
+        CPULoad = CpuCounter.NextValue()
         ' TotalVisibleMemorySize is in kilobytes, so 2,000,000,000 available bytes over 4,000,000
         ' KB gives 2e9/10/4e6 = 50. Until the thread stores TotalMemory it is 0, giving Infinity
         ' or NaN rather than an error.
-        MemoryUsage = PfmcCounter2.NextValue / 10 / TotalMemory
-        processcount = PfmcCounter3.NextValue()
-        ThreadCount = PfmcCounter4.NextValue()
+        MemoryUsage = MemoryCounter.NextValue / 10 / TotalMemory
+        processcount = ProcessCounter.NextValue()
+        ThreadCount = ThreadCounter.NextValue()
         Exit Sub
 error1:
         ' Stopped first so ticks arriving while the dialog is open do not run the repair again.
