@@ -52,7 +52,7 @@ Public Class Form2
             ' Each LenC unit gets 15 pixels. For example, 30 Chinese characters give LenC 60, so
             ' the label is 900 pixels wide. It starts just past the right edge for the scroll in
             ' Timer2.
-            Me.ThemedLabel1.Width = Int(15 * LenC(Form1.Tip(MeAlertI)))
+            Me.ThemedLabel1.Width = 15 * LenC(Form1.Tip(MeAlertI))
             Me.ThemedLabel1.Left = Me.Width
         End If
         Me.Timer1.Enabled = True
@@ -76,7 +76,7 @@ Public Class Form2
         End If
         Exit Sub
 err:
-        VistaControls.TaskDialog.TaskDialog.Show("无法执行指定的程序", "错误", "无法执行指定的程序，请检查您的设置是否正确。", VistaControls.TaskDialog.TaskDialogButton.OK, 65529)
+        VistaControls.TaskDialog.TaskDialog.Show("无法执行指定的程序", "错误", "无法执行指定的程序，请检查您的设置是否正确。", VistaControls.TaskDialog.TaskDialogButton.OK, VistaControls.TaskDialog.TaskDialogIcon.SecurityError)
     End Sub
 
     Public Sub ShowTip()
@@ -145,11 +145,9 @@ err:
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        Dim Kca As Integer
         ' Only digits 0-9 and Backspace (8) are accepted, so the snooze field holds a whole number
         ' of minutes.
-        Kca = Asc(e.KeyChar)
-        Select Case Kca
+        Select Case Asc(e.KeyChar)
             Case 48 To 57
                 e.Handled = False
             Case 8
@@ -254,15 +252,15 @@ err:
     ''' "闹钟ab" gives 6.
     ''' </summary>
     Function LenC(ByVal ps As String) As Integer
-        Dim bytstr As Int32 = 0
+        Dim Units As Int32 = 0
         For i As Int32 = 1 To Len(ps)
             If AscW(Mid(ps, i, 1)) > 256 Then
-                bytstr += 2
+                Units += 2
             Else
-                bytstr += 1
+                Units += 1
             End If
         Next
-        Return bytstr
+        Return Units
     End Function
 
     Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -316,9 +314,9 @@ err:
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' An empty field gives Val 0, so the snooze time is now.
-        Dim MyDate As DateTime = DateAdd(DateInterval.Minute, Val(Me.TextBox1.Text), Now())
+        Dim SnoozeEnd As DateTime = DateAdd(DateInterval.Minute, Val(Me.TextBox1.Text), Now())
         ' Later is stored as HHmmss, the same shape as the alarm times.
-        Form1.Later = Format(MyDate, "HH") & Format(MyDate, "mm") & Format(MyDate, "ss")
+        Form1.Later = Format(SnoozeEnd, "HH") & Format(SnoozeEnd, "mm") & Format(SnoozeEnd, "ss")
         Form1.TanShui = True
         Me.MeAlertI = Form1.AlertNumber
         If Form3.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying Then
