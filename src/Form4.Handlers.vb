@@ -249,92 +249,92 @@ Partial Public Class Form4
         ' at Int32.MaxValue.
         If Val(TextBox3.Text) < 1 Then TextBox3.Text = "1"
         If Val(TextBox3.Text) > 2147483647 Then TextBox3.Text = Int32.MaxValue
-        Dim x As String = ""
+        Dim Entry As String = ""
         ' Val(True) is -1 in VB, and Abs turns it into 1. Str puts a leading space on non-negative
         ' numbers, which Trim removes, so each flag is exactly one "0" or "1".
-        x += Trim(Str(Math.Abs(Val(CheckBox1.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox2.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox3.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox4.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox1.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox2.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox3.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox4.Checked))))
         ' Index fields take one char, so these lists must hold no more than ten items for the
         ' fixed positions to stay aligned.
-        x += Trim(Str(Math.Abs(Val(ComboBox1.SelectedIndex))))
-        If RadioButton1.Checked = True Then x += "0"
-        If RadioButton2.Checked = True Then x += "1"
-        x += Trim(Str(Math.Abs(Val(ComboBox2.SelectedIndex))))
-        x += Trim(Str(Math.Abs(Val(CheckBox5.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(ComboBox1.SelectedIndex))))
+        If RadioButton1.Checked = True Then Entry += "0"
+        If RadioButton2.Checked = True Then Entry += "1"
+        Entry += Trim(Str(Math.Abs(Val(ComboBox2.SelectedIndex))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox5.Checked))))
         ' Two checkboxes are packed into one digit: 1 = only CheckBox6, 2 = only CheckBox7, 3 =
         ' both, 0 = neither. Load decodes the same values.
         If CheckBox6.Checked = True And CheckBox7.Checked = False Then
-            x += "1"
+            Entry += "1"
         ElseIf CheckBox6.Checked = False And CheckBox7.Checked = True Then
-            x += "2"
+            Entry += "2"
         ElseIf CheckBox6.Checked = True And CheckBox7.Checked = True Then
-            x += "3"
+            Entry += "3"
         Else
-            x += "0"
+            Entry += "0"
         End If
-        Dim a As String = TextBox1.Text
-        Dim b As String = TextBox2.Text
+        Dim Minutes As String = TextBox1.Text
+        Dim Seconds As String = TextBox2.Text
         ' Each time field must be exactly two chars so the path still starts at char 14. "7" or
         ' "07" becomes "07", and "" or "0" becomes "00"; the boxes take at most two digits.
-        If Val(a) < 10 Then
-            If Val(a) = 0 Then
-                a = "00"
+        If Val(Minutes) < 10 Then
+            If Val(Minutes) = 0 Then
+                Minutes = "00"
             Else
-                a = "0" & Val(a)
+                Minutes = "0" & Val(Minutes)
             End If
         End If
-        If Val(b) < 10 Then
-            If Val(b) = 0 Then
-                b = "00"
+        If Val(Seconds) < 10 Then
+            If Val(Seconds) = 0 Then
+                Seconds = "00"
             Else
-                b = "0" & Val(b)
+                Seconds = "0" & Val(Seconds)
             End If
         End If
-        x += a + b
-        x += ThemedLabel12.Text
-        Form1.Settings(0) = x
+        Entry += Minutes + Seconds
+        Entry += ThemedLabel12.Text
+        Form1.Settings(0) = Entry
 
-        x = ""
-        x += Trim(Str(Math.Abs(Val(CheckBox8.Checked))))
-        x += Trim(Str(Math.Abs(Val(ComboBox3.SelectedIndex))))
-        x += "α" + Trim(TextBox4.Text) + "β"
-        x += Trim(TextBox3.Text)
-        Form1.Settings(1) = x
+        Entry = ""
+        Entry += Trim(Str(Math.Abs(Val(CheckBox8.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(ComboBox3.SelectedIndex))))
+        Entry += "α" + Trim(TextBox4.Text) + "β"
+        Entry += Trim(TextBox3.Text)
+        Form1.Settings(1) = Entry
 
-        x = ""
-        x += Trim(Str(Math.Abs(Val(CheckBox9.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox10.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox11.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox12.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox13.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox14.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox21.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox22.Checked))))
+        Entry = ""
+        Entry += Trim(Str(Math.Abs(Val(CheckBox9.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox10.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox11.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox12.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox13.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox14.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox21.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox22.Checked))))
         ' Chars 9-10 or 11-12 carry the CheckBox24/23 pair. CheckBox25 picks the slot and the
         ' other slot is written as "00", which is how Load tells the two apart.
         If CheckBox25.Checked = True Then
             '上午
-            x += "00"
-            x += Trim(Str(Math.Abs(Val(CheckBox24.Checked))))
-            x += Trim(Str(Math.Abs(Val(CheckBox23.Checked))))
+            Entry += "00"
+            Entry += Trim(Str(Math.Abs(Val(CheckBox24.Checked))))
+            Entry += Trim(Str(Math.Abs(Val(CheckBox23.Checked))))
         Else
             '下午
-            x += Trim(Str(Math.Abs(Val(CheckBox24.Checked))))
-            x += Trim(Str(Math.Abs(Val(CheckBox23.Checked))))
-            x += "00"
+            Entry += Trim(Str(Math.Abs(Val(CheckBox24.Checked))))
+            Entry += Trim(Str(Math.Abs(Val(CheckBox23.Checked))))
+            Entry += "00"
         End If
-        x += Trim(Str(Math.Abs(Val(CheckBox26.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox33.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox35.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox34.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox37.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox36.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox39.Checked))))
-        x += Trim(Str(Math.Abs(Val(CheckBox38.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox26.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox33.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox35.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox34.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox37.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox36.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox39.Checked))))
+        Entry += Trim(Str(Math.Abs(Val(CheckBox38.Checked))))
 
-        Form1.Settings(2) = x
+        Form1.Settings(2) = Entry
         Form1.Settings(3) = Trim(Str(TrackBar1.Value))
         Form1.Settings(4) = Trim(Str(Math.Abs(Val(CheckBox40.Checked))))
         ' Thirteen comma-separated values: alpha, R, G, B for each of the three hands in turn,
