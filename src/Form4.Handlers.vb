@@ -248,7 +248,7 @@ Partial Public Class Form4
         ' Val("") is 0, so an empty box is saved as "1". Values too large for an Int32 are capped
         ' at Int32.MaxValue.
         If Val(TextBox3.Text) < 1 Then TextBox3.Text = "1"
-        If Val(TextBox3.Text) > 2147483647 Then TextBox3.Text = Int32.MaxValue
+        If Val(TextBox3.Text) > Int32.MaxValue Then TextBox3.Text = Int32.MaxValue
         Dim Entry As String = ""
         ' Val(True) is -1 in VB, and Abs turns it into 1. Str puts a leading space on non-negative
         ' numbers, which Trim removes, so each flag is exactly one "0" or "1".
