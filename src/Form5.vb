@@ -160,39 +160,39 @@ Public Class Form5
             Select Case (FreqType(Q))
                 Case 0
                     ListView1.Items(Q - 1).SubItems.Add("按星期几")
-                    Dim qie As String = ""
+                    Dim Feature As String = ""
                     ' Weekly flags: chars 1-7 are Sunday..Saturday, matching WeekDays. "0100010"
                     ' lists 一 and 五; the trailing "、" is trimmed below.
                     If Often(Q) = "0000000000000000000" Then
-                        qie = "从不闹铃"
+                        Feature = "从不闹铃"
                     Else
-                        qie &= "每周"
+                        Feature &= "每周"
                         For I As Integer = 0 To 6
                             If Mid(Often(Q), (I + 1), 1) = "1" Then
-                                qie = qie + WeekDays(I) + "、"
+                                Feature = Feature + WeekDays(I) + "、"
                             End If
                         Next
                     End If
-                    If Mid(qie, Len(qie), 1) = "、" Then
-                        qie = Mid(qie, 1, Len(qie) - 1)
+                    If Mid(Feature, Len(Feature), 1) = "、" Then
+                        Feature = Mid(Feature, 1, Len(Feature) - 1)
                     End If
-                    ListView1.Items(Q - 1).SubItems.Add(qie)
+                    ListView1.Items(Q - 1).SubItems.Add(Feature)
                 Case 1
                     ListView1.Items(Q - 1).SubItems.Add("按月选择")
-                    Dim qie As String = ""
+                    Dim Feature As String = ""
                     Dim I As Integer
                     ' Nine two-digit day fields sit in chars 1-18, and only values 1..31 are
                     ' listed. "0515" followed by zeros shows "每月05,15日".
                     For I = 1 To 18 Step 2
                         If Mid(Often(Q), I, 2) <> "00" And Val(Mid(Often(Q), I, 2)) > 0 And Val(Mid(Often(Q), I, 2)) < 32 Then
 
-                            qie &= Mid(Often(Q), I, 2) & ","
+                            Feature &= Mid(Often(Q), I, 2) & ","
                         End If
                     Next I
-                    If qie.Length > 0 AndAlso Mid(qie, qie.Length) = "," Then
-                        qie = Mid(qie, 1, qie.Length - 1)
+                    If Feature.Length > 0 AndAlso Mid(Feature, Feature.Length) = "," Then
+                        Feature = Mid(Feature, 1, Feature.Length - 1)
                     End If
-                    ListView1.Items(Q - 1).SubItems.Add("每月" & qie & "日")
+                    ListView1.Items(Q - 1).SubItems.Add("每月" & Feature & "日")
                 Case 2
                     ListView1.Items(Q - 1).SubItems.Add("按周期")
                     ' Periodic layout: chars 1-10 interval in seconds, 11-13 years after 1900,
@@ -203,14 +203,14 @@ Public Class Form5
                     ListView1.Items(Q - 1).SubItems.Add("从" & Trim(Str(Val(Mid(Often(Q), 11, 3)) + 1900)) & "年" & Trim(Mid(Often(Q), 14, 2)) & "月" & Trim(Mid(Often(Q), 16, 2)) & "日" & Mid(Alert(Q), 1, 2) & ":" & Mid(Alert(Q), 3, 2) & ":" & Mid(Alert(Q), 5, 2) & "起，每隔" & Trim(Str(Int(h))) & "时" & Trim(Str(Int(m))) & "分" & Trim(Str(Int(s))) & "秒")
                 Case 3
                     ListView1.Items(Q - 1).SubItems.Add("一次性")
-                    Dim ldat As String = ""
+                    Dim Feature As String = ""
                     ' One-time layout: char 1 is the auto-delete flag (1 = on), chars 5-7 years
                     ' after 1900, 8-9 month, 10-11 day.
-                    ldat = Trim(Str(Val(Mid(Often(Q), 5, 3)) + 1900)) & "年" & Trim(Mid(Often(Q), 8, 2)) & "月" & Trim(Mid(Often(Q), 10, 2)) & "日"
+                    Feature = Trim(Str(Val(Mid(Often(Q), 5, 3)) + 1900)) & "年" & Trim(Mid(Often(Q), 8, 2)) & "月" & Trim(Mid(Often(Q), 10, 2)) & "日"
                     If (Val(Mid(Often(Q), 1, 1))) = 1 Then
-                        ldat &= "，已设置自动删除该项"
+                        Feature &= "，已设置自动删除该项"
                     End If
-                    ListView1.Items(Q - 1).SubItems.Add(ldat)
+                    ListView1.Items(Q - 1).SubItems.Add(Feature)
                 Case 4
                     ListView1.Items(Q - 1).SubItems.Add("倒计时")
                     ' Countdown layout: chars 1-4 full year, 5-6 month, 7-8 day, 9-18 the length
@@ -306,16 +306,16 @@ Public Class Form5
         ' SelectedItems.Item(0) fails.
         On Error Resume Next
         ' The index is read before Clear, which drops the selection; it stays -1 with none.
-        Dim l As Integer = -1
-        l = ListView1.SelectedItems.Item(0).Index
+        Dim SelectedRow As Integer = -1
+        SelectedRow = ListView1.SelectedItems.Item(0).Index
         ListView1.Items.Clear()
         ReadTask()
-        If l = -1 Or l > ListView1.Items.Count - 1 Then
+        If SelectedRow = -1 Or SelectedRow > ListView1.Items.Count - 1 Then
             For I As Integer = 0 To ListView1.Items.Count - 1
                 ListView1.Items(I).Selected = False
             Next
         Else
-            ListView1.Items(l).Selected = True
+            ListView1.Items(SelectedRow).Selected = True
         End If
     End Sub
 
@@ -455,19 +455,19 @@ Public Class Form5
     End Sub
     '交换index=SelectedIndex1-1的行和index=SelectedIndex2-1的行，请注意这里的索引算法问题
     Private Sub Swap(ByVal SelectedIndex1 As Integer, ByVal SelectedIndex2 As Integer)
-        Dim aa As String = Alert(SelectedIndex1)
-        Dim bb As String = Tip(SelectedIndex1)
-        Dim cc As String = MusicPath(SelectedIndex1)
-        Dim dd As Integer = LoopTime(SelectedIndex1)
-        Dim ee As String = FreqType(SelectedIndex1)
-        Dim ff As String = Often(SelectedIndex1)
-        Dim gg As Integer = Enable(SelectedIndex1)
-        Dim hh As Integer = IsAutoX(SelectedIndex1)
-        Dim jj As String = AutoCloseTime(SelectedIndex1)
-        Dim kk As Integer = IsExec(SelectedIndex1)
-        Dim mm As String = ExecPath(SelectedIndex1)
-        Dim ll As Integer = TReadOrder(SelectedIndex1)
-        Dim nn As String = PicturePath(SelectedIndex1)
+        Dim SavedAlert As String = Alert(SelectedIndex1)
+        Dim SavedTip As String = Tip(SelectedIndex1)
+        Dim SavedMusicPath As String = MusicPath(SelectedIndex1)
+        Dim SavedLoopTime As Integer = LoopTime(SelectedIndex1)
+        Dim SavedFreqType As String = FreqType(SelectedIndex1)
+        Dim SavedOften As String = Often(SelectedIndex1)
+        Dim SavedEnable As Integer = Enable(SelectedIndex1)
+        Dim SavedIsAutoX As Integer = IsAutoX(SelectedIndex1)
+        Dim SavedAutoCloseTime As String = AutoCloseTime(SelectedIndex1)
+        Dim SavedIsExec As Integer = IsExec(SelectedIndex1)
+        Dim SavedExecPath As String = ExecPath(SelectedIndex1)
+        Dim SavedTReadOrder As Integer = TReadOrder(SelectedIndex1)
+        Dim SavedPicturePath As String = PicturePath(SelectedIndex1)
 
         Alert(SelectedIndex1) = Alert(SelectedIndex2)
         Tip(SelectedIndex1) = Tip(SelectedIndex2)
@@ -483,19 +483,19 @@ Public Class Form5
         TReadOrder(SelectedIndex1) = TReadOrder(SelectedIndex2)
         PicturePath(SelectedIndex1) = PicturePath(SelectedIndex2)
 
-        Alert(SelectedIndex2) = aa
-        Tip(SelectedIndex2) = bb
-        MusicPath(SelectedIndex2) = cc
-        LoopTime(SelectedIndex2) = dd
-        FreqType(SelectedIndex2) = ee
-        Often(SelectedIndex2) = ff
-        Enable(SelectedIndex2) = gg
-        IsAutoX(SelectedIndex2) = hh
-        AutoCloseTime(SelectedIndex2) = jj
-        IsExec(SelectedIndex2) = kk
-        ExecPath(SelectedIndex2) = mm
-        TReadOrder(SelectedIndex2) = ll
-        PicturePath(SelectedIndex2) = nn
+        Alert(SelectedIndex2) = SavedAlert
+        Tip(SelectedIndex2) = SavedTip
+        MusicPath(SelectedIndex2) = SavedMusicPath
+        LoopTime(SelectedIndex2) = SavedLoopTime
+        FreqType(SelectedIndex2) = SavedFreqType
+        Often(SelectedIndex2) = SavedOften
+        Enable(SelectedIndex2) = SavedEnable
+        IsAutoX(SelectedIndex2) = SavedIsAutoX
+        AutoCloseTime(SelectedIndex2) = SavedAutoCloseTime
+        IsExec(SelectedIndex2) = SavedIsExec
+        ExecPath(SelectedIndex2) = SavedExecPath
+        TReadOrder(SelectedIndex2) = SavedTReadOrder
+        PicturePath(SelectedIndex2) = SavedPicturePath
     End Sub
 
     Private Sub PictureBox9_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox9.Click
@@ -532,8 +532,8 @@ Public Class Form5
     End Sub
 
     Private Sub PictureBox11_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox11.Click
-        Dim s As String = InputBox("目前仅支持从自定义响铃提示中查找关键字。" & vbCrLf & "从当前选定项开始向下查找。" & vbCrLf & "请输入要查找的关键字：", "关键字查找")
-        If s <> "" Then
+        Dim Keyword As String = InputBox("目前仅支持从自定义响铃提示中查找关键字。" & vbCrLf & "从当前选定项开始向下查找。" & vbCrLf & "请输入要查找的关键字：", "关键字查找")
+        If Keyword <> "" Then
             ' The start slot is the selected row's own slot (row index + 1), so the selected row
             ' is checked first. With no selection the search begins at the first row.
             Dim startIndex As Integer = 1
@@ -542,7 +542,7 @@ Public Class Form5
             End If
             For I As Integer = startIndex To ListView1.Items.Count
                 ' IndexOf(String) is case-sensitive and culture-sensitive.
-                If Tip(I).IndexOf(s) <> -1 Then
+                If Tip(I).IndexOf(Keyword) <> -1 Then
                     ListView1.Items(I - 1).Selected = True
                     Exit For
                 End If
@@ -567,9 +567,9 @@ Public Class Form5
         On Error Resume Next
         ThemedLabel10.ForeColor = Color.Green
         ' Selection is restored after each rebuild so a ticking refresh does not drop it.
-        Dim l As Integer = ListView1.SelectedItems.Item(0).Index
+        Dim SelectedRow As Integer = ListView1.SelectedItems.Item(0).Index
         ReFreshList()
-        ListView1.Items(l).Selected = True
+        ListView1.Items(SelectedRow).Selected = True
     End Sub
 
     Private Sub PictureBox1_MouseHover(sender As System.Object, e As System.EventArgs) Handles PictureBox1.MouseHover
