@@ -394,7 +394,7 @@ Public Class Form5
         Me.Close()
     End Sub
 
-    Private Sub 添加任务RToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 添加任务AToolStripMenuItem.Click
+    Private Sub 添加任务AToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 添加任务AToolStripMenuItem.Click
         PictureBox1_Click(sender, e)
     End Sub
 
