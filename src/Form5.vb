@@ -200,7 +200,7 @@ Public Class Form5
                     Dim h As Integer = Fix(Val(Mid(Often(Q), 1, 10)) / 3600)
                     Dim m As Integer = Fix((Val(Mid(Often(Q), 1, 10)) Mod 3600) / 60)
                     Dim s As Integer = Fix(Val(Mid(Often(Q), 1, 10)) Mod 3600 Mod 60)
-                    ListView1.Items(Q - 1).SubItems.Add("从" & Trim(Str(Val(Mid(Often(Q), 11, 3)) + 1900)) & "年" & Trim(Mid(Often(Q), 14, 2)) & "月" & Trim(Mid(Often(Q), 16, 2)) & "日" & Mid(Alert(Q), 1, 2) & ":" & Mid(Alert(Q), 3, 2) & ":" & Mid(Alert(Q), 5, 2) & "起，每隔" & Trim(Str(Int(h))) & "时" & Trim(Str(Int(m))) & "分" & Trim(Str(Int(s))) & "秒")
+                    ListView1.Items(Q - 1).SubItems.Add("从" & Trim(Str(Val(Mid(Often(Q), 11, 3)) + 1900)) & "年" & Trim(Mid(Often(Q), 14, 2)) & "月" & Trim(Mid(Often(Q), 16, 2)) & "日" & Mid(Alert(Q), 1, 2) & ":" & Mid(Alert(Q), 3, 2) & ":" & Mid(Alert(Q), 5, 2) & "起，每隔" & Trim(Str(h)) & "时" & Trim(Str(m)) & "分" & Trim(Str(s)) & "秒")
                 Case 3
                     ListView1.Items(Q - 1).SubItems.Add("一次性")
                     Dim Feature As String = ""
