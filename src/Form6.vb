@@ -143,7 +143,7 @@ Public Class Form6
         Button4.Enabled = CheckBox10.Checked
     End Sub
 
-    Private Sub KeyPress_(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress, TextBox5.KeyPress, TextBox6.KeyPress, TextBox7.KeyPress, TextBox8.KeyPress, TextBox9.KeyPress, TextBox10.KeyPress, TextBox11.KeyPress, TextBox17.KeyPress
+    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress, TextBox5.KeyPress, TextBox6.KeyPress, TextBox7.KeyPress, TextBox8.KeyPress, TextBox9.KeyPress, TextBox10.KeyPress, TextBox11.KeyPress, TextBox17.KeyPress
         Select Case Asc(e.KeyChar)
             ' Only the digits 0-9 (48-57) and Backspace (8) get through.
             Case 48 To 57, 8
