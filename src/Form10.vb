@@ -13,7 +13,7 @@ Public Class Form10
         Else
             Dim ButtonClicked As VistaControls.TaskDialog.Result = TaskDialog.Show("欢迎使用小闹钟\网络对时功能.Net by 示例作者", "欢迎使用网络对时功能", "在Windows Vista或以上版本操作系统使用，请以管理员身份运行该程序或关闭UAC功能。" & vbLf + vbCr + "确实要开始对时吗？", VistaControls.TaskDialog.TaskDialogButton.Yes Or VistaControls.TaskDialog.TaskDialogButton.No, VistaControls.TaskDialog.TaskDialogIcon.SecurityShieldBlue)
 
-            If ButtonClicked = 6 Then
+            If ButtonClicked = Result.Yes Then
                 Form1.NotifyIcon1.BalloonTipTitle = "网络对时.Net之绝杀劳力士 正在为您对时"
                 Form1.NotifyIcon1.BalloonTipText = "小闹钟\网络对时功能 现正在为您对时，期间程序可能出现假死（对时期间无法闹铃），请耐心等待！" & vbCrLf & Format(Now, "yyyy-MM-dd HH:mm:ss.") + Trim(Mid((Now.Millisecond / 1000 + 0.0001), 3, 3))
                 Form1.NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
