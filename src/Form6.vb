@@ -200,34 +200,34 @@ Public Class Form6
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim t As Integer = ComboBox4.SelectedIndex
+        Dim Kind As Integer = ComboBox4.SelectedIndex
         Dim Oft As String = ""
         Dim Y As Integer = Val(TextBox5.Text)
         Dim M As Integer = Val(TextBox6.Text)
         Dim D As Integer = Val(TextBox7.Text)
         Dim Interval As Double = Val(TextBox8.Text) * 3600 + Val(TextBox9.Text) * 60 + Val(TextBox10.Text)
-        If t = -1 Or ComboBox1.SelectedIndex = -1 Or ComboBox2.SelectedIndex = -1 Or ComboBox3.SelectedIndex = -1 Or ComboBox5.SelectedIndex = -1 Or Val(TextBox2.Text) < 1 _
-            Or (t >= 2 And (TextBox5.Text = "" Or TextBox6.Text = "" Or TextBox7.Text = "")) Or (t = 2 And TextBox8.Text & TextBox9.Text & TextBox10.Text = "") Or (t = 4 And TextBox17.Text = "") _
+        If Kind = -1 Or ComboBox1.SelectedIndex = -1 Or ComboBox2.SelectedIndex = -1 Or ComboBox3.SelectedIndex = -1 Or ComboBox5.SelectedIndex = -1 Or Val(TextBox2.Text) < 1 _
+            Or (Kind >= 2 And (TextBox5.Text = "" Or TextBox6.Text = "" Or TextBox7.Text = "")) Or (Kind = 2 And TextBox8.Text & TextBox9.Text & TextBox10.Text = "") Or (Kind = 4 And TextBox17.Text = "") _
             Or (CheckBox9.Checked And RadioButton2.Checked And TextBox11.Text = "") Or (CheckBox10.Checked And TextBox12.Text = "") Then
             Refuse("请完成任务的设置", "您还未设置某些必要的项目，请设置" & vbCrLf & "或按""取消""键取消。")
             Exit Sub
         End If
         ' Form1's scan builds its next date from the last day pair, so a monthly task needs a day.
-        If t = 1 And CheckedListBox1.CheckedIndices.Count = 0 Then
+        If Kind = 1 And CheckedListBox1.CheckedIndices.Count = 0 Then
             Refuse("请选择日期", "按月选择的任务至少要选择每月中的一天。")
             Exit Sub
         End If
-        If t = 1 And CheckedListBox1.CheckedIndices.Count > 9 Then
+        If Kind = 1 And CheckedListBox1.CheckedIndices.Count > 9 Then
             Refuse("选择的日期过多", "按月选择的任务最多只能选择每月中的九天。")
             Exit Sub
         End If
         ' The scan divides by the interval, and a countdown of 0 seconds is no countdown.
-        If (t = 2 And Interval = 0) Or (t = 4 And Val(TextBox17.Text) = 0) Then
+        If (Kind = 2 And Interval = 0) Or (Kind = 4 And Val(TextBox17.Text) = 0) Then
             Refuse("时间间隔不能为零", "请填写大于零的间隔或倒计时时长。")
             Exit Sub
         End If
         ' Years are stored as year-1900 in three digits for periodic and one-time tasks.
-        If t >= 2 AndAlso (Y < 1900 Or Y > 2899 OrElse M < 1 Or M > 12 OrElse D < 1 Or D > Date.DaysInMonth(Y, M)) Then
+        If Kind >= 2 AndAlso (Y < 1900 Or Y > 2899 OrElse M < 1 Or M > 12 OrElse D < 1 Or D > Date.DaysInMonth(Y, M)) Then
             Refuse("日期无效", "请填写 1900 至 2899 年间的有效日期。")
             Exit Sub
         End If
@@ -239,7 +239,7 @@ Public Class Form6
             End If
         Next
 
-        Select Case t
+        Select Case Kind
             Case 0
                 ' Chars 1-7 are Sunday..Saturday.
                 For Each c As CheckBox In {CheckBox1, CheckBox2, CheckBox3, CheckBox4, CheckBox5, CheckBox6, CheckBox7}
@@ -284,7 +284,7 @@ Public Class Form6
         End If
         If CheckBox11.Checked Then Form5.Enable(K) = 1 Else Form5.Enable(K) = 0
         Form5.Alert(K) = Format(ComboBox1.SelectedIndex, "00") & Format(ComboBox2.SelectedIndex, "00") & Format(ComboBox3.SelectedIndex, "00")
-        Form5.FreqType(K) = t
+        Form5.FreqType(K) = Kind
         Form5.Often(K) = Oft
         Form5.LoopTime(K) = Val(TextBox2.Text)
         Form5.Tip(K) = TextBox4.Text
