@@ -15,13 +15,13 @@ Partial Public Class Form19
             Me.Day = Now.Day
         End If
         Dim DateStr As String = Year & "-" & Month & "-" & Day
-        Dim Datex As Date = Convert.ToDateTime(DateStr)
-        Me.ThemedLabel1.Text = Year & "年" & Month & "月" & Day & "日 星期" & Form11.WeekDays(Datex.DayOfWeek)
+        Dim ShownDate As Date = Convert.ToDateTime(DateStr)
+        Me.ThemedLabel1.Text = Year & "年" & Month & "月" & Day & "日 星期" & Form11.WeekDays(ShownDate.DayOfWeek)
         Me.ThemedLabel2.Text = Form11.GetYLDate(Year, Month, Day, False, 4, False)
         ' At most one solar term is added, with its time, because the loop stops at the first term
         ' that falls on this date.
         For i = 0 To 24
-            If Format(Form11.GetTerms(Year, i), "yyyyMMdd") = Format(Datex, "yyyyMMdd") Then
+            If Format(Form11.GetTerms(Year, i), "yyyyMMdd") = Format(ShownDate, "yyyyMMdd") Then
                 With Me.ThemedLabel2
                     .Text += " " + Form11.jieqi(i) + "(" + Format(Form11.GetTerms(Year, i), "H:mm") + ")"
                 End With
@@ -45,71 +45,71 @@ Partial Public Class Form19
             End If
         Next
         For i = 0 To Form11.FestivalStr.Length - 1 Step 1
-            Dim Str1 As String = Form11.FestivalStr(i)
+            Dim Festival As String = Form11.FestivalStr(i)
             ' Characters 1-4 hold the first year, 5-6 the month, 7-8 the day, and the name starts
             ' at character 10. Val drops leading zeros, so "05" equals 5.
-            If (Month & "-" & Day = Val(Mid(Str1, 5, 2)) & "-" & Val(Mid(Str1, 7, 2))) And Year >= Val(Mid(Str1, 1, 4)) Then
+            If (Month & "-" & Day = Val(Mid(Festival, 5, 2)) & "-" & Val(Mid(Festival, 7, 2))) And Year >= Val(Mid(Festival, 1, 4)) Then
                 With ThemedLabel2
-                    .Text += " " & Mid(Str1, 10)
+                    .Text += " " & Mid(Festival, 10)
                 End With
             End If
             ' FestivalStr2 shares this loop index, so the guard stops it reading past its own end.
             If i < Form11.FestivalStr2.Length Then
-                Dim Str2 As String = Form11.FestivalStr2(i)
-                If (Form11.GetNumOfWeek(Year, Month, Day) = Mid(Str2, 7, 2)) And Year >= Val(Mid(Str2, 1, 4)) And Month = Val(Mid(Str2, 5, 2)) Then
+                Dim WeekdayFestival As String = Form11.FestivalStr2(i)
+                If (Form11.GetNumOfWeek(Year, Month, Day) = Mid(WeekdayFestival, 7, 2)) And Year >= Val(Mid(WeekdayFestival, 1, 4)) And Month = Val(Mid(WeekdayFestival, 5, 2)) Then
                     With ThemedLabel2
-                        .Text += " " & Mid(Str2, 10)
+                        .Text += " " & Mid(WeekdayFestival, 10)
                     End With
                 End If
             End If
         Next
         ' Without a loaded page (no script engine) the sun and moon lines stay empty.
         If WebBrowser1.Document Is Nothing Then GoTo NoPage
-        Dim re1 As String = WebBrowser1.Document.InvokeScript("test", New Object() {Me.Year, Me.Month, Me.Day, Form11.CityName})
+        Dim SunMoonText As String = WebBrowser1.Document.InvokeScript("test", New Object() {Me.Year, Me.Month, Me.Day, Form11.CityName})
         ' An empty moon time means the event falls after midnight. It is taken from the next day
         ' with 24 added to the hour, so "01:23:45" becomes "25:23:45".
-        If re1.IndexOf("月出 <br>") <> -1 Then
-            Dim re11 As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
-            Dim re12 As String = WebBrowser1.Document.InvokeScript("test", New Object() {re11.Year, re11.Month, re11.Day, Form11.CityName})
+        If SunMoonText.IndexOf("月出 <br>") <> -1 Then
+            Dim NextDay As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
+            Dim NextDayText As String = WebBrowser1.Document.InvokeScript("test", New Object() {NextDay.Year, NextDay.Month, NextDay.Day, Form11.CityName})
             ' IndexOf is 0-based and Mid is 1-based, so +4 skips the two-character label and its
             ' space.
-            re12 = Mid(re12, re12.IndexOf("月出") + 4, 8)
-            re12 = Trim(Str(Val(Mid(re12, 1, 2)) + 24)) & Mid(re12, 3)
-            re1 = Replace(re1, "月出 <br>", "月出 " & re12 & "<br>")
+            NextDayText = Mid(NextDayText, NextDayText.IndexOf("月出") + 4, 8)
+            NextDayText = Trim(Str(Val(Mid(NextDayText, 1, 2)) + 24)) & Mid(NextDayText, 3)
+            SunMoonText = Replace(SunMoonText, "月出 <br>", "月出 " & NextDayText & "<br>")
         End If
-        If re1.IndexOf("月落 <br>") <> -1 Then
-            Dim re11 As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
-            Dim re12 As String = WebBrowser1.Document.InvokeScript("test", New Object() {re11.Year, re11.Month, re11.Day, Form11.CityName})
-            re12 = Mid(re12, re12.IndexOf("月落") + 4, 8)
-            re12 = Trim(Str(Val(Mid(re12, 1, 2)) + 24)) & Mid(re12, 3)
-            re1 = Replace(re1, "月落 <br>", "月落 " & re12 & "<br>")
+        If SunMoonText.IndexOf("月落 <br>") <> -1 Then
+            Dim NextDay As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
+            Dim NextDayText As String = WebBrowser1.Document.InvokeScript("test", New Object() {NextDay.Year, NextDay.Month, NextDay.Day, Form11.CityName})
+            NextDayText = Mid(NextDayText, NextDayText.IndexOf("月落") + 4, 8)
+            NextDayText = Trim(Str(Val(Mid(NextDayText, 1, 2)) + 24)) & Mid(NextDayText, 3)
+            SunMoonText = Replace(SunMoonText, "月落 <br>", "月落 " & NextDayText & "<br>")
         End If
-        If re1.IndexOf("月上中天  月落") <> -1 Then
-            Dim re11 As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
-            Dim re12 As String = WebBrowser1.Document.InvokeScript("test", New Object() {re11.Year, re11.Month, re11.Day, Form11.CityName})
+        If SunMoonText.IndexOf("月上中天  月落") <> -1 Then
+            Dim NextDay As Date = DateAdd(DateInterval.Day, 1, Convert.ToDateTime(Me.Year & "-" & Me.Month & "-" & Me.Day))
+            Dim NextDayText As String = WebBrowser1.Document.InvokeScript("test", New Object() {NextDay.Year, NextDay.Month, NextDay.Day, Form11.CityName})
             ' +6 skips the four-character label and its space.
-            re12 = Mid(re12, re12.IndexOf("月上中天") + 6, 8)
-            re12 = Trim(Str(Val(Mid(re12, 1, 2)) + 24)) & Mid(re12, 3)
-            re1 = Replace(re1, "月上中天  月落", "月上中天 " & re12 & " 月落")
+            NextDayText = Mid(NextDayText, NextDayText.IndexOf("月上中天") + 6, 8)
+            NextDayText = Trim(Str(Val(Mid(NextDayText, 1, 2)) + 24)) & Mid(NextDayText, 3)
+            SunMoonText = Replace(SunMoonText, "月上中天  月落", "月上中天 " & NextDayText & " 月落")
         End If
 
-        re1 = Replace(re1, "<b>", "")
-        re1 = Replace(re1, "</b>", "")
+        SunMoonText = Replace(SunMoonText, "<b>", "")
+        SunMoonText = Replace(SunMoonText, "</b>", "")
         ' Blank times are filled with 00:00:00 so every line keeps the fixed widths the slicing
         ' below relies on.
-        re1 = Replace(re1, "晨光开始  日出", "晨光开始 00:00:00 日出")
-        re1 = Replace(re1, "日上中天  日落", "日上中天 00:00:00 日落")
-        re1 = Replace(re1, "昏影终止  昼长", "昏影终止 00:00:00 昼长")
+        SunMoonText = Replace(SunMoonText, "晨光开始  日出", "晨光开始 00:00:00 日出")
+        SunMoonText = Replace(SunMoonText, "日上中天  日落", "日上中天 00:00:00 日落")
+        SunMoonText = Replace(SunMoonText, "昏影终止  昼长", "昏影终止 00:00:00 昼长")
 
-        re1 = Replace(re1, "光照时间  月出", "光照时间 00:00:00 月出")
-        re1 = Replace(re1, "日出 <br>", "日出 00:00:00<br>")
-        re1 = Replace(re1, "日落 <br>", "日落 00:00:00<br>")
-        re1 = Replace(re1, "昼长 <br>", "昼长 00:00:00<br>")
+        SunMoonText = Replace(SunMoonText, "光照时间  月出", "光照时间 00:00:00 月出")
+        SunMoonText = Replace(SunMoonText, "日出 <br>", "日出 00:00:00<br>")
+        SunMoonText = Replace(SunMoonText, "日落 <br>", "日落 00:00:00<br>")
+        SunMoonText = Replace(SunMoonText, "昼长 <br>", "昼长 00:00:00<br>")
         ' The labels are renamed only after the fills above, which search for the old labels.
-        re1 = Replace(re1, "晨光开始", "天亮")
-        re1 = Replace(re1, "昏影终止", "天黑")
+        SunMoonText = Replace(SunMoonText, "晨光开始", "天亮")
+        SunMoonText = Replace(SunMoonText, "昏影终止", "天黑")
         ' arr(0) is not shown.
-        Dim arr() As String = Split(re1, "<br>")
+        Dim arr() As String = Split(SunMoonText, "<br>")
 
         Me.ThemedLabel3.Text = "　" & Mid(arr(1), 1, 2) & "　 " & Mid(arr(1), 3, 9) & "　　" & Mid(arr(1), 13, 2) & " " & Mid(arr(1), 15)
         Me.ThemedLabel4.Text = Mid(arr(2), 1, 4) & " " & Mid(arr(2), 5, 9) & "　　" & Mid(arr(2), 15, 2) & " " & Mid(arr(2), 17)
