@@ -62,16 +62,16 @@ Partial Public Class Form19
 
     Private Sub CheckTodaysTask()
         Dim NowDay As DateTime
-        Dim NowStr As String, Result As String, SomeRs As String
-        Dim F As Integer, K As Integer, Perhaps As Boolean, Exist() As String
+        Dim NowStr As String, Result As String, TaskText As String
+        Dim F As Integer, K As Integer, AlreadyListed As Boolean, Exist() As String
         Dim Ksj As DateTime
-        Dim tmp As Integer, ATime As String
+        Dim Elapsed As Integer, ListedAlarms As String
         NowDay = Convert.ToDateTime(Year & "-" & Month & "-" & Day)
         ' The chosen day's midnight is shifted by the configured lead time before each alarm is
         ' tested.
         NowDay = DateAdd(DateInterval.Minute, Form1.BeforeMinute, NowDay)
         NowDay = DateAdd(DateInterval.Second, Form1.BeforeSecond, NowDay)
-        Result = "该日提示任务(" & Year & "-" & Month & "-" & Day & ")" & vbCrLf : SomeRs = "" : ATime = "0"
+        Result = "该日提示任务(" & Year & "-" & Month & "-" & Day & ")" & vbCrLf : TaskText = "" : ListedAlarms = "0"
         For F = 1 To Form1.Alert.Length - 1
             If Form1.Alert(F) <> "" AndAlso CType(Form1.Enable(F) = 1, Boolean) Then
                 Select Case Form1.FreqType(F)
@@ -80,59 +80,59 @@ Partial Public Class Form19
                         ' with Sunday, with "1" marking a due day.
                         If CType(Mid(Form1.Often(F), NowDay.DayOfWeek + 1, 1), Double) = 1 Then
                             If Form1.Tip(F) = "" Then
-                                SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
+                                TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
                             Else
-                                SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
+                                TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
                             End If
-                            Result = Result & SomeRs
+                            Result = Result & TaskText
                         End If
                     Case 1
                         For K = 1 To 18 Step 2
                             If Val(Mid(Form1.Often(F), K, 2)) = NowDay.Day Then
-                                ' ATime starts as "0", so the split always has an element, and
+                                ' ListedAlarms starts as "0", so the split always has an element, and
                                 ' alarm numbers start at 1, so that seed never matches. The list
                                 ' stops an alarm whose day appears twice in Often from being
                                 ' listed twice.
-                                Exist = Split(ATime, ",")
-                                Perhaps = False
-                                For tmp = 0 To Exist.Length - 1
-                                    If F = CType(Exist(tmp), Double) Then
-                                        Perhaps = True
+                                Exist = Split(ListedAlarms, ",")
+                                AlreadyListed = False
+                                For i = 0 To Exist.Length - 1
+                                    If F = CType(Exist(i), Double) Then
+                                        AlreadyListed = True
                                     End If
                                 Next
                                 ' Continue For continues the K loop, the innermost For.
-                                If Perhaps Then Continue For
+                                If AlreadyListed Then Continue For
                                 If Form1.Tip(F) = "" Then
-                                    SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
+                                    TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
                                 Else
-                                    SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
+                                    TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
                                 End If
-                                Result = Result & SomeRs : ATime = ATime & "," & Trim(Str(F))
+                                Result = Result & TaskText : ListedAlarms = ListedAlarms & "," & Trim(Str(F))
                             End If
                         Next
                     Case 2
                         ' Often layout: chars 1-10 are the interval in seconds, 11-13 the year
                         ' minus 1900, 14-15 the month and 16-17 the day.
                         Ksj = Convert.ToDateTime(Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "-" & Trim(Mid(Form1.Often(F), 14, 2)) & "-" & Trim(Mid(Form1.Often(F), 16, 2)) & " " & Trim(Mid(Form1.Alert(F), 1, 2)) & ":" & Trim(Mid(Form1.Alert(F), 3, 2)) & ":" & Trim(Mid(Form1.Alert(F), 5, 2)))
-                        tmp = DateDiff(DateInterval.Second, Ksj, NowDay)
-                        If tmp > 0 Then
+                        Elapsed = DateDiff(DateInterval.Second, Ksj, NowDay)
+                        If Elapsed > 0 Then
                             ' The alarm is listed when its next occurrence at or after NowDay
-                            ' is less than 86400 s later. Example: interval 3600 and tmp 7200
+                            ' is less than 86400 s later. Example: interval 3600 and Elapsed 7200
                             ' give 0, so it is listed. Any interval under a day matches whenever
-                            ' tmp > 0.
-                            If (Val(Mid(Form1.Often(F), 1, 10)) - tmp Mod Val(Mid(Form1.Often(F), 1, 10))) Mod Val(Mid(Form1.Often(F), 1, 10)) < 86400 Then
+                            ' Elapsed > 0.
+                            If (Val(Mid(Form1.Often(F), 1, 10)) - Elapsed Mod Val(Mid(Form1.Often(F), 1, 10))) Mod Val(Mid(Form1.Often(F), 1, 10)) < 86400 Then
                                 If Form1.Tip(F) = "" Then
-                                    SomeRs = "　　[" & F & "] (未定义响铃提示)" & vbCrLf
+                                    TaskText = "　　[" & F & "] (未定义响铃提示)" & vbCrLf
                                 Else
-                                    SomeRs = "　　[" & F & "] " & Form1.Tip(F) & vbCrLf
+                                    TaskText = "　　[" & F & "] " & Form1.Tip(F) & vbCrLf
                                 End If
                                 Dim ShiXS As Integer, FenXS As Integer, MiaoXS As Integer
                                 ' Example: an interval of 5400 s shows as 1时30分0秒.
                                 ShiXS = Val(Mid(Form1.Often(F), 1, 10)) \ 3600
                                 FenXS = (Val(Mid(Form1.Often(F), 1, 10)) Mod 3600) \ 60
                                 MiaoXS = Val(Mid(Form1.Often(F), 1, 10)) Mod 3600 Mod 60
-                                SomeRs = SomeRs & "(从" & Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "年" & Trim(Mid(Form1.Often(F), 14, 2)) & "月" & Trim(Mid(Form1.Often(F), 16, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "起，每隔" & Trim(Str(Int(ShiXS))) & "时" & Trim(Str(Int(FenXS))) & "分" & Trim(Str(Int(MiaoXS))) & "秒)" & vbCrLf
-                                Result = Result & SomeRs
+                                TaskText = TaskText & "(从" & Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "年" & Trim(Mid(Form1.Often(F), 14, 2)) & "月" & Trim(Mid(Form1.Often(F), 16, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "起，每隔" & Trim(Str(Int(ShiXS))) & "时" & Trim(Str(Int(FenXS))) & "分" & Trim(Str(Int(MiaoXS))) & "秒)" & vbCrLf
+                                Result = Result & TaskText
                             End If
                         End If
                     Case 3
@@ -140,11 +140,11 @@ Partial Public Class Form19
                         ' "dd", so Often must store them as two digits.
                         If CType(Format(NowDay, "yyyy") = Trim(Str(Val(Mid(Form1.Often(F), 5, 3)) + 1900)), Boolean) And CType(Format(NowDay, "MM") = Trim(Mid(Form1.Often(F), 8, 2)), Boolean) And CType(Format(NowDay, "dd") = Trim(Mid(Form1.Often(F), 10, 2)), Boolean) Then
                             If Form1.Tip(F) = "" Then
-                                SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
+                                TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
                             Else
-                                SomeRs = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
+                                TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " " & Form1.Tip(F) & vbCrLf
                             End If
-                            Result = Result & SomeRs
+                            Result = Result & TaskText
                         End If
                     Case 4
                         ' Often layout: chars 1-4 are the year, 5-6 the month, 7-8 the day and
@@ -155,11 +155,11 @@ Partial Public Class Form19
                         ' less than a day later.
                         If DateDiff(DateInterval.Second, NowDay, Ksj) > 0 And DateDiff(DateInterval.Second, NowDay, Ksj) < 86400 Then
                             If Form1.Tip(F) = "" Then
-                                SomeRs = "　　[" & F & "] (未定义响铃提示)" & vbCrLf & "(从" & Trim(Str(Mid(Form1.Often(F), 1, 4))) & "年" & Trim(Mid(Form1.Often(F), 5, 2)) & "月" & Trim(Mid(Form1.Often(F), 7, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "倒计" & Trim(Str(Val(Mid(Form1.Often(F), 9, 10)))) & " 秒)" & vbCrLf
+                                TaskText = "　　[" & F & "] (未定义响铃提示)" & vbCrLf & "(从" & Trim(Str(Mid(Form1.Often(F), 1, 4))) & "年" & Trim(Mid(Form1.Often(F), 5, 2)) & "月" & Trim(Mid(Form1.Often(F), 7, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "倒计" & Trim(Str(Val(Mid(Form1.Often(F), 9, 10)))) & " 秒)" & vbCrLf
                             Else
-                                SomeRs = "　　[" & F & "] " & Form1.Tip(F) & vbCrLf & "(从" & Trim(Str(Mid(Form1.Often(F), 1, 4))) & "年" & Trim(Mid(Form1.Often(F), 5, 2)) & "月" & Trim(Mid(Form1.Often(F), 7, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "倒计" & Trim(Str(Val(Mid(Form1.Often(F), 9, 10)))) & " 秒)" & vbCrLf
+                                TaskText = "　　[" & F & "] " & Form1.Tip(F) & vbCrLf & "(从" & Trim(Str(Mid(Form1.Often(F), 1, 4))) & "年" & Trim(Mid(Form1.Often(F), 5, 2)) & "月" & Trim(Mid(Form1.Often(F), 7, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "倒计" & Trim(Str(Val(Mid(Form1.Often(F), 9, 10)))) & " 秒)" & vbCrLf
                             End If
-                            Result = Result & SomeRs
+                            Result = Result & TaskText
                         End If
 
                 End Select
