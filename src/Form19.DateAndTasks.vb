@@ -4,7 +4,7 @@ Partial Public Class Form19
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' And binds tighter than Or, so the Dayb <> 0 test only guards the day comparison; a
         ' changed year or month reloads even when Dayb is 0.
-        If cad = 1 AndAlso (CType(Form11.Yearb <> Year, Boolean) Or CType(Form11.Monthb <> Month, Boolean) Or CType(Form11.Dayb <> Day, Boolean) And CType(Form11.Dayb <> 0, Boolean)) Then
+        If cad = 1 AndAlso (Form11.Yearb <> Year Or Form11.Monthb <> Month Or Form11.Dayb <> Day And Form11.Dayb <> 0) Then
             Year = Form11.Yearb : Month = Form11.Monthb : Day = Form11.Dayb
             Execute()
         End If
@@ -73,12 +73,12 @@ Partial Public Class Form19
         NowDay = DateAdd(DateInterval.Second, Form1.BeforeSecond, NowDay)
         Result = "该日提示任务(" & Year & "-" & Month & "-" & Day & ")" & vbCrLf : TaskText = "" : ListedAlarms = "0"
         For F = 1 To Form1.Alert.Length - 1
-            If Form1.Alert(F) <> "" AndAlso CType(Form1.Enable(F) = 1, Boolean) Then
+            If Form1.Alert(F) <> "" AndAlso Form1.Enable(F) = 1 Then
                 Select Case Form1.FreqType(F)
                     Case 0
                         ' DayOfWeek is 0 for Sunday, so Often is a seven-character mask starting
                         ' with Sunday, with "1" marking a due day.
-                        If CType(Mid(Form1.Often(F), NowDay.DayOfWeek + 1, 1), Double) = 1 Then
+                        If Mid(Form1.Often(F), NowDay.DayOfWeek + 1, 1) = 1 Then
                             If Form1.Tip(F) = "" Then
                                 TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
                             Else
@@ -96,7 +96,7 @@ Partial Public Class Form19
                                 Exist = Split(ListedAlarms, ",")
                                 AlreadyListed = False
                                 For i = 0 To Exist.Length - 1
-                                    If F = CType(Exist(i), Double) Then
+                                    If F = Exist(i) Then
                                         AlreadyListed = True
                                     End If
                                 Next
@@ -131,14 +131,14 @@ Partial Public Class Form19
                                 ShiXS = Val(Mid(Form1.Often(F), 1, 10)) \ 3600
                                 FenXS = (Val(Mid(Form1.Often(F), 1, 10)) Mod 3600) \ 60
                                 MiaoXS = Val(Mid(Form1.Often(F), 1, 10)) Mod 3600 Mod 60
-                                TaskText = TaskText & "(从" & Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "年" & Trim(Mid(Form1.Often(F), 14, 2)) & "月" & Trim(Mid(Form1.Often(F), 16, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "起，每隔" & Trim(Str(Int(ShiXS))) & "时" & Trim(Str(Int(FenXS))) & "分" & Trim(Str(Int(MiaoXS))) & "秒)" & vbCrLf
+                                TaskText = TaskText & "(从" & Trim(Str(Val(Mid(Form1.Often(F), 11, 3)) + 1900)) & "年" & Trim(Mid(Form1.Often(F), 14, 2)) & "月" & Trim(Mid(Form1.Often(F), 16, 2)) & "日" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & "起，每隔" & Trim(Str(ShiXS)) & "时" & Trim(Str(FenXS)) & "分" & Trim(Str(MiaoXS)) & "秒)" & vbCrLf
                                 Result = Result & TaskText
                             End If
                         End If
                     Case 3
                         ' Month and day are compared as text against the zero-padded "MM" and
                         ' "dd", so Often must store them as two digits.
-                        If CType(Format(NowDay, "yyyy") = Trim(Str(Val(Mid(Form1.Often(F), 5, 3)) + 1900)), Boolean) And CType(Format(NowDay, "MM") = Trim(Mid(Form1.Often(F), 8, 2)), Boolean) And CType(Format(NowDay, "dd") = Trim(Mid(Form1.Often(F), 10, 2)), Boolean) Then
+                        If Format(NowDay, "yyyy") = Trim(Str(Val(Mid(Form1.Often(F), 5, 3)) + 1900)) And Format(NowDay, "MM") = Trim(Mid(Form1.Often(F), 8, 2)) And Format(NowDay, "dd") = Trim(Mid(Form1.Often(F), 10, 2)) Then
                             If Form1.Tip(F) = "" Then
                                 TaskText = "　　[" & F & "]" & Mid(Form1.Alert(F), 1, 2) & ":" & Mid(Form1.Alert(F), 3, 2) & ":" & Mid(Form1.Alert(F), 5, 2) & " (未定义响铃提示)" & vbCrLf
                             Else

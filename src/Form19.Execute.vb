@@ -28,7 +28,7 @@ Partial Public Class Form19
                 Exit For
             End If
         Next
-        For i = 0 To Form11.FestivalStr3.Length - 1 Step 1
+        For i = 0 To Form11.FestivalStr3.Length - 1
             ' DateB works out to the day after the shown date. For 2024-2-9: 1900-12-1 plus 2
             ' months gives 1901-2-1, plus 123 years gives 2024-2-1, plus 9 days gives 2024-2-10.
             Dim DateB As Date = Convert.ToDateTime("1900-12-01")
@@ -44,7 +44,7 @@ Partial Public Class Form19
                 End With
             End If
         Next
-        For i = 0 To Form11.FestivalStr.Length - 1 Step 1
+        For i = 0 To Form11.FestivalStr.Length - 1
             Dim Festival As String = Form11.FestivalStr(i)
             ' Characters 1-4 hold the first year, 5-6 the month, 7-8 the day, and the name starts
             ' at character 10. Val drops leading zeros, so "05" equals 5.
@@ -121,7 +121,7 @@ NoPage:
         Me.ThemedLabel9.Text = QiuTGDZ(Year, Month, Day) & " 儒略日" & toJD(Year, Month, Day)
         MultiLineGlassText.ShowGlass.DrawMultiLineThemeText(Me.Handle, vbCrLf + Me.ThemedLabel8.Text + vbCrLf + Me.ThemedLabel3.Text + vbCrLf + Me.ThemedLabel4.Text + vbCrLf + Me.ThemedLabel5.Text + vbCrLf + Me.ThemedLabel6.Text + vbCrLf + Me.ThemedLabel7.Text, Me.ThemedLabel2.Font, Me.RichTextBox2.Bounds, 10, 1)
         MultiLineGlassText.ShowGlass.DrawMultiLineThemeText(Me.Handle, vbCrLf + Me.ThemedLabel1.Text + vbCrLf + Me.ThemedLabel2.Text + vbCrLf + Me.ThemedLabel9.Text, Me.ThemedLabel2.Font, Me.RichTextBox1.Bounds, 10, 1)
-        Call CheckTodaysTask()
+        CheckTodaysTask()
 Err:
 
 
