@@ -55,9 +55,7 @@ Partial Public Class Form19
         If tn > 9 Then
             tn = tn - 10
         End If
-        Dim Result As String = ""
-        Result = Result & Form11.tiangan(tn) & Form11.dizhi(dn) & "月 " & Form11.ganzhi(DateDiff(DateInterval.Day, #12/17/1900#, Convert.ToDateTime(Year_ & "-" & Month_ & "-" & Day_)) Mod 60) & "日 "
-        QiuTGDZ = Result
+        QiuTGDZ = Form11.tiangan(tn) & Form11.dizhi(dn) & "月 " & Form11.ganzhi(DateDiff(DateInterval.Day, #12/17/1900#, Convert.ToDateTime(Year_ & "-" & Month_ & "-" & Day_)) Mod 60) & "日 "
     End Function
 
     Private Sub CheckTodaysTask()

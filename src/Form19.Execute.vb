@@ -14,8 +14,7 @@ Partial Public Class Form19
             Me.Month = Now.Month
             Me.Day = Now.Day
         End If
-        Dim DateStr As String = Year & "-" & Month & "-" & Day
-        Dim ShownDate As Date = Convert.ToDateTime(DateStr)
+        Dim ShownDate As Date = Convert.ToDateTime(Year & "-" & Month & "-" & Day)
         Me.ThemedLabel1.Text = Year & "年" & Month & "月" & Day & "日 星期" & Form11.WeekDays(ShownDate.DayOfWeek)
         Me.ThemedLabel2.Text = Form11.GetYLDate(Year, Month, Day, False, 4, False)
         ' At most one solar term is added, with its time, because the loop stops at the first term
