@@ -118,7 +118,7 @@ Public Class Form11
     End Function
 
     Public Function GetNumOfWeek(ByVal y As Integer, ByVal m As Integer, ByVal d As Integer) As String
-        Return CStr((d - 1) \ 7 + 1) & CStr(New Date(y, m, d).DayOfWeek)
+        Return (d - 1) \ 7 + 1 & New Date(y, m, d).DayOfWeek
     End Function
 
     ' 干支 of a day, counted from 1900-12-17 as Form19 counts it.
