@@ -8,7 +8,7 @@ Namespace Global.MultiLineGlassText
         Private Shared ReadOnly Drawn As New Dictionary(Of Control, Dictionary(Of Rectangle, Action(Of Graphics)))
 
         ' Draws text (lines split on CR LF or LF) into bounds on the window hwnd. glowSize and flags
-        ' of the original (the glow and the theme-text options) mean nothing without a compositor.
+        ' of the library (the glow and the theme-text options) mean nothing without a compositor.
         Public Shared Sub DrawMultiLineThemeText(ByVal hwnd As System.IntPtr, ByVal text As String, ByVal font As System.Drawing.Font, ByVal bounds As System.Drawing.Rectangle, ByVal glowSize As Integer, ByVal flags As Integer)
             Dim c = Control.FromHandle(hwnd)
             If c Is Nothing Then Return
