@@ -1,5 +1,5 @@
 Namespace My.Resources
-    ' The program's pictures and icons, from Resources.resx (blank placeholders: the art was not in the sources).
+    ' The program's pictures and icons, from Resources.resx (blank placeholders).
     Friend Module Resources
         Private resourceMan As Global.System.Resources.ResourceManager
 
