@@ -200,9 +200,9 @@ Public Class Form11
         Else
             ThemedLabel6.Text = "下一节气：" & jieqi(JieQiOrder) & " " & Format(t, "M月d日 H:mm")
         End If
-        ' Form15 fills these once its counters run; MemoryUsage is NaN until it knows the total.
+        ' Form15 fills these once its counters run; AvailableMemory is NaN until it knows the total.
         If Form15.CPULoad >= 0 And Form15.CPULoad <= 100 Then ProgressBar3.Value = Form15.CPULoad
-        If Form15.MemoryUsage >= 0 And Form15.MemoryUsage <= 100 Then ProgressBar2.Value = Form15.MemoryUsage
+        If Form15.AvailableMemory >= 0 And Form15.AvailableMemory <= 100 Then ProgressBar2.Value = Form15.AvailableMemory
         ThemedLabel24.Text = "CPU使用率：" & ProgressBar3.Value & "%"
         ThemedLabel25.Text = "可用内存：" & ProgressBar2.Value & "%"
         If Height > 27 Then Invalidate()

@@ -3,7 +3,7 @@ Imports System.Management
 Public Class Form15
     Public CPULoad As Double
     Public TotalMemory As Double
-    Public MemoryUsage As Double
+    Public AvailableMemory As Double
     Public processcount As Integer
     Public ThreadCount As Integer
     Dim CpuCounter As New Diagnostics.PerformanceCounter("Processor", "% Processor Time", "_Total")
@@ -24,7 +24,7 @@ Public Class Form15
         ' TotalVisibleMemorySize is in kilobytes, so 2,000,000,000 available bytes over 4,000,000
         ' KB gives 2e9/10/4e6 = 50. Until the thread stores TotalMemory it is 0, giving Infinity
         ' or NaN rather than an error.
-        MemoryUsage = MemoryCounter.NextValue / 10 / TotalMemory
+        AvailableMemory = MemoryCounter.NextValue / 10 / TotalMemory
         processcount = ProcessCounter.NextValue()
         ThreadCount = ThreadCounter.NextValue()
         Exit Sub
