@@ -29,9 +29,7 @@ Public Class Form9
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Only ASCII digits (48 to 57) and Backspace (8) get through. Any other character is
         ' dropped by setting Handled.
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -61,9 +59,7 @@ Public Class Form9
     End Sub
 
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -93,9 +89,7 @@ Public Class Form9
     End Sub
 
     Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox3.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -132,9 +126,7 @@ Public Class Form9
     End Sub
 
     Private Sub TextBox4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox4.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -162,9 +154,7 @@ Public Class Form9
     End Sub
 
     Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -191,9 +181,7 @@ Public Class Form9
     End Sub
 
     Private Sub TextBox6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -267,9 +255,7 @@ Ending:
     End Sub
 
     Private Sub TextBox12_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox12.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -303,9 +289,7 @@ Ending:
     End Sub
 
     Private Sub TextBox14_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox14.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -333,9 +317,7 @@ Ending:
     End Sub
 
     Private Sub TextBox13_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox13.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -362,9 +344,7 @@ Ending:
     End Sub
 
     Private Sub TextBox11_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox11.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -391,9 +371,7 @@ Ending:
     End Sub
 
     Private Sub TextBox10_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox10.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -418,9 +396,7 @@ Ending:
     End Sub
 
     Private Sub TextBox9_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox9.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
@@ -445,9 +421,7 @@ Ending:
     End Sub
 
     Private Sub TextBox15_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox15.KeyPress
-        Dim myKeyChar As Integer
-        myKeyChar = Asc(e.KeyChar)
-        Select Case myKeyChar
+        Select Case Asc(e.KeyChar)
             Case 48 To 57    '数字
                 e.Handled = False
             Case 8    'Backspace键
