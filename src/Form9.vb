@@ -241,7 +241,7 @@ Public Class Form9
         ' Without this exit, a successful run would fall through into the error dialog.
         Exit Sub
 Ending:
-        Call TaskDialog.Show("不能计算指定的日期", "错误", "对不起，程序不能计算您所指定的日期。" & vbNewLine & "该错误可能由于日期填写不正确导致的数据溢出。" & vbNewLine & "请检查您所填写的数据。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
+        TaskDialog.Show("不能计算指定的日期", "错误", "对不起，程序不能计算您所指定的日期。" & vbNewLine & "该错误可能由于日期填写不正确导致的数据溢出。" & vbNewLine & "请检查您所填写的数据。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
@@ -474,7 +474,7 @@ Ending:
         ' Without this exit, a successful run would fall through into the error dialog.
         Exit Sub
 Ending:
-        Call TaskDialog.Show("不能计算指定的日期", "错误", "对不起，程序不能计算您所指定的日期。" & vbNewLine & "该错误可能由于日期填写不正确导致的数据溢出。" & vbNewLine & "请检查您所填写的数据。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
+        TaskDialog.Show("不能计算指定的日期", "错误", "对不起，程序不能计算您所指定的日期。" & vbNewLine & "该错误可能由于日期填写不正确导致的数据溢出。" & vbNewLine & "请检查您所填写的数据。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
     End Sub
 
     Private Sub TextBox15_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox15.LostFocus
