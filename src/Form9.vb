@@ -484,8 +484,8 @@ Ending:
     Private Sub TextBox15_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox15.TextChanged
         ' Keeps the amount within the Int32 range, at ±2147483647. Setting the text raises
         ' TextChanged once more, and the clamped value then passes both checks.
-        If Val(TextBox15.Text) > 2147483647 Then TextBox15.Text = "2147483647"
-        If Val(TextBox15.Text) < -2147483647 Then TextBox15.Text = "-2147483647"
+        If Val(TextBox15.Text) > Integer.MaxValue Then TextBox15.Text = "2147483647"
+        If Val(TextBox15.Text) < -Integer.MaxValue Then TextBox15.Text = "-2147483647"
         ThemedLabel24.Text = TextBox15.Text
     End Sub
 
