@@ -55,8 +55,7 @@ Public Class Form12
 
         ThemedLabel1.Text = h & ":" & m & ":" & s & "."
         If RadioButton4.Checked = True Then
-            Dim b As String = ms
-            ThemedLabel2.Text = Trim(b)
+            ThemedLabel2.Text = Trim(ms)
         End If
         If RadioButton3.Checked = True Then
             ' 1/25 mode maps 0..999 ms to 0..24. Example: "042" gives Int(1.05)=1, shown as "01".
