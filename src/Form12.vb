@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 
 Public Class Form12
-    Dim aidfn As String
+    Dim StartTick As String
     Dim i As Integer = 1
     Dim Record(8) As String
     Dim FirstRec As Integer
@@ -37,7 +37,7 @@ Public Class Form12
     ''' s=3725 Mod 60=5, ms=42, shown as "01:02:05." and "042".
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim t As Double = GetTickCount() - Val(aidfn)
+        Dim t As Double = GetTickCount() - Val(StartTick)
         ms = t Mod 1000
         h = Int(Int(Int(t / 1000) / 60) / 60)
         m = Int(Int(Int(t / 1000) / 60) Mod 60)
@@ -59,9 +59,9 @@ Public Class Form12
         End If
         If RadioButton3.Checked = True Then
             ' 1/25 mode maps 0..999 ms to 0..24. Example: "042" gives Int(1.05)=1, shown as "01".
-            Dim b As String = Trim(Str(Int(25 * Val(ms) / 1000)))
-            If Val(b) < 10 Then b = "0" & b
-            ThemedLabel2.Text = b
+            Dim Fraction As String = Trim(Str(Int(25 * Val(ms) / 1000)))
+            If Val(Fraction) < 10 Then Fraction = "0" & Fraction
+            ThemedLabel2.Text = Fraction
         End If
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -69,7 +69,7 @@ Public Class Form12
         Button2.Enabled = False : Button1.Enabled = True : Button3.Enabled = True : Button4.Enabled = False
         ' Str adds a leading space; every reader goes through Val, so the space is harmless. Begin
         ' always re-reads the start tick, because Stop overwrites it.
-        aidfn = Str(GetTickCount)
+        StartTick = Str(GetTickCount)
         Timer1.Enabled = True
         ShowTime()
     End Sub
@@ -80,44 +80,44 @@ Public Class Form12
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Button2.Enabled = True : Button1.Enabled = False : Button3.Enabled = False : Button4.Enabled = True
         Timer1.Enabled = False
-        ' From here aidfn holds only the padded fraction, not the start tick. Lap/Split is
+        ' From here StartTick holds only the padded fraction, not the start tick. Lap/Split is
         ' disabled at the same time, so nothing reads it as a start.
         Timer1_Tick(sender, e)
-        aidfn = Str(Val(ms))
+        StartTick = Str(Val(ms))
         If RadioButton4.Checked = True Then
-            If Val(aidfn) < 100 And Val(aidfn) > 9 Then
-                aidfn = "0" & Trim(aidfn)
-            ElseIf Val(aidfn) < 10 Then
-                aidfn = "00" & Trim(aidfn)
+            If Val(StartTick) < 100 And Val(StartTick) > 9 Then
+                StartTick = "0" & Trim(StartTick)
+            ElseIf Val(StartTick) < 10 Then
+                StartTick = "00" & Trim(StartTick)
             End If
         End If
         If RadioButton3.Checked = True Then
-            aidfn = Int(25 * aidfn / 1000)
-            If Val(aidfn) < 10 Then
-                aidfn = "0" & Trim(aidfn)
+            StartTick = Int(25 * StartTick / 1000)
+            If Val(StartTick) < 10 Then
+                StartTick = "0" & Trim(StartTick)
             End If
         End If
-        ThemedLabel2.Text = Trim(aidfn)
+        ThemedLabel2.Text = Trim(StartTick)
         ShowTime()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' i runs 1..8, filling Record(0..7). The ninth press only disables the button.
         If i < 9 Then
             Timer1_Tick(sender, e)
-            Dim b As String = Trim(Str(Val(ms)))
+            Dim Fraction As String = Trim(Str(Val(ms)))
             If RadioButton4.Checked = True Then
-                If Val(b) < 100 And Val(b) > 9 Then
-                    b = "0" & b
-                ElseIf Val(b) < 10 Then
-                    b = "00" & b
+                If Val(Fraction) < 100 And Val(Fraction) > 9 Then
+                    Fraction = "0" & Fraction
+                ElseIf Val(Fraction) < 10 Then
+                    Fraction = "00" & Fraction
                 End If
             End If
             If RadioButton3.Checked = True Then
-                b = Trim(Str(Int(25 * Val(b) / 1000)))
-                If Val(b) < 10 Then b = "0" & b
+                Fraction = Trim(Str(Int(25 * Val(Fraction) / 1000)))
+                If Val(Fraction) < 10 Then Fraction = "0" & Fraction
             End If
             ' The h:m:s label was just refreshed from the same tick as the fraction.
-            Record(i - 1) = ThemedLabel1.Text & b
+            Record(i - 1) = ThemedLabel1.Text & Fraction
 
             ' Split: each entry after the first is the ms since the first press, so Minus(0) is
             ' never set.
@@ -139,10 +139,10 @@ Public Class Form12
                     EveryRec(i - 1) = GetTickCount()
                     Minus(i - 1) = CStr(EveryRec(i - 1) - EveryRec(i - 2))
                     If RadioButton1.Checked = True Then
-                        Dim h As String = "", s As String = "", ms As String = ""
+                        Dim m As String = "", s As String = "", ms As String = ""
                         ' The first field is whole minutes Mod 60, so hours are dropped. Example:
                         ' 65040 ms gives "1:05.040" in 1/1000 mode.
-                        h = Trim(Str(Int(Int(Int(Val(Minus(i - 1)) / 1000) / 60) Mod 60)))
+                        m = Trim(Str(Int(Int(Int(Val(Minus(i - 1)) / 1000) / 60) Mod 60)))
                         s = Trim(Str(Int(Int(Val(Minus(i - 1)) / 1000) Mod 60)))
                         ms = Trim(Str((Val(Minus(i - 1))) Mod 1000))
                         If Val(s) < 10 Then s = "0" & s
@@ -157,7 +157,7 @@ Public Class Form12
                             ms = Trim(Str(Int(25 * Val(ms) / 1000)))
                             If Val(ms) < 10 Then ms = "0" & ms
                         End If
-                        Minus(i - 1) = h & ":" & s & "." & ms
+                        Minus(i - 1) = m & ":" & s & "." & ms
                     End If
                 End If
             End If
