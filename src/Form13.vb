@@ -45,9 +45,7 @@ Public Class Form13
         ThemedLabel11.Visible = False
     End Sub
     Private Sub TextBox4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox4.KeyPress
-        Dim keyNum As Integer
-        keyNum = Asc(e.KeyChar)
-        Select Case keyNum
+        Select Case Asc(e.KeyChar)
             ' Only the digits 0-9 (48 to 57) and Backspace (8) are accepted from the keyboard.
             Case 48 To 57
                 e.Handled = False
