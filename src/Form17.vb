@@ -168,8 +168,7 @@ Public Class Form17
         Calc()
     End Sub
     Private Sub KeyPress_(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress, TextBox2.KeyPress, TextBox3.KeyPress, TextBox4.KeyPress, TextBox5.KeyPress, TextBox6.KeyPress, TextBox9.KeyPress, TextBox10.KeyPress, TextBox11.KeyPress, TextBox12.KeyPress, TextBox13.KeyPress, TextBox14.KeyPress
-        Dim KeyAsc As Integer = Asc(e.KeyChar)
-        Select Case KeyAsc
+        Select Case Asc(e.KeyChar)
             ' Only the digits 0-9 (48-57) and Backspace (8) get through, so a typed value can
             ' never be negative.
             Case 48 To 57, 8
