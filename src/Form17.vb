@@ -244,7 +244,7 @@ L0:
         ' Prefilling needs all seven Form6 values. If any is missing, every field starts blank.
         If Form6.TextBox5.Text <> "" And Form6.TextBox6.Text <> "" And Form6.TextBox7.Text <> "" And Form6.ComboBox1.SelectedIndex <> -1 And Form6.ComboBox2.SelectedIndex <> -1 And Form6.ComboBox3.SelectedIndex <> -1 And Form6.TextBox17.Text <> "" Then
             Dim time2 As DateTime
-            time2 = Convert.ToDateTime(CStr(Val(Form6.TextBox5.Text)) & "-" & CStr(Val(Form6.TextBox6.Text)) & "-" & CStr(Val(Form6.TextBox7.Text)) & " " & CStr(Form6.ComboBox1.SelectedIndex) & ":" & CStr(Form6.ComboBox2.SelectedIndex) & ":" & CStr(Form6.ComboBox3.SelectedIndex))
+            time2 = Convert.ToDateTime(Val(Form6.TextBox5.Text) & "-" & Val(Form6.TextBox6.Text) & "-" & Val(Form6.TextBox7.Text) & " " & Form6.ComboBox1.SelectedIndex & ":" & Form6.ComboBox2.SelectedIndex & ":" & Form6.ComboBox3.SelectedIndex)
             ' The end is rebuilt as the start plus the stored seconds. A start of 2024-2-28
             ' 23:59:30 with 60 gives 2024-2-29 0:00:30.
             time2 = DateAdd(DateInterval.Second, Val(Form6.TextBox17.Text), time2)
