@@ -31,9 +31,9 @@ Public Class Form18
 
     End Sub
     ''' <summary>
-    ''' Despite its name, this handles Timer5 and runs every 3 ms.
+    ''' This handles Timer5 and runs every 3 ms.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
+    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
         If Me.Left > 0 And Me.Top > 0 Then
             ' A line whose scroll timer is off is laid out again on each tick, so scrolling
             ' resumes after a close stopped it.
@@ -126,7 +126,7 @@ Public Class Form18
     ''' This handles Timer1 every 35 ms, so a moved panel snaps back 45 px from the working area's
     ''' top-right corner.
     ''' </summary>
-    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width - 45
         Me.Top = 45
     End Sub
